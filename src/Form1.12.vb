@@ -843,7 +843,7 @@ err:
     ''' Same dump for r8c from txtCS0x1, written into the same txtROM box. This declaration has no
     ''' Handles clause.
     ''' </summary>
-    Private Sub btnROMx1_Click(sender As Object, e As EventArgs)
+    Private Sub btnROMx1_Click(sender As Object, e As EventArgs) Handles btnROMx1.Click
         Dim astr As String
         Dim i As Long
         Dim addr As Long

@@ -178,7 +178,7 @@ fin:
         SetControl(True)
     End Sub
 
-    Private Sub btnCert_Click(sender As Object, e As EventArgs)
+    Private Sub btnCert_Click(sender As Object, e As EventArgs) Handles btnCert.Click
         Dim writeData As String = "AL~CERT" & txtCert.Text
         SetControl(False)
 

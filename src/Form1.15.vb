@@ -796,7 +796,7 @@ RTS_CTS_FAIL:
     End Function
 
 
-    Private Sub btnTestCTSRTS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTestCTSRTS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestCTSRTS.Click
 
         WriteText(txtCTSRTS, 0, "", "")
         Wait(50)
@@ -804,7 +804,7 @@ RTS_CTS_FAIL:
         TestRTS_CTS(txtCTSRTS)
     End Sub
 
-    Private Sub btnTestCTSRTS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTestCTSRTS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestCTSRTS2.Click
 
         WriteText(txtCTSRTS2, 0, "", "")
         Wait(50)

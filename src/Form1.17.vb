@@ -401,7 +401,7 @@ NG_Sound:
 
     End Sub
 
-    Private Sub cmdAddSound_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmdAddSound_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAddSound.Click
         Dim i As Short
         Dim Counter As Integer
 
@@ -445,7 +445,7 @@ NG_SoundWrite:
 
     End Sub
 
-    Private Sub cmdSoundCodeRead_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmdSoundCodeRead_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSoundCodeRead.Click
         Dim msg As String
 
         TabControl1.Enabled = False

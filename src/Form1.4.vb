@@ -6,7 +6,7 @@ Imports System.Drawing.Printing
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private strFactTestSaveItemHeadingDCR As String
+    Private strFactTestSaveItemHeadingDCR As String = String.Join(",", [Enum].GetNames(GetType(resultOrder)))
 
     Private Sub btnTest_Cliick(sender As Object, e As EventArgs) Handles btnTest.Click
         'ここでテストを行う

@@ -3,6 +3,7 @@ Partial Class Form1
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart6()
+        Me.chkBRAMEBEX = New System.Windows.Forms.CheckBox()
         '
         'grpAdj
         '

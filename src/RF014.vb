@@ -166,6 +166,38 @@ Public Structure RF014TxMonitor
 End Structure
 
 ''' <summary>
+''' A class (RF014Sdk passes it ByVal): Size, 8 Doubles, 7 4-byte alarms, 96 bytes with Pack 4.
+''' Size is set to that length on New.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=4)>
+Public Class RF014TxMonitorEx
+    Public Size As Integer = Marshal.SizeOf(GetType(RF014TxMonitorEx))
+    Public TxRfPower As Double                          ' dBm
+    Public TxRfFrequency As Double                      ' Hz
+    Public FskError As Double
+    Public DeviationPeakToPeak As Double                ' Hz
+    Public Plus3SymbolDeviation As Double               ' Hz
+    Public Plus1SymbolDeviation As Double               ' Hz
+    Public Minus1SymbolDeviation As Double              ' Hz
+    Public Minus3SymbolDeviation As Double              ' Hz
+    Public NoBurst As RF014Alarm
+    Public BatteryLow As RF014Alarm
+    Public BatteryOver As RF014Alarm
+    Public TemperatureOver As RF014Alarm
+    Public PllUnlock As RF014Alarm
+    Public QmodUnlock As RF014Alarm
+    Public TxRfPowerOver As RF014Alarm
+End Class
+
+''' <summary>
+''' A class (RF014Sdk passes it ByVal) holding only its Size, 4 bytes, set on New.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=4)>
+Public Class RF014Supports
+    Public Size As Integer = Marshal.SizeOf(GetType(RF014Supports))
+End Class
+
+''' <summary>
 ''' 3 Doubles then 14 4-byte fields, 80 bytes. BerState is declared further down, which Visual Basic
 ''' allows.
 ''' </summary>

@@ -92,7 +92,7 @@ Public Class serial_io
     '       IF TIMEOUT, STRING IS ""
     '       IF ERROR, STRING IS ""
     '=======================================================
-    Public Function SioSendData(strTx As String, intTimeOut As Integer) As String
+    Public Function SioSendData(strTx As String, Optional intTimeOut As Integer = 200) As String
         Dim strRx As String
         Dim StrLen As Integer
         Dim blOpen As Boolean

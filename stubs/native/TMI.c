@@ -1,0 +1,167 @@
+/* Stand-in for TMI.dll, the control library of the Texio PW-A power supply (declarations in
+ * src/Form1.44.vb). Keeps the handle, output, channel voltages and current limits, display, preset
+ * and remote state. The monitor reads back the set voltage; the current drawn comes from the bench
+ * file ($BENCH, default stubs/bench.txt; key psu_current_a, which may follow other keys as
+ * psu_current_a.follows / psu_current_a.per_step), capped by the current limit (then CC).
+ * Returns 0, or -1 for an unknown handle or channel.
+ */
+#include <stdio.h>
+#include <stdlib.h>
+#include <string.h>
+
+#define CHANNELS 4
+
+static struct {
+    int open, remote, output, unit, ch, display, preset;
+    double voltage[CHANNELS], current[CHANNELS];
+} psu;
+
+static char *bench;
+
+static void loadBench(void)
+{
+    const char *path = getenv("BENCH");
+    FILE *f = fopen(path && *path ? path : "stubs/bench.txt", "rb");
+    long n;
+    free(bench);
+    bench = NULL;
+    if (!f) return;
+    fseek(f, 0, SEEK_END);
+    n = ftell(f);
+    rewind(f);
+    bench = malloc(n + 1);
+    bench[fread(bench, 1, n, f)] = 0;
+    fclose(f);
+}
+
+/* The text after "key=" on the key's line, trimmed, or NULL. */
+static const char *text(const char *key)
+{
+    static char out[256];
+    const char *p = bench;
+    size_t n = strlen(key), len;
+    while (p && *p) {
+        const char *eol = strchr(p, '\n'), *q = p;
+        if (!eol) eol = p + strlen(p);
+        while (q < eol && (*q == ' ' || *q == '\t')) q++;
+        if (*q != '#' && strncmp(q, key, n) == 0) {
+            q += n;
+            while (q < eol && (*q == ' ' || *q == '\t')) q++;
+            if (q < eol && *q == '=') {
+                for (q++; q < eol && (*q == ' ' || *q == '\t'); q++) ;
+                for (len = eol - q; len && strchr(" \t\r", q[len - 1]); len--) ;
+                if (len >= sizeof out) len = sizeof out - 1;
+                memcpy(out, q, len);
+                out[len] = 0;
+                return out;
+            }
+        }
+        p = *eol ? eol + 1 : eol;
+    }
+    return NULL;
+}
+
+/* key + per_step[i] * follows[i] over the comma lists K.follows and K.per_step. */
+static double value(const char *key, int depth)
+{
+    char name[128], follows[256], steps[256], *f, *s, *fs, *ss;
+    const char *t = text(key);
+    double v = t ? atof(t) : 0;
+    if (depth > 8) return v;
+    snprintf(name, sizeof name, "%s.follows", key);
+    if (!(t = text(name))) return v;
+    snprintf(follows, sizeof follows, "%s", t);
+    snprintf(name, sizeof name, "%s.per_step", key);
+    snprintf(steps, sizeof steps, "%s", (t = text(name)) ? t : "");
+    for (f = strtok_r(follows, ",", &fs), s = strtok_r(steps, ",", &ss); f;
+         f = strtok_r(NULL, ",", &fs), s = s ? strtok_r(NULL, ",", &ss) : NULL) {
+        while (*f == ' ') f++;
+        v += (s ? atof(s) : 0) * value(f, depth + 1);
+    }
+    return v;
+}
+
+#define ID 1
+#define CHECK(id) if ((id) != ID || !psu.open) return -1; psu.remote = 1
+#define CHECK_CH(ch) if ((ch) < 1 || (ch) > CHANNELS) return -1
+
+int TMI_HandleOpen(const char *model, const char *address)
+{
+    if (!model || !address) return -1;
+    psu.open = 1;
+    return ID;
+}
+
+int TMI_HandleClose(int id)
+{
+    CHECK(id);
+    psu.open = 0;
+    return 0;
+}
+
+int TMI_MainOutput(int id, int onOff)
+{
+    CHECK(id);
+    psu.output = onOff != 0;
+    return 0;
+}
+
+int TMI_OutputSel(int id, int unit, int ch)
+{
+    CHECK(id);
+    CHECK_CH(ch);
+    psu.unit = unit;
+    psu.ch = ch;
+    return 0;
+}
+
+int TMI_Display(int id, int mode)
+{
+    CHECK(id);
+    psu.display = mode;
+    return 0;
+}
+
+int TMI_Preset(int id, int preset)
+{
+    CHECK(id);
+    psu.preset = preset;
+    return 0;
+}
+
+int TMI_Current(int id, int unit, int ch, double current)
+{
+    CHECK(id);
+    CHECK_CH(ch);
+    psu.current[ch - 1] = current;
+    return 0;
+}
+
+int TMI_Voltage(int id, int unit, int ch, double voltage)
+{
+    CHECK(id);
+    CHECK_CH(ch);
+    psu.voltage[ch - 1] = voltage;
+    return 0;
+}
+
+int TMI_RemoteLocal(int id)
+{
+    CHECK(id);
+    psu.remote = 0;
+    return 0;
+}
+
+/* cvcc: 0 constant voltage, 1 constant current (the draw reached the current limit). */
+int TMI_MoniDataQ(int id, int ch, double *voltage, double *current, unsigned char *cvcc)
+{
+    double draw;
+    CHECK(id);
+    CHECK_CH(ch);
+    loadBench();
+    draw = psu.output ? value("psu_current_a", 0) : 0;
+    *cvcc = psu.output && draw >= psu.current[ch - 1];
+    *current = *cvcc ? psu.current[ch - 1] : draw;
+    *voltage = psu.output ? psu.voltage[ch - 1] : 0;
+    return 0;
+}
