@@ -4,16 +4,18 @@ Imports System.Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Dim SG_ADJ_AGC_START_BASE
-    Dim SG_ADJ_AGC_STOP_BASE
-    Dim SG_ADJ_SQL1_BASE
-    Dim SG_ADJ_SQL9_BASE_OTHER
-    Dim SG_ADJ_CS_BASE_OTHER
-    Dim SG_ADJ_SMT1_BASE
-    Dim SG_ADJ_SMT3_BASE
-    Dim SG_ADJ_SMT2_1_BASE
-    Dim SG_ADJ_SMT2_12_BASE
-    Dim SG_ADJ_BER_BASE_S70
+    ' 調整のSG出力レベル (dBuV EMF = dBm + 113; + txtLossAdj)。検査のレベルに合わせた値: SQL1/SQL9 の間に
+    ' SQL5 検査の -110dBm、SMT1/SMT3 の間に SMT 検査の -120dBm、SMT2-12 に SMT2 検査の -120dBm (1dB/段)
+    Dim SG_ADJ_AGC_START_BASE = 67          ' -46dBm (上限 50)
+    Dim SG_ADJ_AGC_STOP_BASE = 33           ' -80dBm
+    Dim SG_ADJ_SQL1_BASE = -7               ' -120dBm
+    Dim SG_ADJ_SQL9_BASE_OTHER = 13         ' -100dBm
+    Dim SG_ADJ_CS_BASE_OTHER = 53           ' -60dBm
+    Dim SG_ADJ_SMT1_BASE = -8               ' -121dBm
+    Dim SG_ADJ_SMT3_BASE = -6               ' -119dBm
+    Dim SG_ADJ_SMT2_1_BASE = -18            ' -131dBm
+    Dim SG_ADJ_SMT2_12_BASE = -7            ' -120dBm
+    Dim SG_ADJ_BER_BASE_S70 = -5            ' -118dBm
     Dim SG_ADJ_AGC_START
     Dim SG_ADJ_AGC_STOP
     Dim SG_ADJ_SQL1

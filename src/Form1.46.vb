@@ -141,6 +141,82 @@ Partial Public Class Form1
             Next
         Next
 
+        ' X100 検査: index = resultOrderX100、欄は項目名で探す (fmBand1Sense は txtX100fmSenseBand1)。
+        ' 画面に欄の無い項目 (モード・バンド別の SQL/SMT) は表示しない欄
+        ReDim txtX100test(intX100testItemNumber - 1)
+        ReDim chkX100test(intX100testItemNumber - 1)
+        For i = 0 To intX100testItemNumber - 1
+            str = System.Text.RegularExpressions.Regex.Replace(X100testItems(i), "(Band\d)Sense", "Sense$1")
+            If Controls.Find("txtX100" & str, True).Length > 0 Then
+                txtX100test(i) = Controls.Find("txtX100" & str, True)(0)
+                chkX100test(i) = Controls.Find("chkX100" & str, True)(0)
+            Else
+                txtX100test(i) = New TextBox
+                chkX100test(i) = New CheckBox
+            End If
+        Next
+
+        ' X82 検査: strFactTestSaveItemHeading82 の順
+        txt82test = {txt82bp2, txt82bp3, txt82bp4, txt82bp1, txt82distN, txt82distA, txt82snN, txt82afN, txt82sqlN,
+                     txt82sqlA, txt82smtN, txt82smtA, txt82att, txt82tr2280, txt82commIF, txt82shippingResult, txt82chip}
+        chk82test = {chk82bp2, chk82bp3, chk82bp4, chk82bp1, chk82distN, chk82distA, chk82snN, chk82afN, chk82sqlN,
+                     chk82sqlA, chk82smtN, chk82smtA, chk82att, chk82tr2280, chk82commIF, chk82shipping, chk82chip}
+
+        ' ALT26 調整: チャンネル 0..2 = 25.5/26.5/27.5M、電力 0=L 1=M 2=H (arIndex2Watt)、感度 0=Sense1 1=Sense2
+        txtAdj26freq = {txtAdj26Freq255, txtAdj26Freq265, txtAdj26Freq275}
+        chkAdj26Pow = {{chkAdj26Lpow255, chkAdj26Mpow255, chkAdj26Hpow255},
+                       {chkAdj26Lpow265, chkAdj26Mpow265, chkAdj26Hpow265},
+                       {chkAdj26Lpow275, chkAdj26Mpow275, chkAdj26Hpow275}}
+        txtAdj26Pow = {{txtAdj26Lpow255, txtAdj26Mpow255, txtAdj26Hpow255},
+                       {txtAdj26Lpow265, txtAdj26Mpow265, txtAdj26Hpow265},
+                       {txtAdj26Lpow275, txtAdj26Mpow275, txtAdj26Hpow275}}
+        chkAdj26Sense = {{chkAdj26Sense1_255, chkAdj26Sense2_255}, {chkAdj26Sense1_265, chkAdj26Sense2_265}, {chkAdj26Sense1_275, chkAdj26Sense2_275}}
+        txtAdj26Sense = {{txtAdj26Sense1_255, txtAdj26Sense2_255}, {txtAdj26Sense1_265, txtAdj26Sense2_265}, {txtAdj26Sense1_275, txtAdj26Sense2_275}}
+
+        ' ALT26 の項目表 (0=チェック, 1=結果): 画面の並び (左の列から、上から順)
+        ar26adjustControl = New Control(,) {
+            {chkAdj26Freq260, txtAdj26Freq260}, {chkAdj26Freq192, txtAdj26Freq192},
+            {chkAdj26Hpow255, txtAdj26Hpow255}, {chkAdj26Mpow255, txtAdj26Mpow255}, {chkAdj26Lpow255, txtAdj26Lpow255},
+            {chkAdj26Hpow265, txtAdj26Hpow265}, {chkAdj26Mpow265, txtAdj26Mpow265}, {chkAdj26Lpow265, txtAdj26Lpow265},
+            {chkAdj26Hpow275, txtAdj26Hpow275}, {chkAdj26Mpow275, txtAdj26Mpow275}, {chkAdj26Lpow275, txtAdj26Lpow275},
+            {chkAdj26Dev260, txtAdj26Dev260}, {chkAdj26Dev192, txtAdj26Dev192},
+            {chkAdj26Sense1_255, txtAdj26Sense1_255}, {chkAdj26Sense2_255, txtAdj26Sense2_255},
+            {chkAdj26Sense1_265, txtAdj26Sense1_265}, {chkAdj26Sense2_265, txtAdj26Sense2_265},
+            {chkAdj26Sense1_275, txtAdj26Sense1_275}, {chkAdj26Sense2_275, txtAdj26Sense2_275},
+            {chkAdj26Sql1, txtAdj26Sql1}, {chkAdj26Sql9, txtAdj26Sql9}, {chkAdj26CS, txtAdj26CS},
+            {chkAdj26Smt1, txtAdj26Smt1}, {chkAdj26Smt3, txtAdj26Smt3}, {chkAdj26Smt21, txtAdj26Smt21}, {chkAdj26Smt212, txtAdj26Smt212}}
+        ar26testControl = New Control(,) {
+            {chkTest26Temp, txtTest26Temp}, {chkTest26Freq260, txtTest26Freq260}, {chkTest26Freq192, txtTest26Freq192},
+            {chkTest26Hpow255, txtTest26Hpow255}, {chkTest26Mpow255, txtTest26Mpow255}, {chkTest26Lpow255, txtTest26Lpow255},
+            {chkTest26Hpow265, txtTest26Hpow265}, {chkTest26Mpow265, txtTest26Mpow265}, {chkTest26Lpow265, txtTest26Lpow265},
+            {chkTest26Hpow275, txtTest26Hpow275}, {chkTest26Mpow275, txtTest26Mpow275}, {chkTest26Lpow275, txtTest26Lpow275},
+            {chkTest26BER255, txtTest26BER255}, {chkTest26BER265, txtTest26BER265}, {chkTest26BER275, txtTest26BER275},
+            {chkTest26dev260, txtTest26dev260}, {chkTest26dev192, txtTest26dev192}, {chkTest26rs232c, txtTest26rs232c},
+            {chkTest26sql, txtTest26sql}, {chkTest26smt, txtTest26smt}, {chkTest26smt2, txtTest26smt2},
+            {chkTest26CS, txtTest26CS}, {chkTest26_1KHz, txtTest26_1KHz},
+            {chkTest26FskError260, txtTest26FskError260}, {chkTest26Plus3_260, txtTest26Plus3_260}, {chkTest26Plus1_260, txtTest26Plus1_260},
+            {chkTest26Minus1_260, txtTest26Minus1_260}, {chkTest26Minus3_260, txtTest26Minus3_260},
+            {chkTest26FskError192, txtTest26FskError192}, {chkTest26Plus3_192, txtTest26Plus3_192}, {chkTest26Plus1_192, txtTest26Plus1_192},
+            {chkTest26Minus1_192, txtTest26Minus1_192}, {chkTest26Minus3_192, txtTest26Minus3_192}}
+        ar26exTestControl = New Control(,) {
+            {chkTest26obw, txtTest26Obw},
+            {chkTest26AcprH, txtTest26AcprH}, {chkTest26AcprM, txtTest26AcprM}, {chkTest26AcprL, txtTest26AcprL},
+            {chkTest26HarmH, txtTest26HarmH}, {chkTest26HarmM, txtTest26HarmM}, {chkTest26HarmL, txtTest26HarmL}}
+
+        ' ALT26 検査の記録 (TESTREAD/TESTSAVE): 検査項目表、拡張項目表の順
+        int26testItemNumber = ar26testControl.GetLength(0) + ar26exTestControl.GetLength(0)
+        ReDim txt26test(int26testItemNumber - 1)
+        ReDim chk26test(int26testItemNumber - 1)
+        For i = 0 To int26testItemNumber - 1
+            If i < ar26testControl.GetLength(0) Then
+                chk26test(i) = ar26testControl(i, 0)
+                txt26test(i) = ar26testControl(i, 1)
+            Else
+                chk26test(i) = ar26exTestControl(i - ar26testControl.GetLength(0), 0)
+                txt26test(i) = ar26exTestControl(i - ar26testControl.GetLength(0), 1)
+            End If
+        Next
+
         ' BK-tab
         ReDim txtBeken1(126)
         ReDim txtBeken2(126)

@@ -11,7 +11,7 @@
 #define RANGE_SPAN_DB 30 /* the input range reaches this far below its top */
 
 enum { Success = 0, AlreadyOpened = -1, DeviceNotFound = -2, InvalidHandle = -100,
-       InvalidArgument = -101, Cancelled = -103, Failed = -105 };
+       InvalidArgument = -101, Cancelled = -103 };
 
 #pragma pack(push, 4)
 typedef struct {

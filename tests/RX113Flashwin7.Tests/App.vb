@@ -16,8 +16,20 @@ Friend Module App
     Friend ReadOnly Dir As String = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
     Private watcher As Windows.Forms.Timer
 
+    ''' <summary>The stand-ins' ports (stubs/devices.sh): radio, BT module, DUT, JIG.</summary>
+    Friend ReadOnly Ports As String() = ("/dev/" & If(Environment.GetEnvironmentVariable("DEVICE_PORTS"),
+                                         "ttyUSB0 ttyUSB1 ttyUSB2 ttyUSB3").Replace(" ", " /dev/")).Split(" "c)
     ''' <summary>The settings file the program reads at its start, written before it starts.</summary>
-    Friend ReadOnly IniLines As String() = {"cmd3:AL~WHO", "txtVariables02:12345", "baud:38400", "echo:False"}
+    Friend ReadOnly IniLines As String() = {"cmd3:AL~WHO", "txtVariables02:12345", "baud:38400", "echo:False",
+                                            "comm:" & Ports(0), "commBT:" & Ports(1), "comm2:" & Ports(2), "comm3:" & Ports(3)}
+
+    ''' <summary>Sets a key of the stand-ins' bench file ($BENCH), as a person at the bench would.</summary>
+    Friend Sub SetBench(key As String, value As String)
+        Dim file = Environment.GetEnvironmentVariable("BENCH")
+        Dim lines = IO.File.ReadAllLines(file).Where(Function(l) Not l.StartsWith(key & "=")).ToList()
+        lines.Add(key & "=" & value)
+        IO.File.WriteAllLines(file, lines)
+    End Sub
 
     Friend Sub Start()
         SyncLock Messages
