@@ -4,11 +4,11 @@
 STUBS_DIR="$(cd "$(dirname "${BASH_SOURCE[0]:-$0}")" && pwd)"
 export STUBS_DIR
 export TTYMODEM_DIR="${TTYMODEM_DIR:-/tmp/ttymodem}"
-case ":${LD_PRELOAD}:" in
+case ":${LD_PRELOAD:-}:" in
   *":$STUBS_DIR/native/libttymodem.so:"*) ;;
   *) export LD_PRELOAD="$STUBS_DIR/native/libttymodem.so${LD_PRELOAD:+:$LD_PRELOAD}" ;;
 esac
-case ":${LD_LIBRARY_PATH}:" in
+case ":${LD_LIBRARY_PATH:-}:" in
   *":$STUBS_DIR/native:"*) ;;
   *) export LD_LIBRARY_PATH="$STUBS_DIR/native${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}" ;;
 esac

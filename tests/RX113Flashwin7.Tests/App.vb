@@ -69,6 +69,16 @@ Friend Module App
         Form.Invoke(action)
     End Sub
 
+    ''' <summary>Clicks a button as a user does: its tab first, since a hidden button ignores clicks.</summary>
+    Friend Sub Click(button As ButtonBase)
+        Dim c As Control = button
+        Do Until c Is Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
+            c = c.Parent
+        Loop
+        CType(button, IButtonControl).PerformClick()
+    End Sub
+
     Friend Function LastMessage() As String
         Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
     End Function
