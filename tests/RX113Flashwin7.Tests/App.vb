@@ -20,7 +20,7 @@ Friend Module App
     Friend ReadOnly Ports As String() = ("/dev/" & If(Environment.GetEnvironmentVariable("DEVICE_PORTS"),
                                          "ttyUSB0 ttyUSB1 ttyUSB2 ttyUSB3").Replace(" ", " /dev/")).Split(" "c)
     ''' <summary>The settings file the program reads at its start, written before it starts.</summary>
-    Friend ReadOnly IniLines As String() = {"cmd3:AL~WHO", "txtVariables02:12345", "baud:38400", "echo:False",
+    Friend ReadOnly IniLines As String() = {"cmd3:AL~WHO", "txtVariables02:12345", "baud:38400", "echo:False", "passBorder:77",
                                             "comm:" & Ports(0), "commBT:" & Ports(1), "comm2:" & Ports(2), "comm3:" & Ports(3)}
 
     ''' <summary>Sets a key of the stand-ins' bench file ($BENCH), as a person at the bench would.</summary>

@@ -7,7 +7,7 @@ Public Class StartTests
                 Assert.True(Form.Visible)
                 Assert.Equal(16, Form.TabControl1.TabPages.Count)
                 Assert.Equal("AL~WHO", Form.txtCmd3.Text)
-                Assert.Equal("38400", CStr(Form.cmbBaud.SelectedItem))
+                Assert.Equal("77", Form.txtPassBorder.Text)
                 Assert.False(Form.chkEcho.Checked)
             End Sub)
     End Sub
