@@ -15,6 +15,8 @@ Friend Module App
     Friend ReadOnly Files As New Queue(Of String)
     Friend ReadOnly Dir As String = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
     Private watcher As Windows.Forms.Timer
+    ''' <summary>What some boxes showed when the window had opened, before any test step ran.</summary>
+    Friend ReadOnly AtStart As New Dictionary(Of String, String)
 
     ''' <summary>The stand-ins' ports (stubs/devices.sh): radio, BT module, DUT, JIG.</summary>
     Friend ReadOnly Ports As String() = ("/dev/" & If(Environment.GetEnvironmentVariable("DEVICE_PORTS"),
@@ -59,6 +61,10 @@ Friend Module App
                             watcher = New Windows.Forms.Timer With {.Interval = 200}
                             AddHandler watcher.Tick, AddressOf AnswerDialogs
                             watcher.Start()
+                            For Each name In {"txtCmd3", "txtPassBorder", "txtVariable2", "chkEcho"}
+                                Dim c = Form.Controls.Find(name, True)(0)
+                                AtStart(name) = If(TypeOf c Is CheckBox, CStr(CType(c, CheckBox).Checked), c.Text)
+                            Next
                         End Sub)
         End SyncLock
     End Sub

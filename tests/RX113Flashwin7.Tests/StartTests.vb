@@ -6,15 +6,16 @@ Public Class StartTests
         Run(Sub()
                 Assert.True(Form.Visible)
                 Assert.Equal(16, Form.TabControl1.TabPages.Count)
-                Assert.Equal("AL~WHO", Form.txtCmd3.Text)
-                Assert.Equal("77", Form.txtPassBorder.Text)
-                Assert.False(Form.chkEcho.Checked)
             End Sub)
+        Assert.Equal("AL~WHO", AtStart("txtCmd3"))
+        Assert.Equal("77", AtStart("txtPassBorder"))
+        Assert.Equal("False", AtStart("chkEcho"))
     End Sub
 
     <Fact>
     Public Sub IniValueReachesItsControlArray()
-        Run(Sub() Assert.Equal("12345", Form.txtVariable2.Text))
+        Start()
+        Assert.Equal("12345", AtStart("txtVariable2"))
     End Sub
 
 End Class
