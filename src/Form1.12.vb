@@ -589,6 +589,19 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub btnCheckTestNGitem_Click(sender As Object, e As EventArgs) Handles btnCheckTestNGitem.Click
+        CheckNormalTestItem(2)
+    End Sub
+
+    Private Sub btnCheckExtTestNGitem_Click(sender As Object, e As EventArgs) Handles btnCheckExtTestNGitem.Click
+        CheckExtTestItem(2)
+    End Sub
+
+    Private Sub btnBTvoxADget_Click(sender As Object, e As EventArgs) Handles btnBTvoxADget.Click
+        AdjBtwVoxProc()
+        sio.SioClose()
+    End Sub
+
     Private Sub btnTestHowling_Click(sender As Object, e As EventArgs) Handles btnTestHowling.Click
         'Howlingをテストモードにするコマンドを送信
         Dim StrCh As String

@@ -532,7 +532,7 @@ fin:
     ''' Checked states, so it gives the same result whether it runs for the button being cleared or
     ''' for the one being set.
     ''' </summary>
-    Private Sub rdoS70_CheckedChanged(sender As Object, e As EventArgs) Handles rdoModelM60.CheckedChanged, rdoModelS70.CheckedChanged, rdoModelBU70D.CheckedChanged, rdoModelDC15.CheckedChanged, rdoModelDPX1.CheckedChanged, rdoModelBU60D.CheckedChanged, rdoModelDPX2.CheckedChanged, chkTexio.CheckedChanged, rdoModelSTJR.CheckedChanged, rdoModelS71.CheckedChanged, chkDisableMacAddressCheck.CheckedChanged, rdoModelGSCR.CheckedChanged, rdoModelSTJRT.CheckedChanged, rdoModelGSCRT.CheckedChanged, rdoModelM61.CheckedChanged, rdoModelBU61D.CheckedChanged, rdoModelM62.CheckedChanged, rdoModelS72.CheckedChanged, rdoModelM80.CheckedChanged
+    Private Sub rdoS70_CheckedChanged(sender As Object, e As EventArgs) Handles rdoModelM60.CheckedChanged, rdoModelS70.CheckedChanged, rdoModelBU70D.CheckedChanged, rdoModelDC15.CheckedChanged, rdoModelDPX1.CheckedChanged, rdoModelBU60D.CheckedChanged, rdoModelDPX2.CheckedChanged, chkTexio.CheckedChanged, rdoModelSTJR.CheckedChanged, rdoModelS71.CheckedChanged, chkDisableMacAddressCheck.CheckedChanged, rdoModelGSCR.CheckedChanged, rdoModelSTJRT.CheckedChanged, rdoModelGSCRT.CheckedChanged, rdoModelM61.CheckedChanged, rdoModelBU61D.CheckedChanged, rdoModelM62.CheckedChanged, rdoModelS72.CheckedChanged, rdoModelM80.CheckedChanged, rdoModelDC46.CheckedChanged, rdoModelGen.CheckedChanged
 
         Dim selectedIndexTmp As Integer
         Dim selectedIndexTestTmp As Integer

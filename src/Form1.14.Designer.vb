@@ -96,7 +96,6 @@ Partial Public Class Form1
         Me.txtRF007serial.Name = "txtRF007serial"
         Me.txtRF007serial.Size = New System.Drawing.Size(100, 19)
         Me.txtRF007serial.TabIndex = 588
-        Me.cmdRfConnect.Enabled = False
         Me.cmdRfConnect.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdRfConnect.Location = New System.Drawing.Point(883, 31)
         Me.cmdRfConnect.Name = "cmdRfConnect"

@@ -242,20 +242,17 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Always returns True.
+    ''' Returns False when the port cannot be opened.
     ''' </summary>
     Private Function SetDUT() As Boolean
 
-        SetDUT = True
-
-        sio2.SioOpen()
+        SetDUT = sio2.SioOpen()
 
     End Function
 
     Private Function SetJIG() As Boolean
 
-        SetJIG = True
-        sio3.SioOpen()
+        SetJIG = sio3.SioOpen()
 
     End Function
 
@@ -366,7 +363,7 @@ Partial Public Class Form1
                     TxBuff(0) = intTxCounter Mod SOUND_NUMBER
                 End If
 
-                len = 512 * 2
+                len = 1150
 
 
             ElseIf (chk1024.Checked = True) Then
@@ -518,7 +515,9 @@ Partial Public Class Form1
             len = (256 * 2 + 8 + 1)
         Else
 
-            If (chk1024.Checked = True) Then
+            If (chk1100byte.Checked = True) Then
+                len = 1150
+            ElseIf (chk1024.Checked = True) Then
                 len = (512 * 2)
             ElseIf (btnTxRxModeCSR.Checked = True) Then
                 len = 400

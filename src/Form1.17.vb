@@ -38,7 +38,7 @@ Partial Public Class Form1
         With cmbBaud
             Baud = CInt(.SelectedItem)
             SetBaudRat(Baud)
-            .SelectedItem = Baud
+            .SelectedItem = CStr(Baud)
         End With
         OutBuffStr = ""
         On Error GoTo ErrorHandler
@@ -94,7 +94,7 @@ Partial Public Class Form1
                 '====================
                 ' DIVISION WRITE
                 If (FrctFlg = 1) Then
-                    TmpVal0 = FractionSize
+                    TmpVal0 = Math.Min(FractionSize, EndAdd - StartAdd)
                 Else
                     ' The last chunk is shortened to what remains. For example, with EndAdd -
                     ' StartAdd = 0x50 and SOUND_NUMBER larger, 0x50 bytes are sent.
@@ -464,8 +464,8 @@ NG_SoundWrite:
 
         txtSoundCodeRead.Text = msg
 
-        ' txtSoundCode holds Hex(SoundSetCode) in upper case, so the read code must match that
-        ' exact text.
+        ' txtSoundCode holds Hex(SoundSetCode) in upper case, padded to the device's 8 digits, so
+        ' the read code must match that exact text.
         If (txtSoundCodeRead.Text = txtSoundCode.Text) Then
             txtSoundCodeRead.BackColor = Color.LightGreen
         Else
@@ -595,7 +595,7 @@ NG_SoundWrite:
         txtSoundMax.Text = CStr(SoundNumber)
         ' Shows characters 4 to 10 of the model string.
         txtSoundModel.Text = Mid(SoundModel, 4, 7)
-        txtSoundCode.Text = Hex(SoundSetCode)
+        txtSoundCode.Text = Hex(SoundSetCode).PadLeft(8, "0"c)
     End Sub
 
     Private Sub ProgWriteBerState(ByVal NowValue As Integer, ByVal MaxValue As Integer)
@@ -614,7 +614,7 @@ NG_SoundWrite:
         txtWriteMax.Text = Hex(MaxValue)
     End Sub
 
-    Private Sub SetBaudRat(ByRef Rate As Integer)
+    Private Sub SetBaudRat(ByVal Rate As Integer)
         MSComm1.BaudRate = Rate
         MSComm1.DataBits = 8
         MSComm1.StopBits = IO.Ports.StopBits.One
@@ -773,7 +773,7 @@ NG_SoundWrite:
         With cmbBaud
             Baud = CInt(.SelectedItem)
             SetBaudRat(Baud)
-            .SelectedItem = Baud
+            .SelectedItem = CStr(Baud)
         End With
         OutBuffStr = ""
         ReceiveLength = CmdVal.Length + 3S

@@ -549,6 +549,9 @@ Partial Public Class Form1
             End If
         Next i
         cmbDSP.SelectedIndex = 0
+        ' The chosen file is the DSP image that btnDSPwrite sends; its name is the version checked.
+        binDSP = File.ReadAllBytes(strFile)
+        strEmbeddedDSP = Path.GetFileNameWithoutExtension(strFile)
 
         cmbDSPlistUpdating = 0
 

@@ -562,7 +562,7 @@ fin:
                 ElseIf strHFname = "" Then
                     strMessage = "失敗(HF名前不可読出)"
                     GoTo err
-                ElseIf Mid(strHFname, 1, 7) <> "DRARALIN-" AndAlso Mid(strHFname, 1, 3) <> "AL-" Then
+                ElseIf Mid(strHFname, 1, 9) <> "DRARALIN-" AndAlso Mid(strHFname, 1, 3) <> "AL-" Then
                     strMessage = "失敗(HF名前不正？)"
                     GoTo err
 

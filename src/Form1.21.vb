@@ -719,4 +719,8 @@ N:
         chkSIO4baudRate.Checked = False                         'v2.35 210822
     End Sub
 
+    Private Sub btnEnableEMxButton_Click(sender As Object, e As EventArgs) Handles btnEnableEMxButton.Click
+        EnableDisableEMxButton(True)
+    End Sub
+
 End Class

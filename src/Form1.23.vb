@@ -261,9 +261,7 @@ SUCCESS:
                     ' Expected lines look like "R<n><tab>0x" followed by 6 uppercase hex digits.
                     ' Stripping the prefix leaves the 6 digits.
                     If Regex.IsMatch(_stArry(i), "^R\d*\t0x[0-9A-F]{6}$") Then
-                        ' Values are stored at the source line index, not at the count of values
-                        ' found.
-                        str2571(i) = Regex.Replace(_stArry(i), "^R\d*\t0x", "")
+                        str2571(lines) = Regex.Replace(_stArry(i), "^R\d*\t0x", "")
                         lines = lines + 1
                     Else
                         'do nothing
@@ -349,7 +347,7 @@ Exit_top:
             If Microsoft.VisualBasic.Right(Filename, 3) = "txt" Then
                 For i = 0 To _stArry.Length - 1
                     If Regex.IsMatch(_stArry(i), "^R\d*\t0x[0-9A-F]{6}$") Then
-                        str2485(i) = Regex.Replace(_stArry(i), "^R\d*\t0x", "")
+                        str2485(lines) = Regex.Replace(_stArry(i), "^R\d*\t0x", "")
                         lines = lines + 1
                     Else
                         'do nothing
@@ -511,7 +509,7 @@ Exit_top:
             lines = 0
             For i = 0 To _stArry.Length - 1
                 If Regex.IsMatch(_stArry(i), "^R\d*\t0x[0-9A-F]{6}$") Then
-                    str2571(i) = Regex.Replace(_stArry(i), "^R\d*\t0x", "")
+                    str2571(lines) = Regex.Replace(_stArry(i), "^R\d*\t0x", "")
                     lines = lines + 1
                 Else
                     'do nothing

@@ -84,16 +84,17 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Hooked to TextChanged; SelectedIndex -1 means typed text that is not in the list, so nothing
+    ''' Hooked to TextChanged and SelectedIndexChanged (Mono raises no TextChanged when a DropDownList
+    ''' selection changes); SelectedIndex -1 means typed text that is not in the list, so nothing
     ''' is loaded, and a nonzero updating flag suppresses reloads while the list is rebuilt.
     ''' </summary>
-    Private Sub cmbMOT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbMOT113.TextChanged
+    Private Sub cmbMOT_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbMOT113.TextChanged, cmbMOT113.SelectedIndexChanged
         If cmbMOT113listUpdating = 0 Then
             If cmbMOT113.SelectedIndex <> -1 Then Open113sub(CStr(cmbMOT113.SelectedItem), cpu)
         End If
     End Sub
 
-    Private Sub cmbDSP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDSP.TextChanged
+    Private Sub cmbDSP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDSP.TextChanged, cmbDSP.SelectedIndexChanged
         If cmbDSPlistUpdating = 0 Then
             If cmbDSP.SelectedIndex <> -1 Then UpdateDSPlist(CStr(cmbDSP.SelectedItem))
         End If
@@ -492,12 +493,53 @@ EXIT_EXIT:
         btnSenseAbort.Enabled = False
     End Sub
 
+    Private rf035dev As Riken.ZED.RDS.SDK.RF035
+
+    ''' <summary>
+    ''' Opens the RF035 once and keeps it until btnDisconnectRF035; REP.NON_035 when none is there.
+    ''' </summary>
     Private Function Find035() As Integer
-        Return 0
+        If rf035dev Is Nothing Then rf035dev = Riken.ZED.RDS.SDK.RF035.Open()
+        If rf035dev Is Nothing Then Return REP.NON_035
+        Return REP.OK
     End Function
 
+    ''' <summary>
+    ''' Sets the RF035's generator and shows its mode in txtRF035mode.
+    ''' </summary>
+    Private Sub Set035(ByVal freq As Long, ByVal SGdbu As Double, ByVal modulation As String, ByVal dev As Double)
+        rf035dev.SetGenerator(freq, SGdbu, modulation, dev)
+        Me.Invoke(Sub() txtRF035mode.Text = modulation & " " & SGdbu.ToString("0.0") & "dBu")
+    End Sub
+
+    ''' <summary>
+    ''' Moves the SG level from SGdbu until the reading (SINAD for FM, S/N for AM) lies in min..max,
+    ''' at most txtSenseRetry times more, then turns the RF off. Returns the last level; value holds
+    ''' its reading.
+    ''' </summary>
+    Private Function Search035(ByVal freq As Long, ByVal SGdbu As Double, ByVal modulation As String, ByVal dev As Double, ByVal min As Double, ByVal max As Double, ByRef value As Double) As Double
+        Dim retry As Integer = 0
+        Do
+            Set035(freq, SGdbu, modulation, dev)
+            value = executeSINAD()
+            If (value >= min AndAlso value <= max) OrElse retry >= Val(txtSenseRetry.Text) Then Exit Do
+            SGdbu = SGdbu + (min + max) / 2 - value
+            retry += 1
+        Loop
+        rf035dev.RfOff()
+        Return SGdbu
+    End Function
+
+    ''' <summary>
+    ''' 12 dB SINAD sensitivity at freq (FM, deviation dev Hz) into the results file: level and
+    ''' SINAD, to the _NG file when the SINAD window is not reached. Returns 0, or 1 for NG.
+    ''' </summary>
     Private Function SenseFMproc(ByVal freq As Long, ByVal SGdbu As Double, ByVal dev As Double) As Integer
-        Return 0
+        Dim sinad As Double
+        Dim lv As Double = Search035(freq, SGdbu, "FM", dev, Val(txtSINADmin.Text), Val(txtSINADmax.Text), sinad)
+        Dim ng As Integer = If(sinad >= Val(txtSINADmin.Text) AndAlso sinad <= Val(txtSINADmax.Text), 0, 1)
+        SaveDataToFileOfSenseResult(lv.ToString("0.0") & "dBu," & sinad.ToString("0.0") & "dB", ng)
+        Return ng
     End Function
 
     Private Sub SINADcompleted()
@@ -507,15 +549,86 @@ EXIT_EXIT:
         measurementProcBusy = 0
     End Sub
 
+    ''' <summary>
+    ''' One reading of the RF035 (SINAD for FM, S/N for AM); it reports on its own thread through
+    ''' SINADcompleted, and this waits for that. Runs off the UI thread only.
+    ''' </summary>
     Private Function executeSINAD() As Double
-        Return 0
+        measurementProcBusy = 1
+        Me.Invoke(New Action(Of Label, String)(AddressOf setLabelText), LabelX100progress, "測定中")
+        rf035dev.StartMeasurement(AddressOf SINADcompleted)
+        Do While measurementProcBusy <> 0
+            Thread.Sleep(10)
+        Loop
+        Return rf035dev.Result
     End Function
 
+    ''' <summary>
+    ''' AM sensitivity (level reaching the S/N window) at freq. factory = 0: into the results file
+    ''' as SenseFMproc does; factory = 1: an X100 test item, X100cmd sets the radio's mode first and
+    ''' the level goes to txtbox. Returns 0, 1 when the radio refuses, 3 for NG.
+    ''' </summary>
     Private Function SenseAMproc(ByVal freq As Long, ByVal SGdbu As Double, ByVal txtbox As TextBox, ByVal X100cmd As String, ByVal factory As Integer) As Integer
-        Return 0
+        Dim sn As Double
+        Dim lv As Double
+        If factory = 1 Then
+            If sio.SioSendData(X100cmd, 500) <> "OK" OrElse sio.SioSendData("AL~FREQ" & freq, 500) <> "OK" Then
+                WriteText(txtbox, 2, "Transceiver Error", "Transceiver Error")
+                Return 1
+            End If
+            WriteText(txtbox, 3, "Testing", "検査中")
+        End If
+        lv = Search035(freq, SGdbu, "AM", 30, Val(txtSNmin.Text), Val(txtSNmax.Text), sn)
+        If sn >= Val(txtSNmin.Text) AndAlso sn <= Val(txtSNmax.Text) Then
+            If factory = 1 Then WriteText(txtbox, 1, lv.ToString("0.0") & "dBu") Else SaveDataToFileOfSenseResult(lv.ToString("0.0") & "dBu," & sn.ToString("0.0") & "dB", 0)
+            Return 0
+        End If
+        If factory = 1 Then WriteText(txtbox, 2, lv.ToString("0.0") & "dBu[NG]") Else SaveDataToFileOfSenseResult(lv.ToString("0.0") & "dBu," & sn.ToString("0.0") & "dB", 1)
+        Return 3
     End Function
 
+    ''' <summary>
+    ''' BER sensitivity at freq, into the results file. aribNumber 98 (T98) and 61 (T61) come from
+    ''' the RF014 as in TestBERproc; 0 (DMR), 1 (DSTAR) and 2 (C4FM) from the RF035.
+    ''' </summary>
     Private Function SenseT98_T61proc(ByVal freq As Long, ByVal aribNumber As Integer) As Integer
+        Dim lv() As String = {txtSGlvDMR.Text, txtSGlvDSTAR.Text, txtSGlvC4FM.Text}
+        Dim sens As Double
+        Dim ret As Integer
+        ret = MeasureBER(freq, Val(If(aribNumber = 98, txtSGlvFSK.Text, If(aribNumber = 61, txtSGlvQPSK.Text, lv(aribNumber)))), aribNumber, sens)
+        SaveDataToFileOfSenseResult(If(ret = 0, sens.ToString() & "dB", "ERR" & ret), If(ret = 0, 0, 1))
+        Return ret
+    End Function
+
+    ''' <summary>
+    ''' Sets the generator for aribNumber (see SenseT98_T61proc), takes three AL~BER readings as
+    ''' TestBERproc does and gives calc_sens of their mean. Returns 0, 3 on a generator error, 99
+    ''' on loss of sync.
+    ''' </summary>
+    Private Function MeasureBER(ByVal freq As Long, ByVal SGdbu As Double, ByVal aribNumber As Integer, ByRef sens As Double) As Integer
+        Dim ber As Double = 0
+        Dim i As Integer
+        Dim rx As String
+        If aribNumber = 98 OrElse aribNumber = 61 Then
+            If Me.Invoke(Function() RF014Connect()) <> 0 Then Return 3
+            If Me.Invoke(Function() RF014SetRfCombo(SGdbu, freq, If(aribNumber = 61, RF014BbType.T61ContPn9, RF014BbType.T98Fsk4ContPn9), RF014RfOutMode.Mod)) <> 0 Then Return 3
+        Else
+            Set035(freq, SGdbu, {"DMR", "DSTAR", "C4FM"}(aribNumber), 0)
+        End If
+        Thread.Sleep(2000)
+        For i = 1 To 3
+            Thread.Sleep(1000)
+            rx = sio.SioSendData("AL~BER")
+            If rx = "OOS" Then Exit For
+            ber = ber + Val(Mid(rx, 1, 6))
+        Next
+        If aribNumber = 98 OrElse aribNumber = 61 Then
+            Me.Invoke(Function() RF014SetRfCombo(SGdbu, freq, RF014BbType.T98Fsk4ContPn9, RF014RfOutMode.Off))
+        Else
+            rf035dev.RfOff()
+        End If
+        If i <= 3 Then Return 99
+        sens = calc_sens(SGdbu, ber / 3)
         Return 0
     End Function
 

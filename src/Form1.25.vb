@@ -182,10 +182,49 @@ Partial Public Class Form1
         WriteText(txtProgress, 0, "", "")
     End Sub
 
+    ''' <summary>
+    ''' X100 test item: X100cmd sets the radio's mode, then the 12 dB SINAD level at freq goes to
+    ''' txtbox, [NG] when the SINAD window is not reached. Returns 0, 1 when the radio refuses, 3
+    ''' for NG.
+    ''' </summary>
     Private Function X100SenseFMproc(txtbox As TextBox, freq As Long, SGdbu As Double, dev As Double, X100cmd As String) As Integer
+        Dim sinad As Double
+        Dim lv As Double
+        If sio.SioSendData(X100cmd, 500) <> "OK" OrElse sio.SioSendData("AL~FREQ" & freq, 500) <> "OK" Then
+            WriteText(txtbox, 2, "Transceiver Error", "Transceiver Error")
+            Return 1
+        End If
+        WriteText(txtbox, 3, "Testing", "検査中")
+        lv = Search035(freq, SGdbu, "FM", dev, Val(txtSINADmin.Text), Val(txtSINADmax.Text), sinad)
+        If sinad >= Val(txtSINADmin.Text) AndAlso sinad <= Val(txtSINADmax.Text) Then
+            WriteText(txtbox, 1, lv.ToString("0.0") & "dBu")
+            Return 0
+        End If
+        WriteText(txtbox, 2, lv.ToString("0.0") & "dBu[NG]")
+        Return 3
     End Function
 
+    ''' <summary>
+    ''' X100 test item: X100cmd sets the radio's mode, then the BER sensitivity at freq (see
+    ''' MeasureBER) goes to txtbox. Returns 0, 1 when the radio refuses, else MeasureBER's code.
+    ''' </summary>
     Private Function X100testBERproc(txtbox As TextBox, freq As Long, SGdbu As Double, aribNumber As Integer, X100cmd As String) As Integer
+        Dim sens As Double
+        Dim ret As Integer
+        If sio.SioSendData(X100cmd, 500) <> "OK" OrElse sio.SioSendData("AL~FREQ" & freq, 500) <> "OK" Then
+            WriteText(txtbox, 2, "Transceiver Error", "Transceiver Error")
+            Return 1
+        End If
+        WriteText(txtbox, 3, "Test(" & CStr(SGdbu) & "dB)", "検査中(" & CStr(SGdbu) & "dB)")
+        ret = MeasureBER(freq, SGdbu, aribNumber, sens)
+        If ret = 99 Then
+            WriteText(txtbox, 2, "Out of sync[NG]")
+        ElseIf ret <> 0 Then
+            WriteText(txtbox, 2, "RF014 Error[NG]")
+        Else
+            WriteText(txtbox, 1, CStr(sens) & "dB")
+        End If
+        Return ret
     End Function
 
     Private Sub btnCopyTestResult_Click(sender As Object, e As EventArgs) Handles btnCopyTestResult.Click
@@ -204,6 +243,18 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnTestHowling2_Click(sender As Object, e As EventArgs) Handles btnTestHowling2.Click
+        ' As btnTestHowling does with the RF014: the radio in howling test mode gets a strong tone,
+        ' here from the RF035 at band 1's frequency.
+        If Find035() <> REP.OK Then
+            MessageBox.Show("RF035が見つからん", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        If sio.SioSendData("AL~TESTHOWLING", 1000) = "OK" Then
+            Set035(CLng(Val(txtAdjFreqBand1.Text) * 1000000.0), 50, "FM", 3500)
+        Else
+            MsgBox("ERR")
+        End If
+        sio.SioClose()
     End Sub
 
     Private Sub btnEarAnt_Click(sender As Object, e As EventArgs) Handles btnEarAnt.Click
@@ -211,6 +262,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnDisconnectRF035_Click(sender As Object, e As EventArgs) Handles btnDisconnectRF035.Click
+        If rf035dev IsNot Nothing Then rf035dev.Close()
+        rf035dev = Nothing
+        txtRF035mode.Text = ""
     End Sub
 
     Private Sub SetX100factButton(val As Boolean)
@@ -253,12 +307,34 @@ Partial Public Class Form1
             If Val(txtBattTestFreq.Text) < 30.0 OrElse Val(txtBattTestFreq.Text) > 470.0 Then
                 MessageBox.Show("周波数が範囲外", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-
+                BattTestSG(False)
             End If
         End If
         btnBattTestFMstart.Enabled = True
         btnBattTestT98start.Enabled = True
         btnBattTestStop.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Battery test: the SG at txtBattTestFreq (MHz) is on for the on time and off for the off time
+    ''' (seconds), over and over until STOP; FM from the RF035, or T98 from the RF014.
+    ''' </summary>
+    Private Sub BattTestSG(t98 As Boolean)
+        Dim freq As Long = CLng(Val(txtBattTestFreq.Text) * 1000000.0)
+        If t98 Then
+            If RF014Connect() <> 0 Then Exit Sub
+        ElseIf Find035() <> REP.OK Then
+            MessageBox.Show("RF035が見つからん", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        Do While btnBattTestStop.Enabled
+            If t98 Then RF014SetRfCombo(Val(txtSGlvFSK.Text), freq, RF014BbType.T98Fsk4ContPn9, RF014RfOutMode.Mod) Else Set035(freq, Val(txtSGlvFSK.Text), "FM", 3500)
+            lblBattTestSGon.Visible = True
+            Wait(CInt(Val(txtBattTestSGonTime.Text) * 1000))
+            If t98 Then RF014SetRfCombo(Val(txtSGlvFSK.Text), freq, RF014BbType.T98Fsk4ContPn9, RF014RfOutMode.Off) Else rf035dev.RfOff()
+            lblBattTestSGon.Visible = False
+            If btnBattTestStop.Enabled Then Wait(CInt(Val(txtBattTestSGoffTime.Text) * 1000))
+        Loop
     End Sub
 
     Private Sub btnBattTestStop_Click(sender As Object, e As EventArgs) Handles btnBattTestStop.Click
@@ -275,7 +351,7 @@ Partial Public Class Form1
             If Val(txtBattTestFreq.Text) < 30.0 OrElse Val(txtBattTestFreq.Text) > 470.0 Then
                 MessageBox.Show("周波数が範囲外", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-
+                BattTestSG(True)
             End If
         End If
         btnBattTestFMstart.Enabled = True

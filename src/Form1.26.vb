@@ -30,6 +30,24 @@ Partial Public Class Form1
         End If
     End Sub
 
+    '正規表現 判定と抽出ボタン
+    Private Sub btnRegExJudgeAndExtract_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRegExJudgeAndExtract.Click
+        If System.Text.RegularExpressions.Regex.IsMatch(txtRegExPlain.Text, txtRegExPattern.Text) Then
+            txtRegExResult.Text = System.Text.RegularExpressions.Regex.Match(txtRegExPlain.Text, txtRegExPattern.Text).Value
+        Else
+            MsgBox("NG")
+        End If
+    End Sub
+
+    '正規表現 判定と置換ボタン
+    Private Sub btnRegExJudgeAndRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnRegExJudgeAndRemove.Click
+        If System.Text.RegularExpressions.Regex.IsMatch(txtRegExPlain.Text, txtRegExPattern.Text) Then
+            txtRegExResult.Text = System.Text.RegularExpressions.Regex.Replace(txtRegExPlain.Text, txtRegExPattern.Text, txtRegExReplace.Text)
+        Else
+            MsgBox("NG")
+        End If
+    End Sub
+
     'DSPラベル左ダブルクリック
     Private Sub lblDSPeraseOnly_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblDSPeraseOnly.DoubleClick
         ' Equality requires exactly Ctrl+Shift. If Alt is also held, nothing is unlocked.
@@ -744,6 +762,22 @@ PENDING:
         btnBK2tabWrite.Enabled = True
         chkBK2tabBinary.Enabled = True
 
+    End Sub
+
+    'BK1tab:Tabpageの一括クリアボタン
+    Private Sub btnBKtabClear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnBK1tabClear.Click, btnBK2tabClear.Click
+        Dim i As Integer
+        Dim data() As TextBox
+
+        If eventSender.name = btnBK1tabClear.Name Then
+            data = txtBeken1
+        Else
+            data = txtBeken2
+        End If
+
+        For i = 0 To 126
+            data(i).Text = ""
+        Next
     End Sub
 
     'BK2tab:全チェックボタン

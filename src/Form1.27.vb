@@ -148,6 +148,133 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Runs the checked X82 adjustments in screen order: SQL/SMT of FM and AM under the RF007 signal
+    ''' of its txt82adj*_SG box (dBu EMF), then the battery at 5 V. Each item is AL~ADJ with the
+    ''' name of its result box (AL~ADJSQLFM1 ...), its AL~ADJGET value shown in that box.
+    ''' </summary>
+    Private Sub btn82adjust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn82adjust.Click
+        Dim chk() As CheckBox = {chk82adjSql3L, chk82adjSql3H, chk82adjSmFmtL, chk82adjSmtFmH, chk82adjSqlAL, chk82adjSqlAH, chk82adjSmtAmL, chk82adjSmtAmH, chk82adj5v}
+        Dim txt() As TextBox = {txt82adjSqlFm1, txt82adjSqlFm9, txt82adjSmtFmL, txt82adjSmtFmH, txt82adjSqlAm1, txt82adjSqlAm9, txt82adjSmtAmL, txt82adjSmtAmH, txt82adj5v}
+        Dim sg() As TextBox = {txt82adjSqlFm1_SG, txt82adjSqlFm9_SG, txt82adjSmtFmL_SG, txt82adjSmtFmH_SG, txt82adjSqlAm1_SG, txt82adjSqlAm9_SG, txt82adjSmtAmL_SG, txt82adjSmtAmH_SG, Nothing}
+        Dim strVal As String
+        Dim ErrTotal As Integer = 0
+
+        WriteText(txtProgress82, 0, "", "")
+        If Not chk.Any(Function(c) c.Checked) Then
+            WriteText(txtProgress82, 2, "Select Adjust Item(s)", "調整する項目が選択されていません")
+            Exit Sub
+        End If
+
+        strModel = sio.SioSendData("AL~WHO", 200)
+        If System.Text.RegularExpressions.Regex.IsMatch(strModel, "^DJ-X82 ?$") = False Then
+            WriteText(txtProgress82, 2, "Model NG", "無線機が不一致か判別できません")
+            sio.SioClose()
+            Exit Sub
+        End If
+        WriteText(txtProgress82, 0, "Start Adjusting", "調整開始")
+
+        For i = 0 To chk.Length - 1
+            If chk(i).Checked = False Then Continue For
+            WriteText(txt(i), 3, "Adjusting", "調整中")
+            If sg(i) Is Nothing Then
+                SetPowerSupply(5.0, 1000)
+            ElseIf SetRfTesterMode(IIf(i < 4, "FM", "AM"), Val(sg(i).Text) - 113, RF007RfOutMode.Mod, RF007AfGenMode.Internal, RF007State.Disable) <> 0 Then
+                WriteText(txt(i), 2, "RF007 Error", "RF007 Error")
+                ErrTotal = 1
+                Continue For
+            End If
+            If sio.SioSendData("AL~ADJ" & UCase(Mid(txt(i).Name, 9)), 1000) <> "OK" Then
+                WriteText(txt(i), 2, "Transceiver Error", "Transceiver Error")
+                ErrTotal = 1
+                Continue For
+            End If
+            Wait(1000)
+            strVal = sio.SioSendData("AL~ADJGET", 1000)
+            If Len(strVal) <> 4 Then
+                WriteText(txt(i), 2, "Transceiver Error", "Transceiver Error")
+                ErrTotal = 1
+            Else
+                WriteText(txt(i), 1, CStr(Val("&H" & strVal)), "")
+            End If
+        Next
+        If chk82adj5v.Checked Then ReleasePowerSupply()
+
+        If sio.SioSendData("AL~ADJFIN", 1000) <> "OK" Then ErrTotal = 1
+        If ErrTotal = 0 Then
+            WriteText(txtProgress82, 1, "Success adjusting", "調整が終了しました")
+            If chk82finishSound.Checked Then RfTestSoundOK()
+        Else
+            WriteText(txtProgress82, 2, "Finish adjusting(include NG)", "調整が終了しました(NG項目あり)")
+            If chk82finishSound.Checked Then RfTestSoundNG()
+        End If
+        sio.SioClose()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the checked X82 test items in the order of chk82test. The sense items (BP1..BP4, ATT)
+    ''' put the radio in the test of their name (AL~TESTBP2 ...), which answers its receive
+    ''' frequency, and judge the RF007 12 dB SINAD level against their PASS box; BP1 (PASS 5, the
+    ''' AM level of the sweep) is AM. The items without a measurement here (DIST, S/N, AF, SQL, SMT, CHIP) are left
+    ''' as they are. Results go to the radio (chkAutoSave82) and, with a save folder, to its CSV.
+    ''' </summary>
+    Private Sub btn82test_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn82test.Click
+        Dim pass() As TextBox = {txt82bp2Pass, txt82bp3Pass, txt82bp4Pass, txt82bp1Pass}
+        Dim fail As Integer = 0
+
+        WriteText(txtProgress82, 0, "", "")
+        If Not chk82test.Any(Function(c) c.Checked) Then
+            WriteText(txtProgress82, 2, "Select Test Item(s)", "テストする項目が選択されていません")
+            Exit Sub
+        End If
+
+        strModel = sio.SioSendData("AL~WHO", 200)
+        If System.Text.RegularExpressions.Regex.IsMatch(strModel, "^DJ-X82 ?$") = False Then
+            WriteText(txtProgress82, 2, "Model NG", "無線機が不一致か判別できません")
+            sio.SioClose()
+            Exit Sub
+        End If
+        WriteText(txtProgress82, 0, "Start Testing", "検査開始")
+
+        For i = 0 To 3
+            If chk82test(i).Checked Then fail = fail Or Test82sense(IIf(i = 3, "AM", "FM"), Val(pass(i).Text), txt82test(i))
+        Next
+        If chk82att.Checked Then fail = fail Or Test82sense("FM", Val(txt82attPass.Text), txt82att)
+        If chk82tr2280.Checked AndAlso Test82tr2280("AL~TESTTR2280", Val(txt82sqlN_SG.Text) - 113, txt82tr2280) <> 0 Then fail = 1
+        If chk82commIF.Checked AndAlso Test82commIFproc(txt82commIF) <> 0 Then fail = 1
+        If chk82shipping.Checked AndAlso Test82shippingProc(txt82shippingResult) <> 0 Then fail = 1
+
+        If sio.SioSendData("AL~TESTFIN", 1000) <> "OK" Then fail = 1
+        If chkAutoSave82.Checked Then WriteToX82FromMe()
+        If txtSaveFolderName82.Text <> "" Then saveCSVx82(Path.Combine(txtSaveFolderName82.Text, "X82_" & DateTime.Now.ToString("yyyyMMdd") & ".csv"))
+
+        If fail = 0 Then
+            WriteText(txtProgress82, 1, "Success testing", "検査が終了しました")
+            If chk82finishSound.Checked Then RfTestSoundOK()
+        Else
+            WriteText(txtProgress82, 2, "Finish testing(include NG)", "検査が終了しました(NG項目あり)")
+            If chk82finishSound.Checked Then RfTestSoundNG()
+        End If
+        sio.SioClose()
+    End Sub
+
+    ''' <summary>
+    ''' One sense item: AL~TEST with the box's item name sets the RF007 to the frequency the radio
+    ''' answers, then GetRfRxSens judges against passLevel. Returns 0 on pass, else 1.
+    ''' </summary>
+    Private Function Test82sense(ByVal strMod As String, ByVal passLevel As Double, ByVal txtbox As TextBox) As Integer
+        WriteText(txtbox, 3, "Testing", "検査中")
+        If SetFactTestModeAndRf007freq("AL~TEST" & UCase(Mid(txtbox.Name, 6)), strMod) <> 0 Then
+            WriteText(txtbox, 2, "[NG] SetFactTestModeAndRf007freq", "")
+            Return 1
+        End If
+        If SetRfTesterMode(strMod, passLevel - 113, RF007RfOutMode.Mod, RF007AfGenMode.Internal, RF007State.Disable) <> 0 Then
+            WriteText(txtbox, 2, "[NG] SetRfTesterMode", "")
+            Return 1
+        End If
+        Return IIf(GetRfRxSens(strMod, passLevel, txtbox, 0) = 0, 0, 1)
+    End Function
+
     Private Sub btn82senseStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn82senseStart.Click
 
         Dim iRet As Long

@@ -461,4 +461,60 @@ Partial Public Class Form1
         ' The serial link is closed each time btnTest26_Click_sub returns.
         sio.SioClose()
     End Sub
+
+    Private Sub chkTest26FskError260_CheckedChanged(sender As Object, e As EventArgs) Handles chkTest26FskError260.CheckedChanged
+        ' The symbol boxes are results of the FSK error item and follow its check.
+        chkTest26Plus3_260.Checked = chkTest26FskError260.Checked
+        chkTest26Plus1_260.Checked = chkTest26FskError260.Checked
+        chkTest26Minus1_260.Checked = chkTest26FskError260.Checked
+        chkTest26Minus3_260.Checked = chkTest26FskError260.Checked
+    End Sub
+
+    Private Sub chkTest26FskError192_CheckedChanged(sender As Object, e As EventArgs) Handles chkTest26FskError192.CheckedChanged
+        chkTest26Plus3_192.Checked = chkTest26FskError192.Checked
+        chkTest26Plus1_192.Checked = chkTest26FskError192.Checked
+        chkTest26Minus1_192.Checked = chkTest26FskError192.Checked
+        chkTest26Minus3_192.Checked = chkTest26FskError192.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Appends every ALT26 result box to a CSV the user picks, under a heading of the item names
+    ''' when the file is new.
+    ''' </summary>
+    Private Sub btnSaveCSV26_Click(sender As Object, e As EventArgs) Handles btnSaveCSV26.Click
+        Dim enc As Encoding = Encoding.GetEncoding("shift_jis")
+
+        WriteText(txtProgress, 0, "", "")
+        Try
+            Dim theFileName As String = SelectSaveFile("csv files(*.csv)|*.csv|All files(*.*)|*.*")
+            If String.IsNullOrEmpty(theFileName) Then
+                WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
+                Exit Sub
+            End If
+            If IO.File.Exists(theFileName) = False Then
+                IO.File.AppendAllText(theFileName, String.Join(",", chk26test.Select(Function(c) c.Name.Substring(3))) & vbCrLf, enc)
+            End If
+            IO.File.AppendAllText(theFileName, String.Join(",", txt26test.Select(Function(t) t.Text)) & "," & vbCrLf, enc)
+            WriteText(txtProgress, 1, "Saved successfully", "保存しました")
+        Catch
+            WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
+        End Try
+        SetControl(True)
+    End Sub
+
+    Private Sub btnSaveCheckedItem26_Click(sender As Object, e As EventArgs) Handles btnSaveCheckedItem26.Click
+        WriteText(txtProgress, 0, "", "")
+        ' An empty result string counts as failure and nothing is sent to the radio.
+        strRx = UpdateResultString26()
+        If strRx <> "" Then
+            If sio.SioSendData("AL~TESTSAVE" & strRx, 2000) <> "OK" Then
+                WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
+            Else
+                WriteText(txtProgress, 1, "Saved successfully", "保存しました")
+            End If
+        Else
+            WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
+        End If
+        sio.SioClose()
+    End Sub
 End Class

@@ -63,7 +63,6 @@ Partial Public Class Form1
             Else
                 WriteText(txt26test(txtc), 1, dataIn(txtc), "")
             End If
-            WriteText(txt26test(txtc), 0, dataIn(txtc), "")
         Next
 
         WriteText(txtProgress, 1, "Read successfully", "読み出しました")

@@ -66,7 +66,8 @@ Partial Public Class Form1
         End If
         Await Task.Run(
                 Sub()
-
+                    abort_flg = Find035()
+                    If abort_flg = REP.OK Then abort_flg = SenseProcMain()
                 End Sub
             )
 

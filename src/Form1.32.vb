@@ -364,7 +364,32 @@ Partial Public Class Form1
     ' X100の検査をする
     '
     Private Async Function X100TestProcMain() As Task(Of Integer)
+        Dim band() As Long = {CLng(Val(txtAdjFreqBand1.Text) * 1000000.0), CLng(Val(txtAdjFreqBand2.Text) * 1000000.0), CLng(Val(txtAdjFreqBand3.Text) * 1000000.0), CLng(Val(txtAdjFreqBand4.Text) * 1000000.0)}
+        Dim m As Match
 
+        ' Runs the checked items whose radio mode the code names (FM/NFM/AM sense, T98/QPSK BER at
+        ' the four band frequencies); abort is checked after each item.
+        For i As Integer = 0 To intX100testItemNumber - 1
+            If chkX100test(i).Checked Then
+                WriteText(txtProgress, 3, X100testItems(i), "")
+                m = Regex.Match(X100testItems(i), "^(fm|nfm|am)Band(\d)Sense$|^ber(T98|QPSK)band(\d)$")
+                If m.Groups(1).Value = "fm" Then
+                    X100SenseFMproc(txtX100test(i), band(CInt(m.Groups(2).Value) - 1), Val(txtSGlvFSK.Text), 3500, "AL~RXMODEFM")
+                ElseIf m.Groups(1).Value = "nfm" Then
+                    X100SenseFMproc(txtX100test(i), band(CInt(m.Groups(2).Value) - 1), Val(txtSGlvFSK.Text), 1500, "AL~RXMODENFM")
+                ElseIf m.Groups(1).Value = "am" Then
+                    SenseAMproc(band(CInt(m.Groups(2).Value) - 1), Val(txtSGlvFSK.Text), txtX100test(i), "AL~RXMODEAM", 1)
+                ElseIf m.Groups(3).Value = "T98" Then
+                    X100testBERproc(txtX100test(i), band(CInt(m.Groups(4).Value) - 1), Val(txtSGlvFSK.Text), 98, "AL~RXMODET98")
+                ElseIf m.Groups(3).Value = "QPSK" Then
+                    X100testBERproc(txtX100test(i), band(CInt(m.Groups(4).Value) - 1), Val(txtSGlvQPSK.Text), 61, "AL~RXMODET614")
+                End If
+                If Not btnX100factAbort.Enabled Then Return REP.ABORT
+            End If
+        Next
+
+        WriteText(txtProgress, 1, "検査終了", "")
+        Return REP.OK
     End Function
 
     Private Async Sub btnDebugX100_Click(sender As Object, e As EventArgs) Handles btnDebugX100.Click

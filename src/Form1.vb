@@ -372,7 +372,7 @@ Partial Public Class Form1
                     ' 空は無視して次へ
                     If arrSplit(0) = "" Then
 
-                    ElseIf Mid(arrSplit(0), 1, 7) = "DRARALIN-" OrElse Mid(arrSplit(0), 1, 3) = "AL-" Then
+                    ElseIf Mid(arrSplit(0), 1, 9) = "DRARALIN-" OrElse Mid(arrSplit(0), 1, 3) = "AL-" Then
                         ' 住所と序列号を確認
                         If arrSplit(2) = strSer AndAlso arrSplit(3) = strAdr Then
                             ' 序列号住所重複

@@ -1,5 +1,5 @@
 ' Stand-in for the Bluetooth module of the headset on the BT port (sio4 of the program): the AL~
-' commands the BT tabs send to it. PS keys (AL~PSWkk,<hex words> stores, AL~PSRkk reads back;
+' commands the BT tabs send to it. PS keys (AL~PSWkk,<hex bytes> stores, AL~PSRkk reads back;
 ' key 2D is the HF name), AL~ADDR (its Bluetooth address), AL~RST (clears its pairing list and
 ' waits for pairing), AL~RESTART. It echoes what it receives (BT_ECHO=0 turns that off); a read
 ' answers the data, CRLF, OK, CRLF; a key never written and any other command answer NG.
@@ -52,9 +52,10 @@ Public Class BtModule
     End Sub
 
     Private Function Answer(cmd As String) As String
-        Dim m As Match = Regex.Match(cmd, "^AL~PSW([0-9A-Fa-f]{2}),((?:[0-9A-Fa-f]{4})+)$")
+        Dim m As Match = Regex.Match(cmd, "^AL~PSW([0-9A-Fa-f]{2}),((?:[0-9A-Fa-f]{2})+)$")
         If m.Success Then
-            keys(m.Groups(1).Value.ToUpper()) = m.Groups(2).Value.ToUpper()
+            ' Keys hold 16-bit words; a last odd byte is padded with 00.
+            keys(m.Groups(1).Value.ToUpper()) = m.Groups(2).Value.ToUpper() & If(m.Groups(2).Value.Length Mod 4 = 2, "00", "")
             Save()
             Return "OK" & vbCrLf
         End If

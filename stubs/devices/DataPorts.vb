@@ -41,9 +41,12 @@ Public Class DataPort
         Loop
     End Sub
 
-    ''' <summary>Data from the other radio: given out on the port while in data mode.</summary>
+    ''' <summary>
+    ''' Data from the other radio: given out on the port while in data mode. While the program's
+    ''' end is closed (its DTR, our DSR, is low) it is lost, as on a closed COM port.
+    ''' </summary>
     Public Sub Air(data() As Byte)
-        If Not commandMode Then Send(data)
+        If Not commandMode AndAlso port.DsrHolding Then Send(data)
     End Sub
 
     Private Function Answer(cmd As String) As String

@@ -6,9 +6,10 @@
 ' every byte it receives, as the half-duplex cable does (bench key radio.echo=0 turns that off).
 ' Its model and version are the bench keys radio.model and radio.version, read at each question;
 ' EEPROM, flash image, sound area, DSP flash, registers, test record and the other settings live in
-' memory for the run. When an adjustment register moves, the bench key radio.freq, radio.pow or
-' radio.dev is set to the steps moved from its start; radio.tx (1 while transmitting) and
+' memory for the run. When an adjustment register moves or its item is adjusted or tested, the
+' bench key radio.freq, radio.pow or radio.dev is set to the steps it moved from its start; radio.tx (1 while transmitting) and
 ' radio.level (power level 0..2 of the last power command) too, so that the tester follows them.
+' It writes radio.key (the last key press); radio.regall3=0 makes it a firmware without AL~REGALL3.
 Imports System.Collections.Concurrent
 Imports System.Text.RegularExpressions
 
@@ -36,9 +37,11 @@ Public Class Radio
     Private lcdLeft As Integer
     Private ReadOnly eeprom(&HFFFFF) As Byte
     Private ReadOnly rom As New Dictionary(Of Integer, Byte)
-    Private sound() As Byte
-    Private soundFlashSize As Integer
-    Private soundNumber As Integer
+    ' Sound flash: laid out as the all-type voice file lays it out (section 2200006421F600) until
+    ' AL~SDADD sets another section.
+    Private sound() As Byte = New Byte(&HFFFFFF) {}
+    Private soundFlashSize As Integer = &H21F600
+    Private soundNumber As Integer = &H64
     Private soundCode As String = "00000000"
     Private ReadOnly dspFlash(&H3FFFF) As Byte
     Private ReadOnly adj As New Dictionary(Of String, Integer)
@@ -46,6 +49,7 @@ Public Class Radio
     Private ReadOnly regs(127) As Integer
     Private ReadOnly values As New Dictionary(Of String, String)
     Private ReadOnly pairing As New List(Of String)
+    Private attOn As Boolean
 
     Public Sub New()
         For i As Integer = 0 To eeprom.Length - 1
@@ -114,6 +118,12 @@ Public Class Radio
         If cmd = "AL~RXW" OrElse cmd = "AL~RESET" OrElse cmd = "AL~RESTART" Then SetBench("radio.tx", "0")
         m = Regex.Match(cmd, "^AL~(ADJPOW|TESTPOW|TESTHARM|TESTACPR)([0-2])$")
         If m.Success Then SetBench("radio.level", m.Groups(2).Value)
+        ' Each item has its own register: the tester sees the one of the item now adjusted or
+        ' tested (AL~TESTPOWn, HARMn and ACPRn transmit at power n).
+        If m.Success Then Follow("POW" & m.Groups(2).Value)
+        m = Regex.Match(cmd, "^AL~(?:ADJ|TEST)((?:FREQ|DEV)[A-Z0-9]*)$")
+        If m.Success Then Follow(m.Groups(1).Value)
+        If cmd.StartsWith("AL~TEST") Then attOn = (cmd = "AL~TESTATT")
         Select Case cmd
             Case "AL", "AL~RUN?", "AL~LCDX", "AL~FEX", "AL~EX?", "AL~TEST", "AL~TESTFIN", "AL~ADJ",
                  "AL~ADJALLDISP", "AL~ADJOFF", "AL~ADJFIN", "AL~USERRESET", "AL~BTDEBUGOFF", "AL~BTON",
@@ -125,6 +135,10 @@ Public Class Radio
                 Return Reply(Bench("radio.version", "ver 1_01_001"))
             Case "AL~WHO"
                 Return Reply(Bench("radio.model", "DJ-DPS70"))
+            Case "AL~LCD"
+                ' The LCD text in Shift_JIS, two hex characters a byte.
+                Dim sj() As Byte = System.Text.Encoding.GetEncoding("shift_jis").GetBytes(Bench("radio.lcd", "DJ-DPS70"))
+                Return Reply(HexOf(sj, 0, sj.Length))
             Case "AL~FRONTVER"
                 Return Reply(Bench("radio.frontver", "ver 1_00_000"))
             Case "AL~FLASH"
@@ -157,22 +171,28 @@ Public Class Radio
             Case "AL~ADJVALUP", "AL~ADJVALDN"
                 If adjMode = "" Then Return Ng()
                 adj(adjMode) = adj(adjMode) + If(cmd = "AL~ADJVALUP", 1, -1)
-                Dim key As String = If(adjMode.StartsWith("FREQ"), "radio.freq", If(adjMode.StartsWith("POW"), "radio.pow", If(adjMode.StartsWith("DEV"), "radio.dev", "")))
-                If key <> "" Then SetBench(key, CStr(adj(adjMode) - ADJ_START))
+                Follow(adjMode)
                 Return Ok()
             Case "AL~ADJVALREAD"
                 If adjMode = "" Then Return Ng()
                 Return Reply((adj(adjMode) And &HFFFF).ToString("X4"))
             Case "AL~ADJGET"
+                ' The battery items read the supply voltage (psu_voltage_v, written by the supply).
+                If adjMode.StartsWith("BATT") AndAlso SupplyVolts() > 0 Then Return Reply(CInt(SupplyVolts() * Val(Bench("radio.batt_ad_per_v", "110"))).ToString("X4"))
                 Return Reply(CInt(Val(Bench("radio.adjget", "200"))).ToString("X4"))
             Case "AL~ADJSENSRUN"
                 Return Reply(CInt(Val(Bench("radio.sens", "300"))).ToString("X4"))
             Case "AL~BER"
-                Return Reply(Bench("radio.ber", "0.00"))
+                ' The attenuator test (AL~TESTATT) leaves the receiver out of sync.
+                Return Reply(If(attOn, "OOS", Bench("radio.ber", "0.00")))
             Case "AL~TEMP"
                 Return Reply(Bench("radio.temp", "25"))
             Case "AL~BATT"
-                Return Reply(Bench("radio.batt", "03"))
+                ' Level from the supply voltage while the supply is on: 7.0 V and over 03, 6.7 02,
+                ' 6.4 01, 5.5 00, lower "<0" (sleep); without the supply the bench key radio.batt.
+                Dim v As Double = SupplyVolts()
+                If v <= 0 Then Return Reply(Bench("radio.batt", "03"))
+                Return Reply(If(v >= 7.0, "03", If(v >= 6.7, "02", If(v >= 6.4, "01", If(v >= 5.5, "00", "<0")))))
             Case "AL~BTWSTATE"
                 Return Reply("02")
             Case "AL~ADDR", "AL~BTADDR"
@@ -197,6 +217,7 @@ Public Class Radio
                 Dim io As String = If(values.ContainsKey("IO"), values("IO"), New String("0"c, 40))
                 Return Reply("IO   " & io.Substring(24, 16) & "         " & io.Substring(0, 24))
             Case "AL~REGALL3"
+                If Bench("radio.regall3", "1") = "0" Then Return Ng()
                 Dim s As New System.Text.StringBuilder
                 For i As Integer = 0 To 127
                     s.Append(regs(i).ToString("X4"))
@@ -332,16 +353,55 @@ Public Class Radio
             r(25) = 10
             Return latin.GetString(r)
         End If
+        ' A voice plays when its record is on the sound flash.
+        m = Regex.Match(cmd, "^AL~VOICE(\d+)$")
+        If m.Success Then
+            Dim n As Integer = CInt(m.Groups(1).Value)
+            If n < 1 OrElse n > soundNumber OrElse sound(soundFlashSize + (n - 1) * 24) = 0 Then Return Ng()
+            Return Ok()
+        End If
+        ' Key presses (S short, L long): the last one is the bench key radio.key.
+        m = Regex.Match(cmd, "^AL~KEY([SL])(.+)$")
+        If m.Success Then
+            SetBench("radio.key", m.Groups(1).Value & m.Groups(2).Value)
+            Return Ok()
+        End If
         m = Regex.Match(cmd, "^AL~BTPI(\d+)$")
         If m.Success Then
             If CInt(m.Groups(1).Value) >= pairing.Count Then Return Ng()
             Return Reply(pairing(CInt(m.Groups(1).Value)))
+        End If
+        ' PS keys of the radio's own Bluetooth module: AL~PSWk,<hex bytes> stores key k (whole
+        ' words: a last odd byte is padded with 00), AL~PSRk reads it (data, CRLF, OK, CRLF),
+        ' AL~PSARaaaa reads it by its store address (&H28A + k for keys 0 to 49, &H2258 + k - 50
+        ' for keys 50 to 99). A key never written answers NG.
+        m = Regex.Match(cmd, "^AL~PSW([0-9A-Fa-f]{1,2}),((?:[0-9A-Fa-f]{2})+)$")
+        If m.Success Then
+            values("PS" & Convert.ToInt32(m.Groups(1).Value, 16).ToString("X2")) = m.Groups(2).Value.ToUpper() & If(m.Groups(2).Value.Length Mod 4 = 2, "00", "")
+            Return Ok()
+        End If
+        m = Regex.Match(cmd, "^AL~PS(R|AR)([0-9A-Fa-f]{1,4})$")
+        If m.Success Then
+            Dim k As Integer = Convert.ToInt32(m.Groups(2).Value, 16)
+            If m.Groups(1).Value = "AR" Then
+                If k >= &H28A AndAlso k <= &H2BB Then
+                    k -= &H28A
+                ElseIf k >= &H2258 AndAlso k <= &H2289 Then
+                    k = k - &H2258 + 50
+                Else
+                    Return Ng()
+                End If
+            End If
+            If Not values.ContainsKey("PS" & k.ToString("X2")) Then Return Ng()
+            Return Reply(values("PS" & k.ToString("X2"))) & Ok()
         End If
         m = Regex.Match(cmd, "^AL~BTPC([0-9A-Fa-f]{12})$")
         If m.Success Then
             If Not pairing.Remove(m.Groups(1).Value) Then Return Ng()
             Return Ok()
         End If
+        ' The X82's receive tests (sense of a band, ATT, TR2280) answer the receive frequency in Hz.
+        If Norm(Bench("radio.model", "DJ-DPS70")) = Norm("DJ-X82") AndAlso Regex.IsMatch(cmd, "^AL~TEST(BP\d|ATT|TR2280)$") Then Return Reply(Bench("radio.rx_hz", "145000000"))
         ' Settings and test items that the radio only takes: mode, frequency, keys, LCD, ...
         If Regex.IsMatch(cmd, "^AL~(TEST[A-Z0-9_]+|TX(10|20|25|DATA)?|RXW|RXMODE\w+|BASICMODE\d+|FREQ\d+|VOL\d*|RADIOVOL\d*|KEY\w+|LCD\w*|FORMAT[01]|BTCR2[0-9A-F]+|BTSID[0-9A-Fa-f]{12}|2485\w+|2571H\w+|MODU\w*)$") Then
             Return Ok()
@@ -349,6 +409,17 @@ Public Class Radio
         ' AL~<model name> opens the factory commands of that model only.
         If cmd.StartsWith("AL~") AndAlso Norm(cmd.Substring(3)) = Norm(Bench("radio.model", "DJ-DPS70")) Then Return Ok()
         Return Ng()
+    End Function
+
+    ''' <summary>Sets radio.freq, radio.pow or radio.dev to the steps the item's register has moved.</summary>
+    Private Sub Follow(item As String)
+        Dim key As String = If(item.StartsWith("FREQ"), "radio.freq", If(item.StartsWith("POW"), "radio.pow", If(item.StartsWith("DEV"), "radio.dev", "")))
+        If key <> "" Then SetBench(key, CStr(If(adj.ContainsKey(item), adj(item), ADJ_START) - ADJ_START))
+    End Sub
+
+    ''' <summary>The supply's output voltage (bench key psu_voltage_v, written by native/TMI.c), 0 when off.</summary>
+    Private Shared Function SupplyVolts() As Double
+        Return Val(Bench("psu_voltage_v", "0"))
     End Function
 
     Private Function SoundSumOk(first As Integer, last As Integer) As Boolean

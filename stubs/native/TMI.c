@@ -3,6 +3,8 @@
  * and remote state. The monitor reads back the set voltage; the current drawn comes from the bench
  * file ($BENCH, default stubs/bench.txt; key psu_current_a, which may follow other keys as
  * psu_current_a.follows / psu_current_a.per_step), capped by the current limit (then CC).
+ * The output voltage (0 while off) goes to the bench key psu_voltage_v, where the radio stand-in
+ * reads the voltage it is powered with.
  * Returns 0, or -1 for an unknown handle or channel.
  */
 #include <stdio.h>
@@ -81,6 +83,20 @@ static double value(const char *key, int depth)
     return v;
 }
 
+/* Writes psu_voltage_v=<output voltage of the selected channel, 0 while off> to the bench file. */
+static void publish(void)
+{
+    const char *path = getenv("BENCH");
+    FILE *f;
+    char *line, *save;
+    loadBench();
+    if (!(f = fopen(path && *path ? path : "stubs/bench.txt", "wb"))) return;
+    for (line = bench ? strtok_r(bench, "\n", &save) : NULL; line; line = strtok_r(NULL, "\n", &save))
+        if (strncmp(line, "psu_voltage_v=", 14) != 0) fprintf(f, "%s\n", line);
+    fprintf(f, "psu_voltage_v=%g\n", psu.output ? psu.voltage[psu.ch > 0 ? psu.ch - 1 : 0] : 0);
+    fclose(f);
+}
+
 #define ID 1
 #define CHECK(id) if ((id) != ID || !psu.open) return -1; psu.remote = 1
 #define CHECK_CH(ch) if ((ch) < 1 || (ch) > CHANNELS) return -1
@@ -103,6 +119,7 @@ int TMI_MainOutput(int id, int onOff)
 {
     CHECK(id);
     psu.output = onOff != 0;
+    publish();
     return 0;
 }
 
@@ -142,6 +159,7 @@ int TMI_Voltage(int id, int unit, int ch, double voltage)
     CHECK(id);
     CHECK_CH(ch);
     psu.voltage[ch - 1] = voltage;
+    publish();
     return 0;
 }
 
