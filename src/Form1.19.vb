@@ -530,7 +530,21 @@ E_BreakLoop:
         Return strDmy
     End Function
 
-    Private strWhitening As String
+    ' The data whitening sequence XORed over the frame: PN9 (x^9 + x^5 + 1, seed 1FFh), as two hex
+    ' digits a byte for the 1026 bytes the frame may hold.
+    Private strWhitening As String = MakePN9(1026)
+
+    Private Shared Function MakePN9(count As Integer) As String
+        Dim reg As Integer = &H1FF
+        Dim sb As New StringBuilder
+        For i As Integer = 0 To count - 1
+            sb.Append((reg And &HFF).ToString("X2"))
+            For b As Integer = 0 To 7
+                reg = (reg >> 1) Or ((((reg >> 5) Xor reg) And 1) << 8)
+            Next
+        Next
+        Return sb.ToString()
+    End Function
     Private Sub btnWhitening_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWhitening.Click
         Dim strDmy, strDmy2 As String
         Dim targetString As String

@@ -266,11 +266,11 @@ Public Class CommandTests
         ' CRC-16 (x^16+x^12+x^5+1, start 0) of "123456789" is 31C3.
         Run(Sub()
                 Form.txtSMS.Text = "31 32 33 34 35 36 37 38 39"
-                Dim ex = Record.Exception(Sub() Click(Form.btnWhitening))
+                Click(Form.btnWhitening)
                 Assert.Equal("31C3", Form.txtCRC.Text)
                 Assert.Equal("0x9(9)", Form.txtByte.Text)
-                ' Nothing gives the whitening sequence a value, so the whitened frame cannot be made.
-                Assert.NotNull(ex)
+                ' Data and CRC XORed with PN9 (FF E1 1D 9A ...).
+                Assert.Equal("CED32EAED8B3041CD34B11", Form.txtFC.Text)
             End Sub)
     End Sub
 
