@@ -1,5 +1,20 @@
 Imports System.Reflection
 Imports System.Threading
+Imports Xunit.Abstractions
+
+<Assembly: TestCollectionOrderer("RX113Flashwin7.Tests.ByName", "RX113Flashwin7.Tests")>
+
+''' <summary>
+''' The test classes share one program and its stand-ins, so they run in one fixed order, by name,
+''' whatever folder the run is in (xunit's own order depends on it).
+''' </summary>
+Public Class ByName
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(collections As IEnumerable(Of ITestCollection)) As IEnumerable(Of ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return collections.OrderBy(Function(c) c.DisplayName, StringComparer.Ordinal)
+    End Function
+End Class
 
 ''' <summary>
 ''' Starts the program as its users start it (its entry point, so the default instance Form1 is the
