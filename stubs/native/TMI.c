@@ -18,70 +18,7 @@ static struct {
     double voltage[CHANNELS], current[CHANNELS];
 } psu;
 
-static char *bench;
-
-static void loadBench(void)
-{
-    const char *path = getenv("BENCH");
-    FILE *f = fopen(path && *path ? path : "stubs/bench.txt", "rb");
-    long n;
-    free(bench);
-    bench = NULL;
-    if (!f) return;
-    fseek(f, 0, SEEK_END);
-    n = ftell(f);
-    rewind(f);
-    bench = malloc(n + 1);
-    bench[fread(bench, 1, n, f)] = 0;
-    fclose(f);
-}
-
-/* The text after "key=" on the key's line, trimmed, or NULL. */
-static const char *text(const char *key)
-{
-    static char out[256];
-    const char *p = bench;
-    size_t n = strlen(key), len;
-    while (p && *p) {
-        const char *eol = strchr(p, '\n'), *q = p;
-        if (!eol) eol = p + strlen(p);
-        while (q < eol && (*q == ' ' || *q == '\t')) q++;
-        if (*q != '#' && strncmp(q, key, n) == 0) {
-            q += n;
-            while (q < eol && (*q == ' ' || *q == '\t')) q++;
-            if (q < eol && *q == '=') {
-                for (q++; q < eol && (*q == ' ' || *q == '\t'); q++) ;
-                for (len = eol - q; len && strchr(" \t\r", q[len - 1]); len--) ;
-                if (len >= sizeof out) len = sizeof out - 1;
-                memcpy(out, q, len);
-                out[len] = 0;
-                return out;
-            }
-        }
-        p = *eol ? eol + 1 : eol;
-    }
-    return NULL;
-}
-
-/* key + per_step[i] * follows[i] over the comma lists K.follows and K.per_step. */
-static double value(const char *key, int depth)
-{
-    char name[128], follows[256], steps[256], *f, *s, *fs, *ss;
-    const char *t = text(key);
-    double v = t ? atof(t) : 0;
-    if (depth > 8) return v;
-    snprintf(name, sizeof name, "%s.follows", key);
-    if (!(t = text(name))) return v;
-    snprintf(follows, sizeof follows, "%s", t);
-    snprintf(name, sizeof name, "%s.per_step", key);
-    snprintf(steps, sizeof steps, "%s", (t = text(name)) ? t : "");
-    for (f = strtok_r(follows, ",", &fs), s = strtok_r(steps, ",", &ss); f;
-         f = strtok_r(NULL, ",", &fs), s = s ? strtok_r(NULL, ",", &ss) : NULL) {
-        while (*f == ' ') f++;
-        v += (s ? atof(s) : 0) * value(f, depth + 1);
-    }
-    return v;
-}
+#include "bench.h"
 
 /* Writes psu_voltage_v=<output voltage of the selected channel, 0 while off> to the bench file. */
 static void publish(void)
