@@ -1,7 +1,9 @@
 ' Stand-in for the Bluetooth module of the headset on the BT port (sio4 of the program): the AL~
 ' commands the BT tabs send to it. PS keys (AL~PSWkk,<hex bytes> stores, AL~PSRkk reads back;
 ' key 2D is the HF name), AL~ADDR (its Bluetooth address), AL~RST (clears its pairing list and
-' waits for pairing), AL~RESTART. It echoes what it receives (BT_ECHO=0 turns that off); a read
+' waits for pairing), AL~RESTART. The radio's own ports cabled here answer too: the modem-line
+' commands of its RS-232C port (LineCommand; bench key bt.rts_wire=0 breaks the cable's RTS wire)
+' and AL~COMMIF of its ERW-7 jack. It echoes what it receives (BT_ECHO=0 turns that off); a read
 ' answers the data, CRLF, OK, CRLF; a key never written and any other command answer NG.
 ' Its keys, address and pairing list are kept in the file $BT_STATE (default
 ' $TTYMODEM_DIR/bt.txt), lines "ADDR=...", "PSkk=...", "PAIR=...", which a run may prepare.
@@ -63,7 +65,12 @@ Public Class BtModule
         If m.Success AndAlso keys.ContainsKey(m.Groups(1).Value.ToUpper()) Then
             Return keys(m.Groups(1).Value.ToUpper()) & vbCrLf & "OK" & vbCrLf
         End If
+        Dim line As String = LineCommand(port, cmd, Radio.Bench("bt.rts_wire", "1") <> "0")
+        If line IsNot Nothing Then Return line & vbCrLf
         Select Case cmd
+            Case "AL~COMMIF"
+                ' The radio's ERW-7 jack is cabled here: it answers when radio.commif lists it.
+                Return If(Radio.Bench("radio.commif", "USB,ERW-7").Split(","c).Contains("ERW-7"), "ERW-7" & vbCrLf, "")
             Case "AL~ADDR"
                 Return addr & vbCrLf
             Case "AL~RST"

@@ -2,10 +2,9 @@
 ' program) and the JIG on the JIG port (sio3), linked over the air: in data mode what one is sent
 ' arrives on the other. "++++" alone switches to command mode (answer @00) and back to data mode
 ' (@02). Commands (in command mode, or an AL~ line in data mode): AL~FORMAT0/1 (frame format),
-' AL~RTSL / AL~RTSH (drive its RTS, the program's CTS, low = asserted / high), AL~RTS0 (RTS back
-' to its own control, asserted), AL~CTS (its CTS, the program's RTS: LO asserted / HI),
-' AL~TXDATA<text> (sends the text over the air, answers Next); any other answers NG. The DUT echoes
-' what it is sent when DUT_ECHO=1, the JIG unless JIG_ECHO=0.
+' the modem-line commands of LineCommand (Program.vb), AL~TXDATA<text> (sends the text over the
+' air, answers Next); any other answers NG. The DUT echoes what it is sent when DUT_ECHO=1, the JIG
+' unless JIG_ECHO=0.
 Imports System.IO.Ports
 Imports System.Text.RegularExpressions
 
@@ -50,19 +49,12 @@ Public Class DataPort
     End Sub
 
     Private Function Answer(cmd As String) As String
-        Select Case cmd
-            Case "AL~FORMAT0", "AL~FORMAT1"
-                format = Val(Right(cmd, 1))
-                Return "OK"
-            Case "AL~RTSL", "AL~RTS0"
-                port.RtsEnable = True
-                Return "OK"
-            Case "AL~RTSH"
-                port.RtsEnable = False
-                Return "OK"
-            Case "AL~CTS"
-                Return If(port.CtsHolding, "LO", "HI")
-        End Select
+        If cmd = "AL~FORMAT0" OrElse cmd = "AL~FORMAT1" Then
+            format = Val(Right(cmd, 1))
+            Return "OK"
+        End If
+        Dim line As String = LineCommand(port, cmd, True)
+        If line IsNot Nothing Then Return line
         If cmd.StartsWith("AL~TXDATA") Then
             Peer.Air(Latin1.GetBytes(cmd.Substring(9) & vbCr))
             Return "Next"

@@ -95,6 +95,23 @@ Module Program
         Return data.ToArray()
     End Function
 
+    ''' <summary>
+    ''' The modem-line commands of a radio's RS-232C port: AL~RTSL / AL~RTSH (drive its RTS, the
+    ''' program's CTS, low = asserted / high), AL~RTS0 (RTS back to its own control, asserted), AL~CTS
+    ''' (its CTS, the program's RTS: LO asserted / HI). Nothing for any other command. With rtsWire
+    ''' False the cable's RTS wire is broken: the program's CTS stays low whatever the radio drives.
+    ''' </summary>
+    Public Function LineCommand(port As SerialPort, cmd As String, rtsWire As Boolean) As String
+        Select Case cmd
+            Case "AL~RTSL", "AL~RTS0", "AL~RTSH"
+                port.RtsEnable = rtsWire AndAlso cmd <> "AL~RTSH"
+                Return "OK"
+            Case "AL~CTS"
+                Return If(port.CtsHolding, "LO", "HI")
+        End Select
+        Return Nothing
+    End Function
+
     ''' <summary>The lines of a chunk of text, without CR/LF; a chunk with no CR/LF is one line.</summary>
     Public Function Lines(chunk() As Byte) As String()
         Return Latin1.GetString(chunk).Split({ChrW(13), ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)

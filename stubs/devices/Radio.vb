@@ -128,9 +128,21 @@ Public Class Radio
             Case "AL", "AL~RUN?", "AL~LCDX", "AL~FEX", "AL~EX?", "AL~TEST", "AL~TESTFIN", "AL~ADJ",
                  "AL~ADJALLDISP", "AL~ADJOFF", "AL~ADJFIN", "AL~USERRESET", "AL~BTDEBUGOFF", "AL~BTON",
                  "AL~BTPORTRESET", "AL~BTHFUART0", "AL~BTHFUART1", "AL~MONION", "AL~MONIOF", "AL~BEEPSTOP",
-                 "AL~BEEPBELLINF", "AL~LCDSYNC", "AL~LCDB1WEE", "AL~COMMIF", "AL~TRAINFOUND", "AL~BTCLR",
+                 "AL~BEEPBELLINF", "AL~LCDSYNC", "AL~LCDB1WEE", "AL~BTCLR",
                  "AL~FRONT", "AL~TESTAGINGRUN"
                 Return Ok()
+            Case "AL~COMMIF"
+                ' This port is the radio's USB: it answers when the bench key radio.commif lists it.
+                Return If(Bench("radio.commif", "USB,ERW-7").Split(","c).Contains("USB"), Reply("USB"), "")
+            Case "AL~TRAINFOUND"
+                ' The RF007's training signal (its tone on the modulated carrier, bench keys rf007.*
+                ' written by native/rf007sdk.c) is found at or above the radio's sensitivity.
+                Dim found As Boolean = Bench("rf007.training", "0") = "1" AndAlso Val(Bench("rf007.level_dbm", "0")) >= Val(Bench("rf007_sensitivity_dbm", "-121"))
+                Return Reply(If(found, "1", "0"))
+            Case "AL~CHECK_SHIPPING_MEMORY_EEPROM"
+                ' SAME when the EEPROM matches the shipping memory, else that memory's 8-hex-digit
+                ' value: the bench key radio.shipping.
+                Return Reply(Bench("radio.shipping", "E79AD314"))
             Case "AL~VER"
                 Return Reply(Bench("radio.version", "ver 1_01_001"))
             Case "AL~WHO"
@@ -402,6 +414,8 @@ Public Class Radio
         End If
         ' The X82's receive tests (sense of a band, ATT, TR2280) answer the receive frequency in Hz.
         If Norm(Bench("radio.model", "DJ-DPS70")) = Norm("DJ-X82") AndAlso Regex.IsMatch(cmd, "^AL~TEST(BP\d|ATT|TR2280)$") Then Return Reply(Bench("radio.rx_hz", "145000000"))
+        ' LCD timing: eight numbers, each followed by a comma.
+        If Regex.IsMatch(cmd, "^AL~LCDSYNC(\d+,){8}$") Then Return Ok()
         ' Settings and test items that the radio only takes: mode, frequency, keys, LCD, ...
         If Regex.IsMatch(cmd, "^AL~(TEST[A-Z0-9_]+|TX(10|20|25|DATA)?|RXW|RXMODE\w+|BASICMODE\d+|FREQ\d+|VOL\d*|RADIOVOL\d*|KEY\w+|LCD\w*|FORMAT[01]|BTCR2[0-9A-F]+|BTSID[0-9A-Fa-f]{12}|2485\w+|2571H\w+|MODU\w*)$") Then
             Return Ok()
@@ -594,7 +608,7 @@ Public Class Radio
         Return If(String.IsNullOrEmpty(p), "stubs/bench.txt", p)
     End Function
 
-    Private Shared Function Bench(key As String, dflt As String) As String
+    Friend Shared Function Bench(key As String, dflt As String) As String
         If Not System.IO.File.Exists(BenchPath()) Then Return dflt
         For Each l As String In System.IO.File.ReadAllLines(BenchPath())
             If l.StartsWith("#") OrElse Not l.Contains("=") Then Continue For

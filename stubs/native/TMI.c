@@ -23,15 +23,7 @@ static struct {
 /* Writes psu_voltage_v=<output voltage of the selected channel, 0 while off> to the bench file. */
 static void publish(void)
 {
-    const char *path = getenv("BENCH");
-    FILE *f;
-    char *line, *save;
-    loadBench();
-    if (!(f = fopen(path && *path ? path : "stubs/bench.txt", "wb"))) return;
-    for (line = bench ? strtok_r(bench, "\n", &save) : NULL; line; line = strtok_r(NULL, "\n", &save))
-        if (strncmp(line, "psu_voltage_v=", 14) != 0) fprintf(f, "%s\n", line);
-    fprintf(f, "psu_voltage_v=%g\n", psu.output ? psu.voltage[psu.ch > 0 ? psu.ch - 1 : 0] : 0);
-    fclose(f);
+    setBench("psu_voltage_v", psu.output ? psu.voltage[psu.ch > 0 ? psu.ch - 1 : 0] : 0);
 }
 
 #define ID 1

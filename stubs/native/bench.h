@@ -1,6 +1,7 @@
 /* The bench file of the measuring stand-ins ($BENCH, default stubs/bench.txt), shared by
  * rf014sdk_130.c, TMI.c and rf007sdk.c: key=value lines, '#' comments; a key K may follow others
- * linearly as K.follows=a,b with K.per_step=x,y (K + x*a + y*b). Call loadBench() before reading. */
+ * linearly as K.follows=a,b with K.per_step=x,y (K + x*a + y*b). Call loadBench() before reading;
+ * setBench() writes a key. */
 static char *bench;
 
 static char *readFile(const char *path, long *size)
@@ -74,4 +75,19 @@ static double value(const char *key, int depth)
         v += (s ? atof(s) : 0) * value(f, depth + 1);
     }
     return v;
+}
+
+/* Writes key=v to the bench file: its line is dropped and written anew at the end. */
+static void setBench(const char *key, double v)
+{
+    const char *path = getenv("BENCH");
+    size_t n = strlen(key);
+    FILE *f;
+    char *line, *save;
+    loadBench();
+    if (!(f = fopen(path && *path ? path : "stubs/bench.txt", "wb"))) return;
+    for (line = bench ? strtok_r(bench, "\n", &save) : NULL; line; line = strtok_r(NULL, "\n", &save))
+        if (strncmp(line, key, n) != 0 || line[n] != '=') fprintf(f, "%s\n", line);
+    fprintf(f, "%s=%g\n", key, v);
+    fclose(f);
 }

@@ -1,7 +1,8 @@
 /* Stand-in for rf007sdk.dll, the SDK of the RF007 FM/AM radio tester (src/RF007Sdk.vb, types in
  * src/RF007.vb). Exports only the entry points the program calls. It keeps the FM and AM settings
  * it is given; the receiver sensitivity it measures comes from the bench file ($BENCH, default
- * stubs/bench.txt), re-read on every measurement. Bench lines are key=value, # starts a comment;
+ * stubs/bench.txt), re-read on every measurement; its FM output goes to the bench keys rf007.*, where
+ * the radio stand-in reads what it receives. Bench lines are key=value, # starts a comment;
  * K.follows=a,b with K.per_step=x,y gives K + x*a + y*b (a missing key is 0).
  */
 #include <stdio.h>
@@ -124,6 +125,10 @@ int RF007_SetSettingsEx(void *handle, const RF007SettingsEx *settings)
     CHECK_HANDLE(handle);
     if (settings->Size != (int)sizeof *settings) return InvalidArgument;
     dev.fm = *settings;
+    /* What the radio stand-in receives: the training signal (the tone on the modulated carrier)
+     * and its level. */
+    setBench("rf007.training", settings->RxRfOutMode == 2 && settings->RxToneGenState == 1);
+    setBench("rf007.level_dbm", settings->RxRfOutLevel);
     return Success;
 }
 

@@ -10,6 +10,10 @@
  * side reads the other's RTS as its CTS and the other's DTR as its DSR and CD, as on a null-modem
  * cable. A pty with no such link keeps its lines in memory and sees no peer.
  *
+ * A USB serial adapter takes baud rates that termios has no constant for (76800): Mono sets them
+ * through TIOCGSERIAL/TIOCSSERIAL, which a pty refuses; for a pty these succeed, as the rate of a
+ * pty means nothing.
+ *
  * It also gives a pty the zero-count read of a Windows serial port: Mono's SerialPort.Read polls
  * before it reads, with no time limit by default, so ReadExisting (and Read of BytesToRead) on an
  * empty port waits for the next byte instead of returning nothing. A poll with no time limit on an
@@ -23,6 +27,7 @@
 #include <errno.h>
 #include <fcntl.h>
 #include <limits.h>
+#include <linux/serial.h>
 #include <poll.h>
 #include <stdarg.h>
 #include <stdio.h>
@@ -159,6 +164,11 @@ int ioctl(int fd, unsigned long req, ...)
         err = errno;
         if ((err == ENOTTY || err == EINVAL) && is_pty_slave(fd)) return modem_ioctl(fd, req, (int *)arg);
         errno = err;
+    }
+    if (r == -1 && (req == TIOCGSERIAL || req == TIOCSSERIAL) && errno == ENOTTY && is_pty_slave(fd)) {
+        /* Custom baud rate: the serial settings are read as zeros and the divisor set is dropped. */
+        if (req == TIOCGSERIAL) memset(arg, 0, sizeof(struct serial_struct));
+        return 0;
     }
     return r;
 }

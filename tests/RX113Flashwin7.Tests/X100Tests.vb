@@ -161,7 +161,15 @@ Public Class X100Tests
     <Fact>
     Public Sub AdjustEndsWithAdjFinAndRefusesAnotherModelOrAnOldVersion()
         Run(Sub()
+                ' LCD timing: the radio takes the eight numbers; a box that is no number is refused.
                 Messages.Clear()
+                Form.txtHPbackPorch.Text = "40"
+                Click(Form.btnALLCDSYNC)
+                Assert.Empty(Messages)
+                Form.txtHPbackPorch.Text = "4O"
+                Click(Form.btnALLCDSYNC)
+                Assert.Equal("ERR", LastMessage())
+                Form.txtHPbackPorch.Text = "16"
                 Click(Form.btnAdjustX100)
                 Assert.Equal("X100と通信できひん", LastMessage())
                 Assert.True(Form.btnAdjustX100.Enabled)

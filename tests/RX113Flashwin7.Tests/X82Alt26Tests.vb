@@ -72,6 +72,27 @@ Public Class X82Alt26Tests
                 Assert.Equal("Finish testing(include NG)", Form.txtProgress82.Text)
                 SetBench("rf007_sensitivity_dbm", "-121")
 
+                ' TR2280 (the RF007's training signal), COMMIF (USB and ERW-7) and SHIPPING; then a
+                ' radio too deaf for the signal, a dead ERW-7 jack and another shipping memory.
+                Dim items = {Form.txt82tr2280, Form.txt82commIF, Form.txt82shippingResult}
+                Form.chk82tr2280.Checked = True
+                Form.chk82commIF.Checked = True
+                Form.chk82shipping.Checked = True
+                Click(Form.btn82test)
+                Assert.Equal({"OK", "OK", "OK 0xE79AD314"}, items.Select(Function(b) b.Text))
+                Assert.Equal("Success testing", Form.txtProgress82.Text)
+                SetBench("rf007_sensitivity_dbm", "-100")
+                SetBench("radio.commif", "USB")
+                SetBench("radio.shipping", "E79AD315")
+                Click(Form.btn82test)
+                Assert.Equal({"[NG] Train can't find", "[NG] USB only OK", "[NG] 0xE79AD315"}, items.Select(Function(b) b.Text))
+                SetBench("rf007_sensitivity_dbm", "-121")
+                SetBench("radio.commif", "USB,ERW-7")
+                SetBench("radio.shipping", "E79AD314")
+                Form.chk82tr2280.Checked = False
+                Form.chk82commIF.Checked = False
+                Form.chk82shipping.Checked = False
+
                 SetBench("radio.model", "DJ-DPS70")
                 Click(Form.btn82test)
                 Assert.Equal("Model NG", Form.txtProgress82.Text)
@@ -131,9 +152,18 @@ Public Class X82Alt26Tests
         Run(Sub()
                 PrepareAlt26()
                 SetBench("radio.temp", "25")
+                Form.chkTest26rs232c.Checked = True
                 Click(Form.btnTest26)
                 Assert.Equal("Success testing", Form.txtProgress.Text)
                 Assert.Equal("25", Form.txtTest26Temp.Text)
+                Assert.Equal("Success", Form.txtTest26rs232c.Text)
+                ' A broken RTS wire in the RS-232C cable.
+                SetBench("bt.rts_wire", "0")
+                Click(Form.btnTest26)
+                Assert.Equal("Check RTS line", Form.txtTest26rs232c.Text)
+                Assert.Equal("Finish testing(include NG)", Form.txtProgress.Text)
+                SetBench("bt.rts_wire", "1")
+                Form.chkTest26rs232c.Checked = False
 
                 Click(Form.btnSaveCheckedItem26)
                 Assert.Equal("Saved successfully", Form.txtProgress.Text)
