@@ -175,9 +175,9 @@ OpenEndProc: '終了処理ロジック
         ' The section text is 14 hex digits: 6 for the total size, 2 for the voice count, 6 for
         ' the sound data size. Example: "0100001000F000" gives AllSize 65536, Number 16, FlashSize
         ' 61440, StateSize 4096; 4096 >= 16 * 24 = 384 and 4096 Mod 256 = 0, so it is accepted.
-        AllSize = Val("&H" & Mid(strLine, 1, 6))
+        AllSize = Val("&H" & Mid(strLine, 1, 6) & "&")
         Number = Val("&H" & Mid(strLine, 7, 2))
-        FlashSize = Val("&H" & Mid(strLine, 9, 6))
+        FlashSize = Val("&H" & Mid(strLine, 9, 6) & "&")
         StateSize = AllSize - FlashSize
         If AllSize > SOUND_MAX_SIZE Or AllSize <= 0 Then
             Return 0

@@ -617,6 +617,7 @@ EndOfFor:
 
             TMI_HandleClose(DeviceId)
             DeviceId = 0
+            btnOpenClosePWA.Text = "OPEN"
 
             'Textの表示をクリア
             txtTexioSettingVoltage.Text = ""

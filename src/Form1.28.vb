@@ -41,8 +41,8 @@ Partial Public Class Form1
     Dim txtAdj26freq() As TextBox
 
     ''' <summary>
-    ''' Values 0 and 2 clear every item and 1 checks every item. Any other value also clears,
-    ''' because chkParam keeps its default False.
+    ''' Value 0 clears every item and 1 checks every item; 2 clears them, then ticks each item whose
+    ''' result box is red. Any other value also clears, because chkParam keeps its default False.
     ''' </summary>
     Private Sub CheckTest26Item(ByVal param As Integer)
         Dim chkParam As Boolean
@@ -54,7 +54,7 @@ Partial Public Class Form1
         End Select
         ' Column 0 of each control table must hold a CheckBox, or the DirectCast throws.
         For i = 0 To ar26testControl.GetLength(0) - 1
-            DirectCast(ar26testControl(i, 0), CheckBox).Checked = chkParam
+            DirectCast(ar26testControl(i, 0), CheckBox).Checked = chkParam OrElse (param = 2 AndAlso ar26testControl(i, 1).BackColor = Color.Red)
         Next
     End Sub
 
@@ -73,12 +73,20 @@ Partial Public Class Form1
                 chkParam = True
         End Select
         For i = 0 To ar26exTestControl.GetLength(0) - 1
-            DirectCast(ar26exTestControl(i, 0), CheckBox).Checked = chkParam
+            DirectCast(ar26exTestControl(i, 0), CheckBox).Checked = chkParam OrElse (param = 2 AndAlso ar26exTestControl(i, 1).BackColor = Color.Red)
         Next
     End Sub
     Private Sub btnSel26TestEx_Click(sender As Object, e As EventArgs) Handles btnSel26TestEx.Click
         ' This works as a toggle keyed on chkTest26obw, in the same way as the test item button.
         If chkTest26obw.Checked = True Then CheckTest26ItemEx(0) Else CheckTest26ItemEx(1)
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        CheckTest26Item(2)
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        CheckTest26ItemEx(2)
     End Sub
 
     Private Sub btnClear26text_Click(sender As Object, e As EventArgs) Handles btnClear26text.Click

@@ -723,6 +723,7 @@ Partial Class Form1
         '
         'btnDis
         '
+        Me.btnDis.Enabled = False
         Me.btnDis.Location = New System.Drawing.Point(653, 40)
         Me.btnDis.Name = "btnDis"
         Me.btnDis.Size = New System.Drawing.Size(85, 23)

@@ -33,6 +33,9 @@ Public Class AdjTestTests
 
     <Fact>
     Public Sub J30_ConnectsTheTesterShowingItsSerialAndStandard_AndSaysWhenNoneIsThere()
+        ' Nothing is connected when the window opens: connect on, disconnect off.
+        Start()
+        Assert.Equal({"True", "False"}, {AtStart("btnCon"), AtStart("btnDis")})
         Run(Sub()
                 Click(Form.btnCon)
                 Assert.Equal("RF014-0001", Form.txtRF014ser.Text)
@@ -259,6 +262,7 @@ Public Class AdjTestTests
                 Assert.Equal("8", Bench("psu_voltage_v"))
                 Click(Form.btnOpenClosePWA)
                 Assert.Equal("", Form.txtTexioSettingVoltage.Text)
+                Assert.Equal("OPEN", Form.btnOpenClosePWA.Text)
                 Assert.Equal("0", Bench("psu_voltage_v"))
             End Sub)
     End Sub

@@ -76,9 +76,9 @@ Friend Module App
                             watcher = New Windows.Forms.Timer With {.Interval = 200}
                             AddHandler watcher.Tick, AddressOf AnswerDialogs
                             watcher.Start()
-                            For Each name In {"txtCmd3", "txtPassBorder", "txtVariable2", "chkEcho"}
+                            For Each name In {"txtCmd3", "txtPassBorder", "txtVariable2", "chkEcho", "btnCon", "btnDis"}
                                 Dim c = Form.Controls.Find(name, True)(0)
-                                AtStart(name) = If(TypeOf c Is CheckBox, CStr(CType(c, CheckBox).Checked), c.Text)
+                                AtStart(name) = If(TypeOf c Is CheckBox, CStr(CType(c, CheckBox).Checked), If(TypeOf c Is Button, CStr(c.Enabled), c.Text))
                             Next
                         End Sub)
         End SyncLock

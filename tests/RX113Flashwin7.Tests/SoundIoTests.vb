@@ -92,8 +92,8 @@ Public Class SoundIoTests
     <Fact>
     Public Sub J50_SectionFileOnTheJigWritesTheCodeAndAddsAVoice()
         Dim v1 = Data(20, 3)
-        Dim one = VoiceFile("jig1.txt", "00090002000800_MN_SND-JIG", "ONE", v1)
-        Dim two = VoiceFile("jig2.txt", "00090002000800_MN_SND-JIG", "ONE", v1, "TWO", Data(10, 9))
+        Dim one = VoiceFile("jig1.txt", "0100001000F000_MN_SND-JIG", "ONE", v1)
+        Dim two = VoiceFile("jig2.txt", "0100001000F000_MN_SND-JIG", "ONE", v1, "TWO", Data(10, 9))
         Dim allType = VoiceFile("jig0.txt", "2200006421F600_MN_SND-JIG", "ONE", v1)
         SetBench("radio.model", "MN_SND-JIG")
         Try

@@ -146,6 +146,12 @@ Public Class X82Alt26Tests
         Form.chkAutoSave26.Checked = False
     End Sub
 
+    ''' <summary>The names of the ticked items of an ALT26 item table of the form.</summary>
+    Private Shared Function Ticked(table As String) As IEnumerable(Of String)
+        Dim t = CType(GetType(Form1).GetField(table, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Form), Control(,))
+        Return Enumerable.Range(0, t.GetLength(0)).Select(Function(i) CType(t(i, 0), CheckBox)).Where(Function(c) c.Checked).Select(Function(c) c.Name)
+    End Function
+
     <Fact>
     Public Sub J75_TestsTheAlt26_WritesCheckedItemsToTheRadio_ReadsThemBack_SavesAllToCsv()
         Dim file = Path.Combine(Path.GetTempPath(), "alt26-" & Guid.NewGuid().ToString("N") & ".csv")
@@ -157,13 +163,6 @@ Public Class X82Alt26Tests
                 Assert.Equal("Success testing", Form.txtProgress.Text)
                 Assert.Equal("25", Form.txtTest26Temp.Text)
                 Assert.Equal("Success", Form.txtTest26rs232c.Text)
-                ' A broken RTS wire in the RS-232C cable.
-                SetBench("bt.rts_wire", "0")
-                Click(Form.btnTest26)
-                Assert.Equal("Check RTS line", Form.txtTest26rs232c.Text)
-                Assert.Equal("Finish testing(include NG)", Form.txtProgress.Text)
-                SetBench("bt.rts_wire", "1")
-                Form.chkTest26rs232c.Checked = False
 
                 Click(Form.btnSaveCheckedItem26)
                 Assert.Equal("Saved successfully", Form.txtProgress.Text)
@@ -185,6 +184,23 @@ Public Class X82Alt26Tests
                 Form.chkTest26FskError260.Checked = True
                 Assert.True(Form.chkTest26Minus1_260.Checked)
                 Form.chkTest26FskError260.Checked = False
+
+                ' A broken RTS wire in the RS-232C cable; NG chk then ticks that item alone, and
+                ' the one of the extended items that is red.
+                SetBench("bt.rts_wire", "0")
+                Click(Form.btnTest26)
+                SetBench("bt.rts_wire", "1")
+                Assert.Equal("Check RTS line", Form.txtTest26rs232c.Text)
+                Assert.Equal("Finish testing(include NG)", Form.txtProgress.Text)
+                Click(Form.Button4)
+                Assert.Equal({"chkTest26rs232c"}, Ticked("ar26testControl"))
+                Form.txtTest26HarmM.BackColor = Drawing.Color.Red
+                Form.chkTest26obw.Checked = True
+                Click(Form.Button3)
+                Assert.Equal({"chkTest26HarmM"}, Ticked("ar26exTestControl"))
+                Form.chkTest26rs232c.Checked = False
+                Form.chkTest26HarmM.Checked = False
+                Form.txtTest26HarmM.BackColor = Drawing.SystemColors.Window
                 Form.chkAutoSave26.Checked = True
                 SetBench("radio.model", "DJ-DPS70")
             End Sub)
