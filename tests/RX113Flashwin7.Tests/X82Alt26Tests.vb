@@ -186,7 +186,8 @@ Public Class X82Alt26Tests
                 Form.chkTest26FskError260.Checked = False
 
                 ' A broken RTS wire in the RS-232C cable; NG chk then ticks that item alone, and
-                ' the one of the extended items that is red.
+                ' the one of the extended items that is red (the read back above left others red).
+                Click(Form.btnClear26text)
                 SetBench("bt.rts_wire", "0")
                 Click(Form.btnTest26)
                 SetBench("bt.rts_wire", "1")
@@ -200,7 +201,7 @@ Public Class X82Alt26Tests
                 Assert.Equal({"chkTest26HarmM"}, Ticked("ar26exTestControl"))
                 Form.chkTest26rs232c.Checked = False
                 Form.chkTest26HarmM.Checked = False
-                Form.txtTest26HarmM.BackColor = Drawing.SystemColors.Window
+                Click(Form.btnClear26text)
                 Form.chkAutoSave26.Checked = True
                 SetBench("radio.model", "DJ-DPS70")
             End Sub)
