@@ -7,15 +7,16 @@ cd "$(dirname "$0")/.."
 dotnet build tests/RX113Flashwin7.Tests -v q -nologo -clp:ErrorsOnly || exit 1
 export BENCH=$(mktemp)    # a copy, so that runs leave stubs/bench.txt as it is
 cp stubs/bench.txt "$BENCH"
+home=$(mktemp -d); mkdir "$home/Desktop"    # Mono's file dialogs keep their last folder in ~/.mono
 bash stubs/devices.sh start || exit 1
-trap 'bash stubs/devices.sh stop; rm -f "$BENCH"' EXIT
+trap 'bash stubs/devices.sh stop; rm -rf "$BENCH" "$home"' EXIT
 source stubs/env.sh
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* tests/RX113Flashwin7.Tests/bin/Debug/net48/
 runner=tests/RX113Flashwin7.Tests/bin/Debug/net48/xunit.console.exe
 out=$(mktemp)
 xvfb=(xvfb-run -a -s "-screen 0 1600x1000x24")
 [ -n "${DISPLAY:-}" ] && xvfb=()    # on a display of one's own, to look at the window meanwhile
-"${xvfb[@]}" mono "$runner" tests/RX113Flashwin7.Tests/bin/Debug/net48/RX113Flashwin7.Tests.dll \
+HOME="$home" "${xvfb[@]}" mono "$runner" tests/RX113Flashwin7.Tests/bin/Debug/net48/RX113Flashwin7.Tests.dll \
     -noappdomain -parallel none -verbose "$@" 2>&1 | tee "$out"
 total=$(grep -oE 'Total: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+')
 failed=$(( $(grep -oE 'Failed: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+' || echo 0) + $(grep -oE 'Errors: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+' || echo 0) ))
