@@ -13,6 +13,7 @@ if [ ! -e "$EXE" ] || [ -n "$(find "$ROOT/src" -newer "$EXE" -type f -not -path 
   LD_PRELOAD= dotnet build "$ROOT/src/RX113Flashwin7.vbproj" -nologo -v q
 fi
 cd "$(dirname "$EXE")"
+unset LC_ALL; export LANG=ja_JP.UTF-8    # the Japanese culture (code page 932) the program is made for
 if [ -z "$DISPLAY" ]; then
   xvfb-run -a -s "-screen 0 1600x1000x24" mono RX113Flashwin7.exe "$@"
 else

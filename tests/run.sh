@@ -16,7 +16,8 @@ runner=tests/RX113Flashwin7.Tests/bin/Debug/net48/xunit.console.exe
 out=$(mktemp)
 xvfb=(xvfb-run -a -s "-screen 0 1600x1000x24")
 [ -n "${DISPLAY:-}" ] && xvfb=()    # on a display of one's own, to look at the window meanwhile
-HOME="$home" "${xvfb[@]}" mono "$runner" tests/RX113Flashwin7.Tests/bin/Debug/net48/RX113Flashwin7.Tests.dll \
+unset LC_ALL    # the program runs under the Japanese culture (code page 932) it is made for
+HOME="$home" LANG=ja_JP.UTF-8 "${xvfb[@]}" mono "$runner" tests/RX113Flashwin7.Tests/bin/Debug/net48/RX113Flashwin7.Tests.dll \
     -noappdomain -parallel none -verbose "$@" 2>&1 | tee "$out"
 total=$(grep -oE 'Total: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+')
 failed=$(( $(grep -oE 'Failed: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+' || echo 0) + $(grep -oE 'Errors: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+' || echo 0) ))

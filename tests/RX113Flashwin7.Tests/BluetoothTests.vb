@@ -116,6 +116,13 @@ Public Class BluetoothTests
                 Form.txtHFname.Text = ""
                 Click(Form.btnReadHFname)
                 Assert.Equal("AL-EME80WMA-M012345", Form.txtHFname.Text)
+                ' in code page 932 a Japanese character's code lies outside 32..126: nothing is written
+                Form.txtHFname.Text = "名前テスト"
+                Messages.Clear()
+                Click(Form.btnWriteHFname)
+                Assert.Equal("ERR", LastMessage())
+                Click(Form.btnReadHFname)
+                Assert.Equal("AL-EME80WMA-M012345", Form.txtHFname.Text)
 
                 Click(Form.btn0822cvc)
                 Assert.Equal("CVC書込完了", LastMessage())

@@ -262,6 +262,19 @@ Public Class CommandTests
     End Sub
 
     <Fact>
+    Public Sub J25_CharacterCodeIsTheShiftJisCode()
+        ' Asc works in code page 932, as on the Japanese PCs the program is made for.
+        Run(Sub()
+                Form.txtCharacter.Text = "A"
+                Click(Form.btnGetCharInfo)
+                Assert.Equal("41", Form.txtCharCode.Text)
+                Form.txtCharacter.Text = "名"
+                Click(Form.btnGetCharInfo)
+                Assert.Equal("FFFF96BC", Form.txtCharCode.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J25_WhiteningCrc()
         ' CRC-16 (x^16+x^12+x^5+1, start 0) of "123456789" is 31C3.
         Run(Sub()
