@@ -464,7 +464,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Sums the first 2942 terms (a(0)..a(2941)) of the Maclaurin series of the inverse error
-    ''' function, with pi taken as 3.14. The coefficient table is rebuilt on every call, which takes
+    ''' function, with pi taken as Math.PI. The coefficient table is rebuilt on every call, which takes
     ''' about 4.3 million inner-loop steps. Inputs near -1 or 1 converge slowly, and invertf(0)
     ''' returns 0.
     ''' </summary>
@@ -475,7 +475,7 @@ Partial Public Class Form1
         Dim a(2941) As Double
         Dim sum As Double
 
-        result = 3.14
+        result = Math.PI
         a(0) = 1
         k = 1
         Do
