@@ -334,7 +334,7 @@ fin:
             Dim theFileName As String = SelectSaveFile("csv files(*.csv)|*.csv|All files(*.*)|*.*")
             If String.IsNullOrEmpty(theFileName) Then
                 WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
-                Exit Sub
+                Exit Try
             End If
             saveHere = theFileName
 
@@ -386,7 +386,7 @@ fin:
             Dim theFileName As String = SelectSaveFile("csv files(*.csv)|*.csv|All files(*.*)|*.*")
             If String.IsNullOrEmpty(theFileName) Then
                 WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
-                Exit Sub
+                Exit Try
             End If
             saveHere = theFileName
 
