@@ -102,12 +102,12 @@ FINE:
 
         ' These lines trace a closed outline: along the top to x=183, down to y=246, across to
         ' x=515, down to y=415, back along the bottom and up the left side at x=5.
-        e.Graphics.DrawLine(New Pen(Color.Black), New PointF(5, 50), New PointF(183, 50))
-        e.Graphics.DrawLine(New Pen(Color.Black), New PointF(183, 50), New PointF(183, 246))
-        e.Graphics.DrawLine(New Pen(Color.Black), New PointF(183, 246), New PointF(515, 246))
-        e.Graphics.DrawLine(New Pen(Color.Black), New PointF(515, 246), New PointF(515, 415))
-        e.Graphics.DrawLine(New Pen(Color.Black), New PointF(5, 50), New PointF(5, 415))
-        e.Graphics.DrawLine(New Pen(Color.Black), New PointF(5, 415), New PointF(515, 415))
+        e.Graphics.DrawLine(Pens.Black, New PointF(5, 50), New PointF(183, 50))
+        e.Graphics.DrawLine(Pens.Black, New PointF(183, 50), New PointF(183, 246))
+        e.Graphics.DrawLine(Pens.Black, New PointF(183, 246), New PointF(515, 246))
+        e.Graphics.DrawLine(Pens.Black, New PointF(515, 246), New PointF(515, 415))
+        e.Graphics.DrawLine(Pens.Black, New PointF(5, 50), New PointF(5, 415))
+        e.Graphics.DrawLine(Pens.Black, New PointF(5, 415), New PointF(515, 415))
     End Sub
 
     Private Sub btnHex2Bin_Click(sender As Object, e As EventArgs) Handles btnHex2Bin.Click
@@ -318,6 +318,8 @@ FINE:
         Dim lngAdr As Long
         Dim strLongN As String
         Dim strX100 As Integer
+        btnAllRead.Enabled = False
+        btnEEPROMload.Enabled = False
 
         strRx = sio.SioSendData("AL~DJ-DPS70", 100)
         If strRx = "" Then
@@ -418,6 +420,8 @@ FAIL:
 
 FINE:
 
+        btnAllRead.Enabled = True
+        btnEEPROMload.Enabled = True
         sio.SioClose()
 
     End Sub
@@ -441,9 +445,10 @@ FINE:
             'ファイルが存在しない場合はファイルを作成する
             If Not System.IO.File.Exists(strPath) Then
                 ' A new file starts with a timestamp line. An existing file gets no header, and
-                ' the dump is appended after its current content, so it then holds more than 4096
-                ' tagged lines.
+                ' its current content is cleared before the dump is written.
                 System.IO.File.AppendAllText(strPath, Date.Now & vbCrLf, enc)
+            Else
+                System.IO.File.WriteAllText(strPath, "", enc)
             End If
 
 
@@ -687,7 +692,7 @@ FINE:
                 For j = 0 To 7
                     ' The first eight characters of the WHO reply must equal the bytes at FF80 to
                     ' FF87 of the loaded image. j reaches 8 only when all of them match.
-                    If r8c(&HFF80 + j) = Asc(Mid(strRx, j + 1, 1)) Then
+                    If Len(strRx) > j AndAlso r8c(&HFF80 + j) = Asc(Mid(strRx, j + 1, 1)) Then
 
                     Else
                         Exit For

@@ -106,17 +106,19 @@ Friend Module App
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         Const flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        ' The newest dialog is answered first (a file dialog's overwrite question before the file
+        ' dialog), one a tick; a button is clicked after the tick, so a question it opens is seen.
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
             If f Is Form OrElse Not f.Visible Then Continue For
             Dim owner = f.GetType().GetField("owner", flags)
             If owner IsNot Nothing AndAlso TypeOf owner.GetValue(f) Is FileDialog Then
                 Dim fd = owner.GetValue(f)
-                If Files.Count = 0 Then
-                    CType(GetType(FileDialog).GetField("cancelButton", flags).GetValue(fd), Button).PerformClick()
-                Else
+                Dim button = "cancelButton"
+                If Files.Count > 0 Then
                     CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(fd), ComboBox).Text = Files.Dequeue()
-                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(fd), Button).PerformClick()
+                    button = "openSaveButton"
                 End If
+                Form.BeginInvoke(New Action(AddressOf CType(GetType(FileDialog).GetField(button, flags).GetValue(fd), Button).PerformClick))
             Else
                 Dim text = f.GetType().GetField("msgbox_text", flags)
                 Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
@@ -125,6 +127,7 @@ Friend Module App
                                 If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK))
                 f.DialogResult = answer
             End If
+            Exit For
         Next
     End Sub
 End Module

@@ -207,6 +207,9 @@ Public Class CommandTests
                 Click(Form.btnEEPROMsave)
                 Assert.Equal("保存成功", LastMessage())
                 Assert.Contains("[02000] " & page, File.ReadAllLines(dump))
+                ' Saving onto the same file again replaces the dump.
+                Files.Enqueue(dump)
+                Click(Form.btnEEPROMsave)
                 Radio("AL~F2000W" & New String("0"c, 128))
                 Files.Enqueue(dump)
                 Click(Form.btnEEPROMload)
