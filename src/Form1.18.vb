@@ -138,6 +138,7 @@ Partial Public Class Form1
             nStart += readSize
             nLen -= readSize
         Loop
+        fs.Close()
 
         'ファイルヘッダー
         If Not re(0) = &H42 OrElse Not re(1) = &H4D Then
@@ -389,6 +390,7 @@ Partial Public Class Form1
             nStart += readSize
             nLen -= readSize
         Loop
+        fs.Close()
 
         'ファイルヘッダー
         If Not re(0) = &H42 OrElse Not re(1) = &H4D Then
@@ -466,23 +468,27 @@ Partial Public Class Form1
                 Next j
             Next i
         Else
+            Dim offset_tmp As Integer = offset
             For i = lngHeight - 1 To 0 Step -1
                 For j = 0 To lngWidth - 1
                     lcdimage(i, j * 4 + 0) = re(offset)
-                    LCDDATA((i * 960) + j * 4 + 0) = re(offset)
+                    LCDDATA((i * lngOffsetBin) + j * 4 + 0) = re(offset)
                     offset = offset + 1
                     lcdimage(i, j * 4 + 1) = re(offset)
-                    LCDDATA((i * 960) + j * 4 + 1) = re(offset)
+                    LCDDATA((i * lngOffsetBin) + j * 4 + 1) = re(offset)
                     offset = offset + 1
                     lcdimage(i, j * 4 + 2) = re(offset)
-                    LCDDATA((i * 960) + j * 4 + 2) = re(offset)
+                    LCDDATA((i * lngOffsetBin) + j * 4 + 2) = re(offset)
                     offset = offset + 1
                     lcdimage(i, j * 4 + 3) = 0
-                    LCDDATA((i * 960) + j * 4 + 3) = 0
+                    LCDDATA((i * lngOffsetBin) + j * 4 + 3) = 0
                 Next j
+                While (offset - offset_tmp) Mod 4 <> 0
+                    offset = offset + 1
+                End While
                 For j = lngWidth * 4 To lngOffsetBin - 1
                     lcdimage(i, j) = 0
-                    LCDDATA((i * 960) + j) = 0
+                    LCDDATA((i * lngOffsetBin) + j) = 0
                 Next j
             Next i
         End If
@@ -529,19 +535,19 @@ Partial Public Class Form1
         cmbDSPlistUpdating = 1
 
         If cmbDSP.Items.Count <> 0 Then
-            For i = 0 To cmbDSP.Items.Count - 1
+            For i = 0 To Math.Min(cmbDSP.Items.Count, item.Length) - 1
                 item(i) = CStr(cmbDSP.Items(i))
             Next i
         End If
-        ' After the For loop, i equals Items.Count, or stays 0 for an empty list. item(j) is
-        ' therefore Nothing, which equals "" in VB, so it is skipped.
+        ' After the For loop, i equals the number of entries copied, or stays 0 for an empty
+        ' list. The loop below therefore reads item(0) to item(j - 1).
         j = i
         cmbDSP.Items.Clear()
 
         ' The new file goes first and any existing copy of it is dropped, so reopening an entry
         ' moves it to the top without duplicating it.
         cmbDSP.Items.Add(strFile)
-        For i = 0 To j
+        For i = 0 To j - 1
             If Not item(i) = "" Then
                 If Not item(i) = strFile Then
                     cmbDSP.Items.Add(item(i))
@@ -568,7 +574,7 @@ Partial Public Class Form1
         cmbMapFileListUpdating = 1
 
         If cmbMapFile.Items.Count <> 0 Then
-            For i = 0 To cmbMapFile.Items.Count - 1
+            For i = 0 To Math.Min(cmbMapFile.Items.Count, item.Length) - 1
                 item(i) = CStr(cmbMapFile.Items(i))
             Next i
         End If
@@ -576,7 +582,7 @@ Partial Public Class Form1
         cmbMapFile.Items.Clear()
 
         cmbMapFile.Items.Add(strFile)
-        For i = 0 To j
+        For i = 0 To j - 1
             If Not item(i) = "" Then
                 If Not item(i) = strFile Then
                     cmbMapFile.Items.Add(item(i))
@@ -608,7 +614,7 @@ Partial Public Class Form1
             cmbMOT113listUpdating = 1
 
             If cmbMOT113.Items.Count <> 0 Then
-                For i = 0 To cmbMOT113.Items.Count - 1
+                For i = 0 To Math.Min(cmbMOT113.Items.Count, item.Length) - 1
                     item(i) = CStr(cmbMOT113.Items(i))
                 Next i
             End If
@@ -616,7 +622,7 @@ Partial Public Class Form1
             cmbMOT113.Items.Clear()
 
             cmbMOT113.Items.Add(strFile)
-            For i = 0 To j
+            For i = 0 To j - 1
                 If Not item(i) = "" Then
                     If Not item(i) = strFile Then
                         cmbMOT113.Items.Add(item(i))

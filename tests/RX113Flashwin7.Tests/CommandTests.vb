@@ -330,13 +330,24 @@ Public Class CommandTests
         bmp.AddRange({0, 255, 0, 255, 255, 255, 0, 0})
         Dim file = Path.Combine(Tmp, "pic.bmp")
         IO.File.WriteAllBytes(file, bmp.ToArray())
+        ' A 24-bit BMP 3 x 2, each row padded to 12 bytes: bottom row starts 255,0,255, top row 0,255,0.
+        bmp.Clear()
+        bmp.AddRange({&H42, &H4D}) : bmp.AddRange(BitConverter.GetBytes(14 + 40 + 24)) : bmp.AddRange(New Byte(3) {}) : bmp.AddRange(BitConverter.GetBytes(14 + 40))
+        bmp.AddRange(BitConverter.GetBytes(40)) : bmp.AddRange(BitConverter.GetBytes(3)) : bmp.AddRange(BitConverter.GetBytes(2))
+        bmp.AddRange({1, 0, 24, 0}) : bmp.AddRange(New Byte(23) {})
+        bmp.AddRange({255, 0, 255, 0, 0, 0, 0, 0, 0, 7, 7, 7, 0, 255, 0, 0, 0, 0, 0, 0, 0, 7, 7, 7})
+        Dim file24 = Path.Combine(Tmp, "pic24.bmp")
+        IO.File.WriteAllBytes(file24, bmp.ToArray())
         Dim font = Path.Combine(Tmp, "font.txt")
         IO.File.WriteAllLines(font, {"0x80,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00,0x00"})
         Run(Sub()
                 Form.chkBMPtoBINonly.Checked = True
                 Drop(Form.txtLCDbmpConvert, file)
+                Drop(Form.txtLCDbmpConvert, file24)
                 Form.chkBMPtoBINonly.Checked = False
                 Assert.Equal({"1100", "0101"}, IO.File.ReadAllLines(Path.Combine(Tmp, "pic.h")))
+                ' The first three bytes of each row, the top row read past the bottom row's padding.
+                Assert.Equal({"010", "101"}, IO.File.ReadAllLines(Path.Combine(Tmp, "pic24.h")))
 
                 Drop(Form.txtFontConvert, font)
                 Assert.True(IO.File.Exists(Path.Combine(Tmp, "font_new.txt")))
