@@ -39,9 +39,9 @@ Partial Public Class Form1
             txtMOTver.Text = tmp
         ElseIf Regex.IsMatch(txtMOTmodel.Text, "^DJ-?X100") Then
             txtUSBvendorID.Visible = True
-            ' The byte at the higher address is printed first, and Hex adds no leading zero to
-            ' either byte.
-            txtUSBvendorID.Text = "0x" & Hex(targetCPU(&HFF7C7E)) & Hex(targetCPU(&HFF7C7D))
+            ' The byte at the higher address is printed first, and each byte is padded to two
+            ' digits.
+            txtUSBvendorID.Text = "0x" & Hex(targetCPU(&HFF7C7E)).PadLeft(2, "0"c) & Hex(targetCPU(&HFF7C7D)).PadLeft(2, "0"c)
             ' Only when these four marker bytes are present are the strings read from the FB1A00
             ' block. Otherwise the F80000 block is used.
             If targetCPU(&HFB1A00) = &H76 AndAlso
@@ -483,6 +483,7 @@ E_BreakLoop:
             numBytesRead += bytesRead
             numBytesToRead -= bytesRead
         End While
+        fsSource.Close()
 
         '「0b00010000,
         Dim bitmapsrc(63, 131) As Byte
