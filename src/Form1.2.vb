@@ -353,7 +353,7 @@ FlashGaiyou_End:
 
         'REC LCDのときは2byteずつ返ってくるのでPB変換
         If txt = "AL~LCD" Then
-            ReDim byteData(Len(strRx) - 1)
+            ReDim byteData((Len(strRx) + 1) \ 2 - 1)
             i = 0
             Do While strRx <> ""
                 byteData(i) = CByte("&H" & Mid(strRx, 1, 2))
