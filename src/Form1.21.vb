@@ -101,6 +101,9 @@ L:
                     listPairing.Items.Add(Mid(strRx, 1, 99))						'ペアリングリストに追加
                 Next
                 Exit Do
+            Else
+                MsgBox("ペアリング情報を取得できませんでした")
+                Exit Do
             End If
         Loop
 
