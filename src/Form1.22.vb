@@ -471,6 +471,8 @@ EndOfFor:
                 ' just written.
                 If Mid(strRx, 1, 20) = "CB9AA971BC11ECCA01FF" Then
                     MsgBox("CVC書込完了")
+                Else
+                    MsgBox("失敗")
                 End If
                 Exit While
             End If
@@ -484,6 +486,11 @@ EndOfFor:
         End If
 
         sio4.SioClose()
+
+        sio.BAUD_RATE = cmbBaud.SelectedItem
+
+        'ポート通信再開
+        Timer2.Enabled = blnTimerEnabled
 
         'ボタンを使用可にする
         EnableOrDisableButton(True)
