@@ -334,6 +334,8 @@ Partial Public Class Form1
             '周波数を設定する
             iRet = SetRfUnitFreq(iNowFreq, strMod, 0)
             If iRet <> 0 Then
+                MsgBox("Freq error")
+                Exit Sub
             End If
 
             '感度測定
