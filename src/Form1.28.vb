@@ -149,6 +149,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
+        Try
         ' Power is applied before the AL~WHO query, which reads the model from the radio.
         Call SetPowerSupply(txtTexioInit.Text, 1000)
         btnStop.Enabled = True
@@ -166,7 +167,7 @@ Partial Public Class Form1
             intG3E(0) = 150 : intG3E(1) = 160 : intG3E(2) = 200
             intSMSP(0) = 90 : intSMSP(1) = 100 : intSMSP(2) = 140
             ' This sum runs before the Val cleanup of txtLossAdj.Text further down.
-            SG_ADJ_BER = SG_ADJ_BER_BASE_S70 + txtLossAdj.Text
+            SG_ADJ_BER = SG_ADJ_BER_BASE_S70 + Val(txtLossAdj.Text)
         Else
             Call WriteText(txtProgress, 2, "Model NG", "無線機が不一致か判別できません")
             Exit Sub
@@ -458,9 +459,10 @@ Partial Public Class Form1
         Else
             Call WriteText(txtProgress, 2, "Finish adjusting(include NG)", "調整が終了しました(NG項目あり)")
         End If
-        btnStop.Enabled = False
-        Call ReleasePowerSupply()
-        Exit Sub
+        Finally
+            btnStop.Enabled = False
+            Call ReleasePowerSupply()
+        End Try
     End Sub
     Private Sub btnTest26_Click(sender As Object, e As EventArgs) Handles btnTest26.Click
         Dim txtEncoding As Encoding = Encoding.GetEncoding("shift_jis")
