@@ -279,14 +279,15 @@ Partial Public Class Form1
 
         ' Find035 and the monitor commands run off the UI thread; AL~MONIOF is sent only when
         ' Find035 returned OK, so it always pairs with AL~MONION.
-        Await Task.Run(Sub()
+        Await Task.Run(Async Function()
                            BpProg = Find035()
                            If BpProg = REP.OK Then
                                sio.SioSendData("AL~MONION", 200)
                                Task2 = X100TestProcMain()
+                               BpProg = Await Task2
                                sio.SioSendData("AL~MONIOF", 200)
                            End If
-                       End Sub)
+                       End Function)
 
         ' After the Await the code is back on the UI thread, so controls can be touched again.
         txtRF035mode.Text = ""
