@@ -357,9 +357,9 @@ Partial Public Class Form1
                 j = 15
                 While j <> 0
                     WriteText(txtProgress, 0, "Wait for staring : " + CStr(j), "起動待ち。リトライ残り" + CStr(j) + "回")
-                    j -= 1
                     Wait(1000)
                     If sio.SioSendData("AL~RUN?", 100) = "OK" Then Exit While
+                    j -= 1
                 End While
             End If
             ' When the first AL~RUN? answers OK the wait loop is skipped, and j still holds the
@@ -485,6 +485,8 @@ Partial Public Class Form1
                     rdoModelDC15.Checked = True OrElse rdoModelDC46.Checked = True OrElse rdoModelBU60D.Checked = True OrElse _
                     rdoModelBU61D.Checked = True Then
                 i = TestDevProc("DEV", 1083, 1323)
+            Else
+                i = 0
             End If
             If i <> 0 Then
                 fail = 1
