@@ -595,9 +595,13 @@ Partial Public Class Form1
         If intType = 1 Then
             txtREs = txtAdjBatt1
             cmd = "AL~ADJBATT1"
-            ' Unlike the 5.0 V path, the result of this supply call is not checked, so Lv1
-            ' continues even if setting the voltage fails.
-            SetPowerSupply(8.0, 1000)
+            ' Lv1 stops if the supply fails to reach 8.0 V. Unlike the 5.0 V path, it also runs
+            ' with the supply left out by chkTexio (code 3), the radio then being on its own 8.0 V.
+            errCode = SetPowerSupply(8.0, 1000)
+            If errCode <> 0 AndAlso errCode <> 3 Then
+                WriteText(txtREs, 2, "Power Supply Err : " & CStr(errCode), "")
+                Return 1
+            End If
 
         Else
             txtREs = txtAdjBatt2
@@ -842,6 +846,7 @@ Partial Public Class Form1
         ' RF014 OFF
         If RF014SetRfCombo(SG_Lv, dblFreqAdjRx, RF014BbType.T98Fsk4ContPn9, RF014RfOutMode.Off) <> 0 Then
             WriteText(txtBox, 2, "RF014 Error", "RF014 Error")
+            RF014SetMode(RF014Mode.TxTest)
             Return 5
         Else
             ' RF014設定
