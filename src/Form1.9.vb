@@ -72,7 +72,10 @@ Partial Public Class Form1
             Return 2
         End If
 
-        Call TMI_MoniDataQ(DeviceId, 1, MVoltage, MCurrent, MCvcc)
+        If (TMI_MoniDataQ(DeviceId, 1, MVoltage, MCurrent, MCvcc) < 0) Then
+            WriteText(txtTestCurrent, 2, "Power Supply Err", "")
+            Return 2
+        End If
         Dim strValue As String
         ' The judgement uses the value rounded to three decimals, so 0.1354 A reads "0.135" and
         ' passes the 0.135 A limit.
