@@ -310,9 +310,10 @@ Public Class R8C_CPU
                             Exit For
                         End If
                     Else
-                        ' Reached only when the port cannot be opened; the page still counts
-                        ' as progress and the loop moves on.
-                        Exit While
+                        ' Reached only when the port cannot be opened; the run stops and
+                        ' reports failure.
+                        blresult = False
+                        Exit For
                     End If
                 End While
                 '   write 1block
