@@ -274,12 +274,13 @@ Public Class serial_io
             '   check response
             intCount = port.BytesToRead()
             ' Nothing is read until the whole expected count is buffered; a partial reply at
-            ' timeout is left unread in the port.
+            ' timeout is discarded from the port once the wait ends.
             If intCount >= intRxOutCount Then
                 intCount = port.Read(RxBin, 0, intRxOutCount)
                 tm.Enabled = False
             End If
         End While
+        If intCount < intRxOutCount Then port.DiscardInBuffer()
         '   disregard echo back
         If ECHO Then
             For i = 0 To intRxCont - 1
