@@ -275,7 +275,7 @@ Partial Public Class Form1
                             k = 8
                             Exit For
                         End If
-                        If cpu(&HFFFF00 + k) <> Asc(Mid(strBuf, k + 1, 1)) Then
+                        If Len(strBuf) = k OrElse cpu(&HFFFF00 + k) <> Asc(Mid(strBuf, k + 1, 1)) Then
                             Exit For
                         End If
                     Next k
