@@ -208,6 +208,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
+        Try
         SetPowerSupply(CDbl(txtTexioInit.Text), 1000)
         btnStop.Enabled = True
 
@@ -599,8 +600,10 @@ Partial Public Class Form1
         Else
             WriteText(txtProgress, 2, "Finish adjusting(include NG)", "調整が終了しました(NG項目あり)")
         End If
-        btnStop.Enabled = False
-        ReleasePowerSupply()
+        Finally
+            btnStop.Enabled = False
+            ReleasePowerSupply()
+        End Try
     End Sub
 
     ''' <summary>
@@ -655,6 +658,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
+        Try
         SetPowerSupply(CDbl(txtTexioInit.Text), 1000)
         btnStop.Enabled = True
 
@@ -987,8 +991,10 @@ Partial Public Class Form1
         Else
             WriteText(txtProgress, 2, "Finish testing(include NG)", "検査が終了しました(NG項目あり)")
         End If
-        btnStop.Enabled = False
-        ReleasePowerSupply()
+        Finally
+            btnStop.Enabled = False
+            ReleasePowerSupply()
+        End Try
     End Sub
 
     ''' <summary>

@@ -68,6 +68,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
+        Try
         ' CDbl raises an exception for non-numeric text, before any radio command is sent.
         SetPowerSupply(CDbl(txtTexioInit.Text), 1000)
         btnStop.Enabled = True
@@ -898,9 +899,11 @@ Partial Public Class Form1
             WriteText(txtProgress, 2, "Finish testing(include NG)", "検査が終了しました(NG項目あり)")
         End If
 
-        ' The stop button is disabled and the supply released only on this completion path.
-        btnStop.Enabled = False
-        ReleasePowerSupply()
+        ' The stop button is disabled and the supply released however the run ends.
+        Finally
+            btnStop.Enabled = False
+            ReleasePowerSupply()
+        End Try
     End Sub
 #End Region
 End Class
