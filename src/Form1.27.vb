@@ -178,7 +178,11 @@ Partial Public Class Form1
             If chk(i).Checked = False Then Continue For
             WriteText(txt(i), 3, "Adjusting", "調整中")
             If sg(i) Is Nothing Then
-                SetPowerSupply(5.0, 1000)
+                If SetPowerSupply(5.0, 1000) <> 0 Then
+                    WriteText(txt(i), 2, "Power Supply Err", "")
+                    ErrTotal = 1
+                    Continue For
+                End If
             ElseIf SetRfTesterMode(IIf(i < 4, "FM", "AM"), Val(sg(i).Text) - 113, RF007RfOutMode.Mod, RF007AfGenMode.Internal, RF007State.Disable) <> 0 Then
                 WriteText(txt(i), 2, "RF007 Error", "RF007 Error")
                 ErrTotal = 1
