@@ -1,5 +1,5 @@
 /* Stand-in for TMI.dll, the control library of the Texio PW-A power supply (declarations in
- * src/Form1.44.vb). Keeps the handle, output, channel voltages and current limits, display, preset
+ * src/Form1.DeclarationsAndDllImports.vb). Keeps the handle, output, channel voltages and current limits, display, preset
  * and remote state. The monitor reads back the set voltage; the current drawn comes from the bench
  * file ($BENCH, default stubs/bench.txt; key psu_current_a, which may follow other keys as
  * psu_current_a.follows / psu_current_a.per_step), capped by the current limit (then CC).
