@@ -410,7 +410,7 @@ Exit_top:
             Dim IOstr As String
             ' The 40 I/O states are read from two fields of the reply: 24 characters from position
             ' 31, then 16 characters from position 6.
-            IOstr = Mid(strRx, 31, SOUND_STATE_BIT) + Mid(strRx, 6, 16) '6~21でこのログを返すのは731のみ2561は何が入るのかわからない
+            IOstr = Mid(strRx, 31, 24) + Mid(strRx, 6, 16) '6~21でこのログを返すのは731のみ2561は何が入るのかわからない
 
             ExpandIOstr(IOstr)
             txtIO.Text = "OK"

@@ -21,7 +21,7 @@ Partial Public Class Form1
     Private cmbMapFileListUpdating As Integer
 
     ''' <summary>
-    ''' Compared with the BMP bit-count field as the 24-bit case.
+    ''' Bytes in the state record of one sound.
     ''' </summary>
     Private Const SOUND_STATE_BIT As Integer = 24
 
@@ -149,12 +149,12 @@ Partial Public Class Form1
         End If
         'データサイズ
         lngBuff = 0
-        ' Little-endian 32-bit file-size field at bytes 2 to 5, with SOUND_NUMBER used as 256. For
+        ' Little-endian 32-bit file-size field at bytes 2 to 5. For
         ' example, 36 84 03 00 gives &H38436 = 230454, the size of a 240 × 320 24-bit file.
         lngBuff = re(5)
-        lngBuff = lngBuff * SOUND_NUMBER + re(4)
-        lngBuff = lngBuff * SOUND_NUMBER + re(3)
-        lngBuff = lngBuff * SOUND_NUMBER + re(2)
+        lngBuff = lngBuff * 256 + re(4)
+        lngBuff = lngBuff * 256 + re(3)
+        lngBuff = lngBuff * 256 + re(2)
         If Not intSize = lngBuff Then
             MsgBox("ファイルサイズの情報がおかしい")
             Return True
@@ -166,7 +166,7 @@ Partial Public Class Form1
         ElseIf re(28) = 4 And re(29) = 0 Then
             MsgBox("256色(8bit)じゃなくて16色(4bit)だ")
             Return True
-        ElseIf re(28) = SOUND_STATE_BIT And re(29) = 0 Then
+        ElseIf re(28) = 24 And re(29) = 0 Then
             intBitCount = 24
         ElseIf re(28) = 8 And re(29) = 0 Then
             intBitCount = 8
@@ -176,13 +176,13 @@ Partial Public Class Form1
         End If
         '色ビットマップデータのヘッダー始まりと横縦大きさ
         lngHeight = re(25)
-        lngHeight = lngHeight * SOUND_NUMBER + re(24)
-        lngHeight = lngHeight * SOUND_NUMBER + re(23)
-        lngHeight = lngHeight * SOUND_NUMBER + re(22)
+        lngHeight = lngHeight * 256 + re(24)
+        lngHeight = lngHeight * 256 + re(23)
+        lngHeight = lngHeight * 256 + re(22)
         lngWidth = re(21)
-        lngWidth = lngWidth * SOUND_NUMBER + re(20)
-        lngWidth = lngWidth * SOUND_NUMBER + re(19)
-        lngWidth = lngWidth * SOUND_NUMBER + re(18)
+        lngWidth = lngWidth * 256 + re(20)
+        lngWidth = lngWidth * 256 + re(19)
+        lngWidth = lngWidth * 256 + re(18)
         If intBitCount = 8 Then
             ' Row length is rounded up to a multiple of 64 bytes. For 8-bit: 240 + 63 = 303,
             ' floor(303 / 64) = 4, 4 * 64 = 256. For 24-bit: 240 * 4 + 63 = 1023, which floors to
@@ -208,9 +208,9 @@ Partial Public Class Form1
         Dim BC_DATA(0 To 1023) As Byte
         'ルックアップテーブル
         Dim offset As Integer = re(13)
-        offset = offset * SOUND_NUMBER + re(12)
-        offset = offset * SOUND_NUMBER + re(11)
-        offset = offset * SOUND_NUMBER + re(10)
+        offset = offset * 256 + re(12)
+        offset = offset * 256 + re(11)
+        offset = offset * 256 + re(10)
 
         If intBitCount = 8 Then
             bmp_h = "const unsigned char arTestLUT[] = {" & vbCrLf
@@ -248,14 +248,14 @@ Partial Public Class Form1
                 ' here.
                 For j = 0 To lngWidth - 1
                     lcdimage(i, j) = re(offset)
-                    ' For a 240-wide image lngOffsetBin is 256, so i * SOUND_NUMBER matches
+                    ' For a 240-wide image lngOffsetBin is 256, so i * 256 matches
                     ' lcdimage's row length. The 24-bit path uses 960 for the same reason.
-                    LCDDATA(i * SOUND_NUMBER + j) = re(offset)
+                    LCDDATA(i * 256 + j) = re(offset)
                     offset = offset + 1
                 Next j
                 For j = lngWidth To lngOffsetBin - 1
                     lcdimage(i, j) = 0
-                    LCDDATA(i * SOUND_NUMBER + j) = 0
+                    LCDDATA(i * 256 + j) = 0
                 Next j
             Next i
         Else
@@ -400,9 +400,9 @@ Partial Public Class Form1
         'データサイズ
         lngBuff = 0
         lngBuff = re(5)
-        lngBuff = lngBuff * SOUND_NUMBER + re(4)
-        lngBuff = lngBuff * SOUND_NUMBER + re(3)
-        lngBuff = lngBuff * SOUND_NUMBER + re(2)
+        lngBuff = lngBuff * 256 + re(4)
+        lngBuff = lngBuff * 256 + re(3)
+        lngBuff = lngBuff * 256 + re(2)
         If Not intSize = lngBuff Then
             MsgBox("ファイルサイズの情報がおかしい")
             Return True
@@ -414,8 +414,8 @@ Partial Public Class Form1
         If re(28) = 4 And re(29) = 0 Then
             intBitCount = 4
         End If
-        If re(28) = SOUND_STATE_BIT And re(29) = 0 Then
-            intBitCount = SOUND_STATE_BIT
+        If re(28) = 24 And re(29) = 0 Then
+            intBitCount = 24
         ElseIf re(28) = 8 And re(29) = 0 Then
             intBitCount = 8
         Else
@@ -424,13 +424,13 @@ Partial Public Class Form1
         End If
         '色ビットマップデータのヘッダー始まりと横縦大きさ
         lngHeight = re(25)
-        lngHeight = lngHeight * SOUND_NUMBER + re(24)
-        lngHeight = lngHeight * SOUND_NUMBER + re(23)
-        lngHeight = lngHeight * SOUND_NUMBER + re(22)
+        lngHeight = lngHeight * 256 + re(24)
+        lngHeight = lngHeight * 256 + re(23)
+        lngHeight = lngHeight * 256 + re(22)
         lngWidth = re(21)
-        lngWidth = lngWidth * SOUND_NUMBER + re(20)
-        lngWidth = lngWidth * SOUND_NUMBER + re(19)
-        lngWidth = lngWidth * SOUND_NUMBER + re(18)
+        lngWidth = lngWidth * 256 + re(20)
+        lngWidth = lngWidth * 256 + re(19)
+        lngWidth = lngWidth * 256 + re(18)
         If intBitCount = 8 Then
             lngOffsetBin = lngWidth + 63
             lngOffsetBin = Math.Floor(lngOffsetBin / 64)
@@ -447,9 +447,9 @@ Partial Public Class Form1
         Dim BC_DATA(0 To 1023) As Byte
         'ルックアップテーブル
         Dim offset As Integer = re(13)
-        offset = offset * SOUND_NUMBER + re(12)
-        offset = offset * SOUND_NUMBER + re(11)
-        offset = offset * SOUND_NUMBER + re(10)
+        offset = offset * 256 + re(12)
+        offset = offset * 256 + re(11)
+        offset = offset * 256 + re(10)
 
         If intBitCount = 8 Then
             Dim offset_tmp As Integer = offset

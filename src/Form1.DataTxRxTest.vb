@@ -334,14 +334,14 @@ Partial Public Class Form1
 
             ' The sequence byte overwrites the first pattern byte. Timer4 checks this same index
             ' 9.
-            TxBuff(9) = intTxCounter Mod SOUND_NUMBER
+            TxBuff(9) = intTxCounter Mod 256
 
             len = 9 + 256 * 2
         Else
             If (chk1100byte.Checked = True) Then
                 If (chkSameCharacter.Checked = True) Then
                     For i As Integer = 0 To 1150 - 1
-                        TxBuff(i) = intTxCounter Mod SOUND_NUMBER
+                        TxBuff(i) = intTxCounter Mod 256
                     Next
                 Else
                     For i As Integer = 0 To 512 - 1
@@ -360,7 +360,7 @@ Partial Public Class Form1
                         TxBuff(i) = "&H" & Mid(arGPS((intTxCounter Mod 64) + 1), 1 + (i - 1024) * 2, 2)
 
                     Next
-                    TxBuff(0) = intTxCounter Mod SOUND_NUMBER
+                    TxBuff(0) = intTxCounter Mod 256
                 End If
 
                 len = 1150
@@ -369,7 +369,7 @@ Partial Public Class Form1
             ElseIf (chk1024.Checked = True) Then
                 If (chkSameCharacter.Checked = True) Then
                     For i As Integer = 0 To 512 * 2 - 1
-                        TxBuff(i) = intTxCounter Mod SOUND_NUMBER
+                        TxBuff(i) = intTxCounter Mod 256
                     Next
                 Else
 
@@ -385,7 +385,7 @@ Partial Public Class Form1
 
                     ' The sequence number goes in byte 0 after the pattern fill. Mod 256 keeps it
                     ' in one byte: frame 300 carries 44.
-                    TxBuff(0) = intTxCounter Mod SOUND_NUMBER
+                    TxBuff(0) = intTxCounter Mod 256
 
                 End If
 
@@ -394,7 +394,7 @@ Partial Public Class Form1
             ElseIf (btnTxRxModeCSR.Checked = True) Then
                 If (chkSameCharacter.Checked = True) Then
                     For i As Integer = 0 To 400 - 1
-                        TxBuff(i) = intTxCounter Mod SOUND_NUMBER
+                        TxBuff(i) = intTxCounter Mod 256
                     Next
                 Else
 
@@ -402,7 +402,7 @@ Partial Public Class Form1
                         TxBuff(i) = "&H" & Mid(arGPS(intTxCounter Mod 64), 1 + i * 2, 2)
                     Next
 
-                    TxBuff(0) = intTxCounter Mod SOUND_NUMBER
+                    TxBuff(0) = intTxCounter Mod 256
                 End If
 
                 len = 400
@@ -411,14 +411,14 @@ Partial Public Class Form1
 
                 If (chkSameCharacter.Checked = True) Then
                     For i As Integer = 0 To 512 - 1
-                        TxBuff(i) = intTxCounter Mod SOUND_NUMBER
+                        TxBuff(i) = intTxCounter Mod 256
                     Next
                 Else
 
                     For i As Integer = 0 To 512 - 1
                         TxBuff(i) = "&H" & Mid(arGPS(intTxCounter Mod 64), 1 + i * 2, 2)
                     Next
-                    TxBuff(0) = intTxCounter Mod SOUND_NUMBER
+                    TxBuff(0) = intTxCounter Mod 256
 
                 End If
 
@@ -568,7 +568,7 @@ Partial Public Class Form1
         End If
 
         ' Any other value, including a repeated frame, counts as a missing frame.
-        If (Val("&H" & Mid(RxLine, nextPos, 2)) = (intRxCounter) Mod SOUND_NUMBER) Then
+        If (Val("&H" & Mid(RxLine, nextPos, 2)) = (intRxCounter) Mod 256) Then
 
             intRxCounter = intRxCounter + 1
             txtTestCounter.Text = CStr(intTxCounter) + " / " + CStr(intRxCounter)

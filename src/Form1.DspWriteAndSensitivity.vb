@@ -399,12 +399,12 @@ DONE:
             ss(6) = Asc(Mid(saddr, 5, 1))
             ss(7) = Asc(Mid(saddr, 6, 1))
 
-            If kData > SOUND_NUMBER Then
+            If kData > 256 Then
                 ' A full block copies exactly 256 bytes and advances the address by 256.
                 For iCount = 0 To 255
                     ss(8 + iCount) = binDSP(jCount + iCount)
                 Next
-                kData = kData - SOUND_NUMBER
+                kData = kData - 256
                 jCount = jCount + 256
             Else
                 For iCount = 0 To kData - 1

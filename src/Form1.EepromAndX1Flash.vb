@@ -527,7 +527,7 @@ FINE:
             ' A complete dump has four lines per page: 64 pages give 256 lines and 1024 pages give
             ' 4096. Lines matching neither pattern, such as the timestamp header, are not counted,
             ' and a repeated tag is counted twice.
-            If itemp = SOUND_NUMBER OrElse itemp = 4096 Then
+            If itemp = 256 OrElse itemp = 4096 Then
                 MessageBox.Show("読出成功", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 btnAllWrite.Enabled = True
             Else

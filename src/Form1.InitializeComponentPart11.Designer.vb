@@ -620,7 +620,7 @@ Partial Public Class Form1
         Me.GroupBox15.Controls.Add(Me.txtStopW3)
         Me.GroupBox15.Controls.Add(Me.txtStepW3)
         Me.GroupBox15.Controls.Add(Me.Label78)
-        Me.GroupBox15.Location = New System.Drawing.Point(SOUND_STATE_BIT, 345)
+        Me.GroupBox15.Location = New System.Drawing.Point(24, 345)
         Me.GroupBox15.Name = "GroupBox15"
         Me.GroupBox15.Size = New System.Drawing.Size(320, 181)
         Me.GroupBox15.TabIndex = 506
@@ -725,7 +725,7 @@ Partial Public Class Form1
         Me.Label75.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label75.Location = New System.Drawing.Point(98, 77)
         Me.Label75.Name = "Label75"
-        Me.Label75.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label75.Size = New System.Drawing.Size(20, 24)
         Me.Label75.TabIndex = 458
         Me.Label75.Text = "~"
         '
@@ -735,7 +735,7 @@ Partial Public Class Form1
         Me.Label76.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label76.Location = New System.Drawing.Point(98, 101)
         Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label76.Size = New System.Drawing.Size(20, 24)
         Me.Label76.TabIndex = 459
         Me.Label76.Text = "~"
         '
@@ -766,7 +766,7 @@ Partial Public Class Form1
         Me.Label77.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label77.Location = New System.Drawing.Point(98, 126)
         Me.Label77.Name = "Label77"
-        Me.Label77.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label77.Size = New System.Drawing.Size(20, 24)
         Me.Label77.TabIndex = 463
         Me.Label77.Text = "~"
         '
@@ -797,7 +797,7 @@ Partial Public Class Form1
         Me.Label78.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label78.Location = New System.Drawing.Point(98, 151)
         Me.Label78.Name = "Label78"
-        Me.Label78.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label78.Size = New System.Drawing.Size(20, 24)
         Me.Label78.TabIndex = 467
         Me.Label78.Text = "~"
         '
@@ -1021,7 +1021,7 @@ Partial Public Class Form1
         Me.Label63.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label63.Location = New System.Drawing.Point(96, 120)
         Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label63.Size = New System.Drawing.Size(20, 24)
         Me.Label63.TabIndex = 435
         Me.Label63.Text = "~"
         '
@@ -1031,7 +1031,7 @@ Partial Public Class Form1
         Me.Label64.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label64.Location = New System.Drawing.Point(96, 144)
         Me.Label64.Name = "Label64"
-        Me.Label64.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label64.Size = New System.Drawing.Size(20, 24)
         Me.Label64.TabIndex = 436
         Me.Label64.Text = "~"
         '
@@ -1062,7 +1062,7 @@ Partial Public Class Form1
         Me.Label65.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label65.Location = New System.Drawing.Point(96, 169)
         Me.Label65.Name = "Label65"
-        Me.Label65.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label65.Size = New System.Drawing.Size(20, 24)
         Me.Label65.TabIndex = 440
         Me.Label65.Text = "~"
         '
@@ -1093,7 +1093,7 @@ Partial Public Class Form1
         Me.Label66.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label66.Location = New System.Drawing.Point(96, 194)
         Me.Label66.Name = "Label66"
-        Me.Label66.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label66.Size = New System.Drawing.Size(20, 24)
         Me.Label66.TabIndex = 444
         Me.Label66.Text = "~"
         '
@@ -1145,7 +1145,7 @@ Partial Public Class Form1
         Me.Label67.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label67.Location = New System.Drawing.Point(96, 220)
         Me.Label67.Name = "Label67"
-        Me.Label67.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label67.Size = New System.Drawing.Size(20, 24)
         Me.Label67.TabIndex = 458
         Me.Label67.Text = "~"
         '
@@ -1155,7 +1155,7 @@ Partial Public Class Form1
         Me.Label68.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label68.Location = New System.Drawing.Point(96, 244)
         Me.Label68.Name = "Label68"
-        Me.Label68.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label68.Size = New System.Drawing.Size(20, 24)
         Me.Label68.TabIndex = 459
         Me.Label68.Text = "~"
         '
@@ -1186,7 +1186,7 @@ Partial Public Class Form1
         Me.Label69.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label69.Location = New System.Drawing.Point(96, 269)
         Me.Label69.Name = "Label69"
-        Me.Label69.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label69.Size = New System.Drawing.Size(20, 24)
         Me.Label69.TabIndex = 463
         Me.Label69.Text = "~"
         '
@@ -1217,7 +1217,7 @@ Partial Public Class Form1
         Me.Label70.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label70.Location = New System.Drawing.Point(96, 294)
         Me.Label70.Name = "Label70"
-        Me.Label70.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label70.Size = New System.Drawing.Size(20, 24)
         Me.Label70.TabIndex = 467
         Me.Label70.Text = "~"
         '
@@ -1441,7 +1441,7 @@ Partial Public Class Form1
         Me.Label55.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label55.Location = New System.Drawing.Point(96, 120)
         Me.Label55.Name = "Label55"
-        Me.Label55.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label55.Size = New System.Drawing.Size(20, 24)
         Me.Label55.TabIndex = 435
         Me.Label55.Text = "~"
         '
@@ -1451,7 +1451,7 @@ Partial Public Class Form1
         Me.Label56.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label56.Location = New System.Drawing.Point(96, 144)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label56.Size = New System.Drawing.Size(20, 24)
         Me.Label56.TabIndex = 436
         Me.Label56.Text = "~"
         '
@@ -1482,7 +1482,7 @@ Partial Public Class Form1
         Me.Label57.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label57.Location = New System.Drawing.Point(96, 169)
         Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label57.Size = New System.Drawing.Size(20, 24)
         Me.Label57.TabIndex = 440
         Me.Label57.Text = "~"
         '
@@ -1513,7 +1513,7 @@ Partial Public Class Form1
         Me.Label58.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label58.Location = New System.Drawing.Point(96, 194)
         Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label58.Size = New System.Drawing.Size(20, 24)
         Me.Label58.TabIndex = 444
         Me.Label58.Text = "~"
         '
@@ -1565,7 +1565,7 @@ Partial Public Class Form1
         Me.Label59.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label59.Location = New System.Drawing.Point(96, 220)
         Me.Label59.Name = "Label59"
-        Me.Label59.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label59.Size = New System.Drawing.Size(20, 24)
         Me.Label59.TabIndex = 458
         Me.Label59.Text = "~"
         '
@@ -1575,7 +1575,7 @@ Partial Public Class Form1
         Me.Label60.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label60.Location = New System.Drawing.Point(96, 244)
         Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(20, SOUND_STATE_BIT)
+        Me.Label60.Size = New System.Drawing.Size(20, 24)
         Me.Label60.TabIndex = 459
         Me.Label60.Text = "~"
         '

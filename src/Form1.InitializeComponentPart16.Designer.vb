@@ -19,7 +19,7 @@ Partial Class Form1
         'txtTest26Freq275
         '
         Me.txtTest26Freq275.ForeColor = System.Drawing.Color.Red
-        Me.txtTest26Freq275.Location = New System.Drawing.Point(329, SOUND_STATE_BIT)
+        Me.txtTest26Freq275.Location = New System.Drawing.Point(329, 24)
         Me.txtTest26Freq275.Name = "txtTest26Freq275"
         Me.txtTest26Freq275.Size = New System.Drawing.Size(71, 19)
         Me.txtTest26Freq275.TabIndex = 607
@@ -38,7 +38,7 @@ Partial Class Form1
         'txtTest26Freq265
         '
         Me.txtTest26Freq265.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.txtTest26Freq265.Location = New System.Drawing.Point(223, SOUND_STATE_BIT)
+        Me.txtTest26Freq265.Location = New System.Drawing.Point(223, 24)
         Me.txtTest26Freq265.Name = "txtTest26Freq265"
         Me.txtTest26Freq265.Size = New System.Drawing.Size(71, 19)
         Me.txtTest26Freq265.TabIndex = 605
@@ -57,7 +57,7 @@ Partial Class Form1
         'txtTest26Freq255
         '
         Me.txtTest26Freq255.ForeColor = System.Drawing.Color.Blue
-        Me.txtTest26Freq255.Location = New System.Drawing.Point(117, SOUND_STATE_BIT)
+        Me.txtTest26Freq255.Location = New System.Drawing.Point(117, 24)
         Me.txtTest26Freq255.Name = "txtTest26Freq255"
         Me.txtTest26Freq255.Size = New System.Drawing.Size(71, 19)
         Me.txtTest26Freq255.TabIndex = 603
@@ -94,7 +94,7 @@ Partial Class Form1
         'lblAutoSave26
         '
         Me.lblAutoSave26.AutoSize = True
-        Me.lblAutoSave26.Location = New System.Drawing.Point(32, SOUND_STATE_BIT)
+        Me.lblAutoSave26.Location = New System.Drawing.Point(32, 24)
         Me.lblAutoSave26.Name = "lblAutoSave26"
         Me.lblAutoSave26.Size = New System.Drawing.Size(57, 12)
         Me.lblAutoSave26.TabIndex = 170

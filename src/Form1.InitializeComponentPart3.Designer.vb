@@ -205,7 +205,7 @@ Partial Class Form1
         Me.txtCmd0.Location = New System.Drawing.Point(33, 35)
         Me.txtCmd0.Name = "txtCmd0"
         Me.txtCmd0.Size = New System.Drawing.Size(243, 19)
-        Me.txtCmd0.TabIndex = SOUND_STATE_BIT
+        Me.txtCmd0.TabIndex = 24
         '
         'btnCS
         '
@@ -534,7 +534,7 @@ Partial Class Form1
         Me.chk0.Location = New System.Drawing.Point(246, 52)
         Me.chk0.Name = "chk0"
         Me.chk0.Size = New System.Drawing.Size(30, 16)
-        Me.chk0.TabIndex = SOUND_STATE_BIT
+        Me.chk0.TabIndex = 24
         Me.chk0.Text = "0"
         Me.chk0.UseVisualStyleBackColor = True
         '
@@ -653,7 +653,7 @@ Partial Class Form1
         'rdoAuto
         '
         Me.rdoAuto.AutoSize = True
-        Me.rdoAuto.Location = New System.Drawing.Point(SOUND_STATE_BIT, 21)
+        Me.rdoAuto.Location = New System.Drawing.Point(24, 21)
         Me.rdoAuto.Name = "rdoAuto"
         Me.rdoAuto.Size = New System.Drawing.Size(47, 16)
         Me.rdoAuto.TabIndex = 0
@@ -1355,7 +1355,7 @@ Partial Class Form1
         Me.txtCS0x1.Location = New System.Drawing.Point(228, 45)
         Me.txtCS0x1.Name = "txtCS0x1"
         Me.txtCS0x1.Size = New System.Drawing.Size(47, 19)
-        Me.txtCS0x1.TabIndex = SOUND_STATE_BIT
+        Me.txtCS0x1.TabIndex = 24
         Me.txtCS0x1.Text = "4000"
         '
         'btnX100MOTcompare
@@ -1431,12 +1431,12 @@ Partial Class Form1
         Me.txtMOTcommentLong.Name = "txtMOTcommentLong"
         Me.txtMOTcommentLong.ReadOnly = True
         Me.txtMOTcommentLong.Size = New System.Drawing.Size(279, 19)
-        Me.txtMOTcommentLong.TabIndex = SOUND_MAX_NUMBER
+        Me.txtMOTcommentLong.TabIndex = 254
         '
         'chkSkipCPUverCheck
         '
         Me.chkSkipCPUverCheck.AutoSize = True
-        Me.chkSkipCPUverCheck.Location = New System.Drawing.Point(SOUND_STATE_BIT, 70)
+        Me.chkSkipCPUverCheck.Location = New System.Drawing.Point(24, 70)
         Me.chkSkipCPUverCheck.Name = "chkSkipCPUverCheck"
         Me.chkSkipCPUverCheck.Size = New System.Drawing.Size(70, 16)
         Me.chkSkipCPUverCheck.TabIndex = 253

@@ -202,7 +202,7 @@ Partial Class Form1
         txtFreqTestRx.Location = New System.Drawing.Point(1017, 203)
         txtFreqTestRx.Multiline = True
         txtFreqTestRx.Name = "txtFreqTestRx"
-        txtFreqTestRx.Size = New System.Drawing.Size(190, SOUND_STATE_BIT)
+        txtFreqTestRx.Size = New System.Drawing.Size(190, 24)
         txtFreqTestRx.TabIndex = 219
         txtFreqTestRx.Visible = False
         '
@@ -212,7 +212,7 @@ Partial Class Form1
         txtFreqAdjRx.Location = New System.Drawing.Point(1017, 92)
         txtFreqAdjRx.Multiline = True
         txtFreqAdjRx.Name = "txtFreqAdjRx"
-        txtFreqAdjRx.Size = New System.Drawing.Size(190, SOUND_STATE_BIT)
+        txtFreqAdjRx.Size = New System.Drawing.Size(190, 24)
         txtFreqAdjRx.TabIndex = 218
         txtFreqAdjRx.Visible = False
         '
@@ -222,7 +222,7 @@ Partial Class Form1
         txtFreqTestTx.Location = New System.Drawing.Point(1017, 145)
         txtFreqTestTx.Multiline = True
         txtFreqTestTx.Name = "txtFreqTestTx"
-        txtFreqTestTx.Size = New System.Drawing.Size(190, SOUND_STATE_BIT)
+        txtFreqTestTx.Size = New System.Drawing.Size(190, 24)
         txtFreqTestTx.TabIndex = 217
         txtFreqTestTx.Visible = False
         '
@@ -232,7 +232,7 @@ Partial Class Form1
         txtFreqAdjTx.Location = New System.Drawing.Point(1017, 43)
         txtFreqAdjTx.Multiline = True
         txtFreqAdjTx.Name = "txtFreqAdjTx"
-        txtFreqAdjTx.Size = New System.Drawing.Size(190, SOUND_STATE_BIT)
+        txtFreqAdjTx.Size = New System.Drawing.Size(190, 24)
         txtFreqAdjTx.TabIndex = 216
         txtFreqAdjTx.Visible = False
         '
@@ -251,7 +251,7 @@ Partial Class Form1
         TextBox1.BackColor = System.Drawing.Color.Blue
         TextBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         TextBox1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        TextBox1.Location = New System.Drawing.Point(SOUND_NUMBER, 555)
+        TextBox1.Location = New System.Drawing.Point(256, 555)
         TextBox1.Name = "TextBox1"
         TextBox1.ReadOnly = True
         TextBox1.Size = New System.Drawing.Size(407, 19)
@@ -303,7 +303,7 @@ Partial Class Form1
         'chkAllCh
         '
         chkAllCh.AutoSize = True
-        chkAllCh.Location = New System.Drawing.Point(SOUND_NUMBER, 81)
+        chkAllCh.Location = New System.Drawing.Point(256, 81)
         chkAllCh.Name = "chkAllCh"
         chkAllCh.Size = New System.Drawing.Size(36, 16)
         chkAllCh.TabIndex = 209
@@ -474,7 +474,7 @@ Partial Class Form1
         grpModel.Controls.Add(Me.rdoModelBU70D)
         grpModel.Controls.Add(Me.rdoModelM60)
         grpModel.Controls.Add(Me.rdoModelS70)
-        grpModel.Location = New System.Drawing.Point(SOUND_NUMBER, 563)
+        grpModel.Location = New System.Drawing.Point(256, 563)
         grpModel.Name = "grpModel"
         grpModel.Size = New System.Drawing.Size(636, 62)
         grpModel.TabIndex = 131
@@ -851,7 +851,7 @@ Partial Class Form1
         grpTest.Controls.Add(Me.chkTestPowH)
         grpTest.Controls.Add(Me.chkTestPowL)
         grpTest.Controls.Add(Me.chkTestPowM)
-        grpTest.Location = New System.Drawing.Point(SOUND_NUMBER, 101)
+        grpTest.Location = New System.Drawing.Point(256, 101)
         grpTest.Name = "grpTest"
         grpTest.Size = New System.Drawing.Size(530, 460)
         grpTest.TabIndex = 118
@@ -895,7 +895,7 @@ Partial Class Form1
         'lblAutoSave
         '
         Me.lblAutoSave.AutoSize = True
-        Me.lblAutoSave.Location = New System.Drawing.Point(32, SOUND_STATE_BIT)
+        Me.lblAutoSave.Location = New System.Drawing.Point(32, 24)
         Me.lblAutoSave.Name = "lblAutoSave"
         Me.lblAutoSave.Size = New System.Drawing.Size(57, 12)
         Me.lblAutoSave.TabIndex = 170

@@ -218,7 +218,7 @@ Partial Class Form1
         'chkAdjAGCstop
         '
         Me.chkAdjAGCstop.AutoSize = True
-        Me.chkAdjAGCstop.Location = New System.Drawing.Point(SOUND_STATE_BIT, 217)
+        Me.chkAdjAGCstop.Location = New System.Drawing.Point(24, 217)
         Me.chkAdjAGCstop.Name = "chkAdjAGCstop"
         Me.chkAdjAGCstop.Size = New System.Drawing.Size(66, 16)
         Me.chkAdjAGCstop.TabIndex = 132
@@ -546,7 +546,7 @@ Partial Class Form1
         Me.txt014dev.Location = New System.Drawing.Point(923, 116)
         Me.txt014dev.Multiline = True
         Me.txt014dev.Name = "txt014dev"
-        Me.txt014dev.Size = New System.Drawing.Size(88, SOUND_STATE_BIT)
+        Me.txt014dev.Size = New System.Drawing.Size(88, 24)
         Me.txt014dev.TabIndex = 56
         Me.txt014dev.Visible = False
         '
@@ -555,7 +555,7 @@ Partial Class Form1
         Me.txt014fskErr.Location = New System.Drawing.Point(923, 86)
         Me.txt014fskErr.Multiline = True
         Me.txt014fskErr.Name = "txt014fskErr"
-        Me.txt014fskErr.Size = New System.Drawing.Size(88, SOUND_STATE_BIT)
+        Me.txt014fskErr.Size = New System.Drawing.Size(88, 24)
         Me.txt014fskErr.TabIndex = 55
         Me.txt014fskErr.Visible = False
         '
@@ -564,7 +564,7 @@ Partial Class Form1
         Me.txt014Pow.Location = New System.Drawing.Point(923, 56)
         Me.txt014Pow.Multiline = True
         Me.txt014Pow.Name = "txt014Pow"
-        Me.txt014Pow.Size = New System.Drawing.Size(88, SOUND_STATE_BIT)
+        Me.txt014Pow.Size = New System.Drawing.Size(88, 24)
         Me.txt014Pow.TabIndex = 54
         Me.txt014Pow.Visible = False
         '
@@ -580,7 +580,7 @@ Partial Class Form1
         Me.txt014freq.Location = New System.Drawing.Point(923, 26)
         Me.txt014freq.Multiline = True
         Me.txt014freq.Name = "txt014freq"
-        Me.txt014freq.Size = New System.Drawing.Size(88, SOUND_STATE_BIT)
+        Me.txt014freq.Size = New System.Drawing.Size(88, 24)
         Me.txt014freq.TabIndex = 52
         Me.txt014freq.Visible = False
         '
@@ -844,7 +844,7 @@ Partial Class Form1
         'txtMaxDelay
         '
         Me.txtMaxDelay.Enabled = False
-        Me.txtMaxDelay.Location = New System.Drawing.Point(272, SOUND_MAX_NUMBER)
+        Me.txtMaxDelay.Location = New System.Drawing.Point(272, 254)
         Me.txtMaxDelay.MaxLength = 3
         Me.txtMaxDelay.Name = "txtMaxDelay"
         Me.txtMaxDelay.Size = New System.Drawing.Size(40, 19)

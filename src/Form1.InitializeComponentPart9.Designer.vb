@@ -419,7 +419,7 @@ Partial Class Form1
         Me.lblDSP48.Location = New System.Drawing.Point(1126, 408)
         Me.lblDSP48.Name = "lblDSP48"
         Me.lblDSP48.Size = New System.Drawing.Size(45, 13)
-        Me.lblDSP48.TabIndex = SOUND_NUMBER
+        Me.lblDSP48.TabIndex = 256
         Me.lblDSP48.Text = "DSP48"
         '
         'txtDSP48
@@ -437,7 +437,7 @@ Partial Class Form1
         Me.btnEMS87WNC.Location = New System.Drawing.Point(1009, 133)
         Me.btnEMS87WNC.Name = "btnEMS87WNC"
         Me.btnEMS87WNC.Size = New System.Drawing.Size(156, 49)
-        Me.btnEMS87WNC.TabIndex = SOUND_MAX_NUMBER
+        Me.btnEMS87WNC.TabIndex = 254
         Me.btnEMS87WNC.Text = "EMS87WNC"
         Me.btnEMS87WNC.UseVisualStyleBackColor = False
         '
@@ -841,7 +841,7 @@ Partial Class Form1
         '
         'btnBTportReset
         '
-        Me.btnBTportReset.Location = New System.Drawing.Point(SOUND_STATE_BIT, 553)
+        Me.btnBTportReset.Location = New System.Drawing.Point(24, 553)
         Me.btnBTportReset.Name = "btnBTportReset"
         Me.btnBTportReset.Size = New System.Drawing.Size(85, 23)
         Me.btnBTportReset.TabIndex = 208
@@ -921,7 +921,7 @@ Partial Class Form1
         'txtVoxThresh
         '
         Me.txtVoxThresh.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txtVoxThresh.Location = New System.Drawing.Point(SOUND_STATE_BIT, 190)
+        Me.txtVoxThresh.Location = New System.Drawing.Point(24, 190)
         Me.txtVoxThresh.MaxLength = 0
         Me.txtVoxThresh.Name = "txtVoxThresh"
         Me.txtVoxThresh.Size = New System.Drawing.Size(97, 28)
@@ -931,7 +931,7 @@ Partial Class Form1
         'btnBTvox
         '
         Me.btnBTvox.Font = New System.Drawing.Font("MS UI Gothic", 27.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btnBTvox.Location = New System.Drawing.Point(SOUND_STATE_BIT, 105)
+        Me.btnBTvox.Location = New System.Drawing.Point(24, 105)
         Me.btnBTvox.Name = "btnBTvox"
         Me.btnBTvox.Size = New System.Drawing.Size(321, 79)
         Me.btnBTvox.TabIndex = 193
@@ -952,7 +952,7 @@ Partial Class Form1
         'btnBTpairing
         '
         Me.btnBTpairing.Font = New System.Drawing.Font("MS UI Gothic", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btnBTpairing.Location = New System.Drawing.Point(SOUND_STATE_BIT, 20)
+        Me.btnBTpairing.Location = New System.Drawing.Point(24, 20)
         Me.btnBTpairing.Name = "btnBTpairing"
         Me.btnBTpairing.Size = New System.Drawing.Size(349, 79)
         Me.btnBTpairing.TabIndex = 191
@@ -995,7 +995,7 @@ Partial Class Form1
         'txtBTreply
         '
         Me.txtBTreply.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txtBTreply.Location = New System.Drawing.Point(SOUND_STATE_BIT, 519)
+        Me.txtBTreply.Location = New System.Drawing.Point(24, 519)
         Me.txtBTreply.MaxLength = 0
         Me.txtBTreply.Name = "txtBTreply"
         Me.txtBTreply.Size = New System.Drawing.Size(190, 28)
@@ -1346,7 +1346,7 @@ Partial Class Form1
         Me.btnALLCDB1W.Location = New System.Drawing.Point(345, 499)
         Me.btnALLCDB1W.Name = "btnALLCDB1W"
         Me.btnALLCDB1W.Size = New System.Drawing.Size(74, 28)
-        Me.btnALLCDB1W.TabIndex = SOUND_NUMBER
+        Me.btnALLCDB1W.TabIndex = 256
         Me.btnALLCDB1W.Text = "Set LCD"
         Me.btnALLCDB1W.UseVisualStyleBackColor = True
         '

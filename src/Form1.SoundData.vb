@@ -291,7 +291,7 @@ OpenEndProc: '終了処理ロジック
                     SoundReadState(7 + (i - 1)) = (Asc(Microsoft.VisualBasic.Mid(RdTitle, i, 1))) And &HFF
                 Next i
             End If
-            SoundReadState(17) = (DataSum >> SOUND_STATE_BIT) And &HFF
+            SoundReadState(17) = (DataSum >> 24) And &HFF
             SoundReadState(18) = (DataSum >> 16) And &HFF
             SoundReadState(19) = (DataSum >> 8) And &HFF
             SoundReadState(20) = (DataSum >> 0) And &HFF
@@ -311,14 +311,14 @@ OpenEndProc: '終了処理ロジック
             Next i
 
             temp = 0
-            temp = temp + SoundReadState(17) : temp = temp * SOUND_NUMBER + SoundReadState(18)
-            temp = temp * SOUND_NUMBER + SoundReadState(19) : temp = temp * SOUND_NUMBER + SoundReadState(20)
+            temp = temp + SoundReadState(17) : temp = temp * 256 + SoundReadState(18)
+            temp = temp * 256 + SoundReadState(19) : temp = temp * 256 + SoundReadState(20)
             ' SoundSetSum totals every loaded data byte and is compared with the device in
             ' SoundReadSum; SoundStateSum totals the record checksums for setSoundCode.
             SoundSetSum = SoundSetSum + DataSum
 
             temp = 0
-            temp = temp + SoundReadState(22) : temp = temp * SOUND_NUMBER + SoundReadState(23)
+            temp = temp + SoundReadState(22) : temp = temp * 256 + SoundReadState(23)
             SoundStateSum = SoundStateSum + temp
 
             setSoundText(SoundSetNumber, RdTitle)
@@ -729,7 +729,7 @@ comEndProc:
                         For n = 0 To 21
                             wNumber = wNumber + InBuff(stim + n)
                         Next n
-                        sNumber = InBuff(stim + 22) * SOUND_NUMBER + InBuff(stim + 23)
+                        sNumber = InBuff(stim + 22) * 256 + InBuff(stim + 23)
                         If wNumber <> sNumber Then
                             GoTo SoundConectError
                         Else

@@ -286,7 +286,7 @@ ExitSub:
         strCmd = strCmd & Hex(SoundFlashSize \ &H100000 Mod &H10S)
         strCmd = strCmd & Hex(SoundFlashSize \ &H10000 Mod &H10S)
         strCmd = strCmd & Hex(SoundFlashSize \ &H1000 Mod &H10S)
-        strCmd = strCmd & Hex(SoundFlashSize \ SOUND_NUMBER Mod &H10S)
+        strCmd = strCmd & Hex(SoundFlashSize \ &H100 Mod &H10S)
         strCmd = strCmd & Hex(SoundFlashSize \ &H10 Mod &H10S)
         strCmd = strCmd & Hex(SoundFlashSize \ &H1 Mod &H10S)
         ' For example, SoundNumber = 37 gives "25".
