@@ -705,10 +705,10 @@ Exit_top:
             Dim tmpstr As String
             tmpstr = "AL"
             If sio.SioSendData(tmpstr, 2000) <> "OK" Then
-                WriteText(txtProgress, Level.Level8, "Data save failed.", "データの保存に失敗しました")
+                WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
             End If
         Else
-            WriteText(txtProgress, Level.Level8, "Data save failed.", "データの保存に失敗しました")
+            WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
         End If
 
 

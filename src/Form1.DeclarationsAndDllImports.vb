@@ -161,11 +161,6 @@ Partial Public Class Form1
     Private OutBuff1() As Byte
     Private OutBuff2() As Byte
 
-    ' WriteText state of the debug save message (2 = Error)
-    Private Enum Level
-        Level8 = 2
-    End Enum
-
     '-----------------------------------
     ' TEXIO PW-A (TMI.dll)
     '-----------------------------------

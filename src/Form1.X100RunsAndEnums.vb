@@ -161,7 +161,7 @@ Partial Public Class Form1
 
         If chkX100adjAndTest.Checked = True Then
 
-            WriteText(txtProgress, REP.NG, "検査モードに移行", "")
+            WriteText(txtProgress, 3, "検査モードに移行", "")
 
             ' RunX100testProc repeats the field, model, OTP and version steps, so they run twice
             ' on this path.
@@ -174,7 +174,7 @@ Partial Public Class Form1
             strRx = sio.SioSendData(strCmd, 200)
             ' Rounded to whole seconds, e.g. 12.6 s shows as "13秒".
             lblTestElapsedTime.Text = (Date.Now - StartTime).TotalSeconds.ToString("f0") & "秒"
-            WriteText(txtProgress, REP.OK, "調整終了", "")
+            WriteText(txtProgress, 0, "調整終了", "")
             MessageBox.Show("調整終了",
             Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             SetX100factButton(True)
@@ -299,13 +299,13 @@ Partial Public Class Form1
         If txtProgress.Text <> "検査終了" Then
             ' Completion is judged only by the progress box reading exactly "検査終了"; any other text
             ' here counts as an interruption.
-            WriteText(txtProgress, REP.X100_NG, "検査中断", "")
+            WriteText(txtProgress, 2, "検査中断", "")
             MessageBox.Show("中断した", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             If BpProg = REP.ABORT Then  ' OKボタンで検査終了となった場合
                 MessageBox.Show("中断した", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ElseIf BpProg = REP.NON_035 Then
-                WriteText(txtProgress, REP.X100_NG, "RF035が見つからん", "")
+                WriteText(txtProgress, 2, "RF035が見つからん", "")
                 MessageBox.Show("RF035が見つからん", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
                 If chkAutoSaveX100.Checked = True Then
@@ -315,19 +315,19 @@ Partial Public Class Form1
                         ' Saving waits 2000 ms instead of 200; either save failure returns early,
                         ' skipping the elapsed time and AL~BEEPSTOP.
                         If sio.SioSendData(strCmd, 2000) <> "OK" Then
-                            WriteText(txtProgress, REP.X100_NG, "Data save failed.", "データの保存に失敗しました")
+                            WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
                             Return REP.DATA_SAVE_NG
                         End If
                     Else
                         ' An empty result string counts as a failed save, and nothing is sent.
-                        WriteText(txtProgress, REP.X100_NG, "Data save failed.", "データの保存に失敗しました")
+                        WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
                         Return REP.DATA_SAVE_NG
                     End If
                 End If
 
                 lblTestElapsedTime.Text = (Date.Now - StartTime).TotalSeconds.ToString("f0") & "秒"
 
-                WriteText(txtProgress, REP.NON_035, "検査終了", "")
+                WriteText(txtProgress, 1, "検査終了", "")
 
                 ' 0= 検査項目番号
                 ' start from 4
@@ -337,7 +337,7 @@ Partial Public Class Form1
                     ' first such item ends the scan.
                     If Regex.IsMatch(txtX100test(i).Text, "\[NG\]") Then
                         If chkX100test(i).Checked = True Then
-                            WriteText(txtProgress, REP.X100_NG, "検査終了(NGあり)", "")
+                            WriteText(txtProgress, 2, "検査終了(NGあり)", "")
                             Exit For
                         End If
                     End If
