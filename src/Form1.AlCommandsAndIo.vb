@@ -558,7 +558,7 @@ Exit_top:
     Private Sub btn2571txt2c_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2571txt2c.Click
         Dim StrtoAdd As String
         Dim i, j As Integer
-        Dim md5val As Long
+        Dim regValue As Long
         Dim objEnc As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
         Dim H_to_forAdd As String = "D:\al\2571preset.h"
         Dim StrsIN(999) As String
@@ -615,10 +615,10 @@ Exit_top:
 
                     StrtoAdd = "const unsigned long ar2571preset_" + StrsIN(i) & "[] = {" & vbCrLf & vbTab
                     For j = 0 To 43
-                        md5val = Int(str2571(j))
+                        regValue = Int(str2571(j))
                         ' Values are written as "0x" plus lowercase hex, padded to 6 digits. For
                         ' example, 4660 becomes 0x001234.
-                        str2571(j) = "0x" & Convert.ToString(md5val, 16).PadLeft(6, "0"c)
+                        str2571(j) = "0x" & Convert.ToString(regValue, 16).PadLeft(6, "0"c)
                         StrtoAdd = StrtoAdd + str2571(j) & ", "
                         ' The line breaks after the 22nd value, so the 44 values fill two rows of
                         ' 22.

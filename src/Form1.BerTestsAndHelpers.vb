@@ -17,7 +17,7 @@ Partial Public Class Form1
         Dim SG_Gain As Double
         Dim dblBER As Double
         Dim dblSens As Double
-        Dim CheckByte As String
+        Dim strPrevResult As String
         Dim fForced31ch As Boolean
 
 
@@ -33,7 +33,7 @@ Partial Public Class Form1
         If forceCH31 = True Then
             ' The previous text and the red state must both be read before WriteText below
             ' overwrites them; they carry an earlier result into the forced 31ch report.
-            CheckByte = txtBox.Text
+            strPrevResult = txtBox.Text
             If txtBox.BackColor = Color.Red Then
                 fForced31ch = True
             Else
@@ -231,7 +231,7 @@ Partial Public Class Form1
                 Else
                     If forceCH31 = True Then
                         If (dblSens >= 2.0) Then
-                            WriteText(txtBox, 2, CheckByte & " / " & CStr(dblSens) & "dB")
+                            WriteText(txtBox, 2, strPrevResult & " / " & CStr(dblSens) & "dB")
                             Return 9
                         End If
                     Else
@@ -263,7 +263,7 @@ Partial Public Class Form1
                 ElseIf rdoModelM60.Checked = True OrElse rdoModelM61.Checked = True OrElse rdoModelM62.Checked = True OrElse rdoModelM80.Checked = True Then
                     If forceCH31 = True Then
                         If (dblSens >= -1.5) Then
-                            WriteText(txtBox, 2, CheckByte & " / " & CStr(dblSens) & "dB")
+                            WriteText(txtBox, 2, strPrevResult & " / " & CStr(dblSens) & "dB")
                             Return 9
                         End If
                     Else
@@ -279,9 +279,9 @@ Partial Public Class Form1
             ' and the earlier text is kept in front of the new value.
             If forceCH31 = True Then
                 If fForced31ch = True Then
-                    WriteText(txtBox, 2, CheckByte & " / " & CStr(dblSens) & "dB")
+                    WriteText(txtBox, 2, strPrevResult & " / " & CStr(dblSens) & "dB")
                 Else
-                    WriteText(txtBox, 1, CheckByte & " / " & CStr(dblSens) & "dB")
+                    WriteText(txtBox, 1, strPrevResult & " / " & CStr(dblSens) & "dB")
                 End If
             Else
                 WriteText(txtBox, 1, CStr(dblSens) & "dB")

@@ -179,12 +179,12 @@ fin:
     End Sub
 
     Private Sub btnBTcb_Click(sender As System.Object, e As System.EventArgs) Handles btnBTcb.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
 
         EnableOrDisableButton(False)
         ' Polling also uses sio, so it is stopped while these commands run. The earlier state is
         ' restored at fin.
-        OldCondBTHFPDEBUG = Timer2.Enabled   ''Enabled情況退避
+        blnTimerEnabled = Timer2.Enabled   ''Enabled情況退避
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -218,18 +218,18 @@ err:
         MsgBox("ERR")
 
 fin:
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
 
     End Sub
 
     Private Sub btnBTvox_Click(sender As System.Object, e As System.EventArgs) Handles btnBTvox.Click
-        Dim OldCondBTHFPDEBUG As Boolean  ''Timer2.Enabledないデータ退避用
+        Dim blnTimerEnabled As Boolean  ''Timer2.Enabledないデータ退避用
         Dim z As String
         Dim i As Integer              '失敗時5回ループ用
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled   ''Enabled情況退避
+        blnTimerEnabled = Timer2.Enabled   ''Enabled情況退避
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -289,16 +289,16 @@ err:
         MsgBox("ERR")
 
 fin:
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
 
     End Sub
 
     Private Sub btnReadVoxThresh_Click(sender As System.Object, e As System.EventArgs) Handles btnReadVoxThresh.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled   ''Enabled情況退避
+        blnTimerEnabled = Timer2.Enabled   ''Enabled情況退避
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -321,16 +321,16 @@ fin:
 err:
         MsgBox("ERR")
 fin:
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
 
     End Sub
 
     Private Sub btnWriteVoxThresh_Click(sender As System.Object, e As System.EventArgs) Handles btnWriteVoxThresh.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled   ''Enabled情況退避
+        blnTimerEnabled = Timer2.Enabled   ''Enabled情況退避
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -351,18 +351,18 @@ fin:
 err:
         MsgBox("ERR")
 fin:
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
 
     End Sub
 
     Private Sub btnHSbtClear_Click(sender As System.Object, e As System.EventArgs) Handles btnHSbtClear.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
         Dim i As Integer
         Dim j As Integer
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled
+        blnTimerEnabled = Timer2.Enabled
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -438,7 +438,7 @@ fin:
         sio.SioClose()
         sio4.SioClose()
         sio.BAUD_RATE = cmbBaud.SelectedItem
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
     End Sub
 
@@ -498,7 +498,7 @@ fin:
 
 
     Private Sub btnBTserialSave_Click(sender As Object, e As System.EventArgs) Handles btnBTserialSave.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
         Dim strNo As String         ''書込文字列
         Dim i As Integer
         Dim j As Integer
@@ -514,11 +514,11 @@ fin:
         Dim strLocalEncoding = Encoding.GetEncoding("shift_jis")
 
         Dim strMessage As String
-        Dim av As String
+        Dim strLogFile As String
         Dim strInfo As String
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled
+        blnTimerEnabled = Timer2.Enabled
 
         strMessage = "失敗(保存)"
         ' This check runs before polling is stopped, so fin restores Timer2 unchanged.
@@ -613,20 +613,20 @@ fin:
                 ' The address must be "2442BC" plus six hex digits, 12 characters in all, unless
                 ' chkIgnore2442BC is checked.
                 If Regex.IsMatch(strEchoBackVersionMessage, "^2442BC[0-9A-Fa-f]{6}$") OrElse chkIgnore2442BC.Checked Then
-                    av = txtBTserialSaveFile.Text
+                    strLogFile = txtBTserialSaveFile.Text
                     strNo = txtBTserial.Text
                     Try
-                        If System.IO.File.Exists(av) Then
+                        If System.IO.File.Exists(strLogFile) Then
 
                             ' When CheckCsvFile returns True, nothing is appended here.
-                            If CheckCsvFile(av, strNo, strEchoBackVersionMessage) Then
+                            If CheckCsvFile(strLogFile, strNo, strEchoBackVersionMessage) Then
 
                                 GoTo fin
                             End If
 
                         Else
                             ' A new file starts with the heading line before any record.
-                            System.IO.File.AppendAllText(av, strBTfileHeading & vbCrLf, strLocalEncoding)
+                            System.IO.File.AppendAllText(strLogFile, strBTfileHeading & vbCrLf, strLocalEncoding)
                         End If
                         ' The name is read again after a possible rename, so the logged name
                         ' carries the serial.
@@ -645,8 +645,8 @@ fin:
                         ' Record fields are name, version, serial, address and date as yyyy/MM/dd,
                         ' separated by commas.
                         strInfo = strHFname & "," & strVersion & "," & strNo & "," & strEchoBackVersionMessage & "," & Date.Now.ToString("yyyy\/MM\/dd")
-                        System.IO.File.AppendAllText(av, strInfo, strLocalEncoding)
-                        System.IO.File.AppendAllText(av, vbCrLf, strLocalEncoding)
+                        System.IO.File.AppendAllText(strLogFile, strInfo, strLocalEncoding)
+                        System.IO.File.AppendAllText(strLogFile, vbCrLf, strLocalEncoding)
                         If strVersion = "" Then
                             MessageBox.Show("保存成功(version不明)" & " [" & strInfo & "]", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Else
@@ -692,7 +692,7 @@ fin:
         End If
         sio4.SioClose()
         sio.BAUD_RATE = cmbBaud.SelectedItem
-        Timer2.Enabled = OldCondBTHFPDEBUG   ''Enabled戻し
+        Timer2.Enabled = blnTimerEnabled   ''Enabled戻し
 
         EnableOrDisableButton(True)
 
@@ -704,10 +704,10 @@ fin:
 
 
     Private Sub btnBTportReset_Click(sender As System.Object, e As System.EventArgs) Handles btnBTportReset.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled   ''Enabled情況退避
+        blnTimerEnabled = Timer2.Enabled   ''Enabled情況退避
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -726,7 +726,7 @@ err:
         MsgBox("ERR")
 
 fin:
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
 
     End Sub
@@ -758,10 +758,10 @@ fin:
     End Sub
 
     Private Sub btnReadChan_Click(sender As System.Object, e As System.EventArgs) Handles btnReadChan.Click
-        Dim OldCondBTHFPDEBUG As Boolean
+        Dim blnTimerEnabled As Boolean
 
         EnableOrDisableButton(False)
-        OldCondBTHFPDEBUG = Timer2.Enabled   ''Enabled情況退避
+        blnTimerEnabled = Timer2.Enabled   ''Enabled情況退避
         If Timer2.Enabled Then
             Timer2.Enabled = False
             Wait(150)
@@ -798,7 +798,7 @@ fin:
 err:
         MsgBox("ERR")
 fin:
-        Timer2.Enabled = OldCondBTHFPDEBUG
+        Timer2.Enabled = blnTimerEnabled
         EnableOrDisableButton(True)
 
     End Sub

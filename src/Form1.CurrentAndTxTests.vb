@@ -463,9 +463,9 @@ Partial Public Class Form1
             minus1TextBox = txtMinus1BT
         End If
 
-        Dim baudRate As Double = 315
+        Dim symbolDeviation As Double = 315
         ' Only mode "CSR" uses 260. Every other mode, "260" included, is judged against 315.
-        If mode = "CSR" Then baudRate = 260
+        If mode = "CSR" Then symbolDeviation = 260
 
         WriteText(plusTextBox, 3, "Testing", "検査中") 'テスト中
         If (RF014SetMode(RF014Mode.TxTest) <> 0) Then
@@ -551,8 +551,8 @@ Partial Public Class Form1
             ' three integer digits: 945.126 becomes "945.13". The judgement below uses this text,
             ' not the raw value.
             Dim strtmp As String = Mid(txMonEx.Plus3SymbolDeviation + 0.005, 1, 6)
-            ' With baudRate 315, the +3 symbol passes from 897.75 to 992.25, both ends included.
-            If Val(strtmp) < baudRate * 3 * 0.95 Or Val(strtmp) > baudRate * 3 * 1.05 Then
+            ' With symbolDeviation 315, the +3 symbol passes from 897.75 to 992.25, both ends included.
+            If Val(strtmp) < symbolDeviation * 3 * 0.95 Or Val(strtmp) > symbolDeviation * 3 * 1.05 Then
                 WriteText(plus3TextBox, 2, strtmp, "") '-Judge 1 error
             Else
                 WriteText(plus3TextBox, 1, strtmp, "")   '-Success
@@ -563,8 +563,8 @@ Partial Public Class Form1
             WriteText(plus1TextBox, 4, "---", "") 'skip
         Else
             Dim strtmp As String = Mid(txMonEx.Plus1SymbolDeviation + 0.005, 1, 6)
-            ' With baudRate 315, the +1 symbol passes from 299.25 to 330.75, both ends included.
-            If Val(strtmp) < baudRate * 0.95 Or Val(strtmp) > baudRate * 1.05 Then
+            ' With symbolDeviation 315, the +1 symbol passes from 299.25 to 330.75, both ends included.
+            If Val(strtmp) < symbolDeviation * 0.95 Or Val(strtmp) > symbolDeviation * 1.05 Then
                 WriteText(plus1TextBox, 2, strtmp, "") '-Judge 1 error
             Else
                 WriteText(plus1TextBox, 1, strtmp, "")   '-Success
@@ -577,8 +577,8 @@ Partial Public Class Form1
             ' Seven characters leave room for the minus sign: -315.126 minus 0.005 gives
             ' "-315.13".
             Dim strtmp As String = Mid(txMonEx.Minus1SymbolDeviation - 0.005, 1, 7)
-            ' This mirrors the +1 window: with baudRate 315, values from -330.75 to -299.25 pass.
-            If Val(strtmp) > baudRate * -0.95 Or Val(strtmp) < baudRate * -1.05 Then
+            ' This mirrors the +1 window: with symbolDeviation 315, values from -330.75 to -299.25 pass.
+            If Val(strtmp) > symbolDeviation * -0.95 Or Val(strtmp) < symbolDeviation * -1.05 Then
                 WriteText(minus1TextBox, 2, strtmp, "") '-Judge 1 error
             Else
                 WriteText(minus1TextBox, 1, strtmp, "")   '-Success
@@ -589,8 +589,8 @@ Partial Public Class Form1
             WriteText(minus3TextBox, 4, "---", "") 'skip
         Else
             Dim strtmp As String = Mid(txMonEx.Minus3SymbolDeviation - 0.005, 1, 7)
-            ' With baudRate 315, values from -992.25 to -897.75 pass.
-            If Val(strtmp) > baudRate * 3 * -0.95 Or Val(strtmp) < baudRate * 3 * -1.05 Then
+            ' With symbolDeviation 315, values from -992.25 to -897.75 pass.
+            If Val(strtmp) > symbolDeviation * 3 * -0.95 Or Val(strtmp) < symbolDeviation * 3 * -1.05 Then
                 WriteText(minus3TextBox, 2, strtmp, "") '-Judge 1 error
             Else
                 WriteText(minus3TextBox, 1, strtmp, "")   '-Success

@@ -322,7 +322,7 @@ FlashGaiyou_End:
         Dim i As Integer
         Dim str As String
         Dim byteData() As Byte = {0, 0}
-        Dim bNew As Boolean
+        Dim timerWasEnabled As Boolean
 
         ' An empty command sends nothing. This includes a line in which the head filter found no
         ' keyword.
@@ -332,7 +332,7 @@ FlashGaiyou_End:
 
         ' Timer2 is paused for the exchange. Its earlier state is restored at the end, on the
         ' error path too.
-        bNew = Timer2.Enabled '現在の状態を記憶
+        timerWasEnabled = Timer2.Enabled '現在の状態を記憶
         If Timer2.Enabled Then 'timer中だったら一旦止める
             Timer2.Enabled = False
             Wait(150)
@@ -379,7 +379,7 @@ SendCommandSub_Err:
         End If
 
         SetControl(True)
-        Timer2.Enabled = bNew '記憶した状態を復元
+        Timer2.Enabled = timerWasEnabled '記憶した状態を復元
     End Sub
 
     Private Sub cmbComm1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmbComm1.MouseDown, cmbCom3.MouseDown, cmbCom2.MouseDown, cmbCommBT.MouseDown
@@ -623,7 +623,7 @@ SendCommandSub_Err:
         Dim i As Long
         Dim enc As Encoding = Encoding.GetEncoding("shift_jis")
         Dim iMaxLine(2) As Integer
-        Dim iPrmMax As Integer
+        Dim iMinLine As Integer
         Dim strData1() As String, strData2() As String, strData3() As String
 
         File_Check = ""
@@ -670,10 +670,10 @@ SendCommandSub_Err:
                 ' Files of different length are compared up to the shorter one. If that part
                 ' matches, the reported line is one past it. A pair with an empty or missing file
                 ' adds nothing.
-                iPrmMax = iMaxLine(0)
-                If iMaxLine(1) < iPrmMax Then iPrmMax = iMaxLine(1)
-                If iPrmMax > 0 Then
-                    For i = 0 To iPrmMax - 1
+                iMinLine = iMaxLine(0)
+                If iMaxLine(1) < iMinLine Then iMinLine = iMaxLine(1)
+                If iMinLine > 0 Then
+                    For i = 0 To iMinLine - 1
                         If strData1(i) <> strData2(i) Then Exit For
                     Next
                     File_Check = File_Check & "S70<>M80@" & i + 1 & " / "
@@ -690,10 +690,10 @@ SendCommandSub_Err:
                     File_Check = File_Check & "M80<>M60@" & i + 1 & " / "
                 End If
             Else
-                iPrmMax = iMaxLine(1)
-                If iMaxLine(2) < iPrmMax Then iPrmMax = iMaxLine(2)
-                If iPrmMax > 0 Then
-                    For i = 0 To iPrmMax - 1
+                iMinLine = iMaxLine(1)
+                If iMaxLine(2) < iMinLine Then iMinLine = iMaxLine(2)
+                If iMinLine > 0 Then
+                    For i = 0 To iMinLine - 1
                         If strData2(i) <> strData3(i) Then Exit For
                     Next
                     File_Check = File_Check & "M80<>M60@" & i + 1 & " / "
@@ -710,10 +710,10 @@ SendCommandSub_Err:
                     File_Check = File_Check & "S70<>M60@" & i + 1 & " / "
                 End If
             Else
-                iPrmMax = iMaxLine(0)
-                If iMaxLine(2) < iPrmMax Then iPrmMax = iMaxLine(2)
-                If iPrmMax > 0 Then
-                    For i = 0 To iPrmMax - 1
+                iMinLine = iMaxLine(0)
+                If iMaxLine(2) < iMinLine Then iMinLine = iMaxLine(2)
+                If iMinLine > 0 Then
+                    For i = 0 To iMinLine - 1
                         If strData1(i) <> strData3(i) Then Exit For
                     Next
                     File_Check = File_Check & "S70<>M60@" & i + 1 & " / "

@@ -173,7 +173,7 @@ Partial Public Class Form1
         Dim boIsDSPDiffScreen As Boolean = True
         'CPUソフト書き換え開始前のデフォルト値
         Dim boIsCPUDiffScreen As Boolean = True
-        Dim chk210 As Boolean
+        Dim skipFontCleared As Boolean
 
         lblUpdateTime.Text = ""
         ' Start time for the elapsed seconds shown when everything finishes.
@@ -219,7 +219,7 @@ Partial Public Class Form1
             GoTo DspProc
         Else
             lblUpdateProgress.Text = "CPU書換開始"
-            chk210 = False
+            skipFontCleared = False
 
             txtFlash.Text = ""
 
@@ -231,14 +231,14 @@ Partial Public Class Form1
                 If chkSkipFont.Checked Then
                     strBuf = sio.SioSendData("AL~ROMFFF80000R", 200)
                     ' All 64 bytes at F80000 must equal the device's ROM read-back for k to reach
-                    ' 64. Any difference clears skip-font so the fonts get written. chk210 makes
+                    ' 64. Any difference clears skip-font so the fonts get written. skipFontCleared makes
                     ' PENDING tick the box again afterwards.
                     For k = 0 To 63
                         If Val(cpu(&HF80000 + k)) <> Val("&H" & Mid(strBuf, 1 + k * 2, 2)) Then Exit For
                     Next
                     If k <> 64 Then
                         chkSkipFont.Checked = False
-                        chk210 = True
+                        skipFontCleared = True
                     End If
                 End If
 
@@ -251,7 +251,7 @@ Partial Public Class Form1
                     Next
                     If k <> 4 Then
                         chkSkipFont.Checked = False
-                        chk210 = True
+                        skipFontCleared = True
                     End If
                 End If
             End If
@@ -401,7 +401,7 @@ PENDING:
 
         PG.Visible = False
         ' The skip-font box is ticked again only when the ROM comparison cleared it.
-        If chk210 Then chkSkipFont.Checked = True
+        If skipFontCleared Then chkSkipFont.Checked = True
 
         SetControl(True)
 
@@ -655,11 +655,11 @@ PENDING:
     Private Sub btnBKtabWrite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnBK1tabWrite.Click, btnBK2tabWrite.Click
         Dim i As Integer, cmd As String
         Dim data() As TextBox, chk As CheckBox, write As String, lbl() As Label
-        Dim chk100 As Boolean = False
+        Dim writeThisReg As Boolean = False
         Dim p As Integer
 
         If eventSender.name = btnBK1tabWrite.Name Then
-            chk100 = True
+            writeThisReg = True
             chk = chkBK1tabBinary
             data = txtBeken1
             lbl = lblBeken1
@@ -683,10 +683,10 @@ PENDING:
         ' remaining writes.
         For i = p To 126
             If eventSender.name = btnBK2tabWrite.Name Then
-                chk100 = chkBeken2(i).Checked
+                writeThisReg = chkBeken2(i).Checked
             End If
 
-            If data(i).Text <> "" AndAlso chk100 Then
+            If data(i).Text <> "" AndAlso writeThisReg Then
                 lbl(i).BackColor = Color.Aqua
                 If chk.Checked Then
                     write = UCase(Convert.ToString(Convert.ToInt32(data(i).Text, 2), 16))

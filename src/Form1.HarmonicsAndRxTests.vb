@@ -35,7 +35,7 @@ Partial Public Class Form1
             txtTarget = txtTestHarm(power)
         End If
         WriteText(txtTarget, 3, "Testing", "検査中")
-        Dim RxMon As New RF014TxMonitor
+        Dim txMon As New RF014TxMonitor
         Dim TxHarm As New RF014TxHarmonics
 
         If RF014SetMode(RF014Mode.TxTest) <> 0 Then
@@ -57,7 +57,7 @@ Partial Public Class Form1
             Return 4
         End If
         Wait(1000)
-        If GetMonitorWithAdjustRange3times(RxMon, txtTarget) <> 0 Then Return 6
+        If GetMonitorWithAdjustRange3times(txMon, txtTarget) <> 0 Then Return 6
         st = RF014Sdk.ExecuteTxHarmonics(deviceHandle, TxHarm, AddressOf CallbackFunction)
         If st <> RF014Status.Success Then
             WriteText(txtTarget, 2, "RF014 Error", "RF014 Error")

@@ -206,7 +206,7 @@ ERR_LABEL1:
     End Sub
 
     Private Sub btnVoiceAndFirmware_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnVoiceAndFirmware.Click
-        Dim vivrnum As Int16
+        Dim addResult As Int16
         Dim wNowVer, strRec, strSerial As String
         Dim tryCnt, i As Integer
 
@@ -217,7 +217,7 @@ ERR_LABEL1:
         If SoundSectionFlg = False Then
             MessageBox.Show("Select correct sound file", "NG", MessageBoxButtons.OK, MessageBoxIcon.Error)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Exit Sub
         End If
@@ -239,7 +239,7 @@ ERR_LABEL1:
         If tryCnt = 0 Then
             MessageBox.Show("LCD output can't be stopped.", "NG", MessageBoxButtons.OK, MessageBoxIcon.Error)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Return
         End If
@@ -250,7 +250,7 @@ ERR_LABEL1:
         If wNowVer = "" Then
             MessageBox.Show("Version number can't be read.", "NG", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Return
         End If
@@ -260,37 +260,37 @@ ERR_LABEL1:
         If wNowVer = txtMOTx1ver.Text Then
             MessageBox.Show("Same firmware is already written.", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Information)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Return
         End If
 
         ' 0 and 11 let flashing go ahead. 9, 10 and any other value abort before anything is
         ' flashed.
-        vivrnum = SoundAddWrite()
-        If vivrnum = 10 Then
+        addResult = SoundAddWrite()
+        If addResult = 10 Then
             MessageBox.Show("Add NG. Need to write again.", "NG", MessageBoxButtons.OK, MessageBoxIcon.Error)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Return
-        ElseIf vivrnum = 9 Then
+        ElseIf addResult = 9 Then
             MessageBox.Show("Can't add sound", "NG", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Return
-        ElseIf vivrnum = 11 Then
+        ElseIf addResult = 11 Then
             '再書き込みができない場合は無視する
-        ElseIf vivrnum <> 0 Then
+        ElseIf addResult <> 0 Then
             MessageBox.Show("Add NG", "NG", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             sio.SioClose()
-            ProgWriteBerState(0, 0)
+            ProgWriteBarState(0, 0)
             TabControl1.Enabled = True
             Return
         End If
 
-        ProgWriteBerState(0, 0)
+        ProgWriteBarState(0, 0)
         btnFlashX1_Click(sender, e)
 
         ' After flashing, the version is polled up to three times, waiting one second before each
@@ -323,7 +323,7 @@ ERR_LABEL1:
 ' All later exits pass through here, so the port is closed and the tab control is enabled again.
 ErrReturn:
         sio.SioClose()
-        ProgWriteBerState(0, 0)
+        ProgWriteBarState(0, 0)
         TabControl1.Enabled = True
     End Sub
 

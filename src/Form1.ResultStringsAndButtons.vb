@@ -469,13 +469,13 @@ Partial Public Class Form1
     ''' returns 0.
     ''' </summary>
     Public Function invertf(z As Double) As Double
-        Dim result As Double
+        Dim pi As Double
         Dim k As Long
         Dim i As Long
         Dim a(2941) As Double
         Dim sum As Double
 
-        result = Math.PI
+        pi = Math.PI
         a(0) = 1
         k = 1
         Do
@@ -490,7 +490,7 @@ Partial Public Class Form1
         sum = 0
         k = 0
         Do
-            sum = sum + a(k) / (2 * k + 1) * (Math.Pow(result, 0.5) * 0.5 * z) ^ (2 * k + 1)
+            sum = sum + a(k) / (2 * k + 1) * (Math.Pow(pi, 0.5) * 0.5 * z) ^ (2 * k + 1)
             k = k + 1
         Loop Until k > 2941
         invertf = sum

@@ -108,7 +108,7 @@ Partial Public Class Form1
                             If st = 0 Then
                                 GoTo SoundFileErrorSize
                             End If
-                            ProgMemoryBerState(SoundSetSize)
+                            ProgMemoryBarState(SoundSetSize)
                             SetTitle = Microsoft.VisualBasic.Mid(strLine, 18, 10)
                             Sidx = 0
                             txtLastVoiceNumber.Text = txtLastVoiceNumber.Text + 1
@@ -133,7 +133,7 @@ Partial Public Class Form1
                     GoTo SoundFileErrorSize
                 End If
                 setSoundCode()
-                ProgMemoryBerState(SoundSetSize)
+                ProgMemoryBarState(SoundSetSize)
             Case Else
                 GoTo SoundFileErrorVer
         End Select
@@ -375,8 +375,8 @@ OpenEndProc: '終了処理ロジック
         SoundModel = ""
         txtSoundCodeRead.Text = ""                      'テキストボックスをクリアする
         txtSoundCodeRead.BackColor = Color.White
-        ProgMemoryBerState(0)
-        ProgWriteBerState(0, 0)
+        ProgMemoryBarState(0)
+        ProgWriteBarState(0, 0)
     End Sub
 
     '-------------------------------
@@ -414,7 +414,7 @@ OpenEndProc: '終了処理ロジック
             ptim = SoundFlashSize
             ltim = SoundFlashSize \ 2
         End If
-        ProgWriteBerState(0, ptim)
+        ProgWriteBarState(0, ptim)
         ' stim is the length of the command including the CR, and reply fields are read from
         ' InBuff(stim) on; ctim is the total length needed before a reply is used.
         stim = 13
@@ -430,7 +430,7 @@ OpenEndProc: '終了処理ロジック
             GoTo SoundConectError
         End If
 
-        ProgWriteBerState(ltim, ptim)
+        ProgWriteBarState(ltim, ptim)
         stim = 11
         ctim = 15
         OutBuffStr = "AL~SDERASE" & vbCr
@@ -439,7 +439,7 @@ OpenEndProc: '終了処理ロジック
         If txdata >= ctim Then
             temp = OKorNG(stim)
             If temp = 0 Then
-                ProgWriteBerState(ptim, ptim)
+                ProgWriteBarState(ptim, ptim)
                 result = temp
             Else
                 result = 8
@@ -473,7 +473,7 @@ comEndProc:
 
         OpenPort()
         If SoundSectionFlg Then
-            ProgWriteBerState(0, SoundFlashSize)
+            ProgWriteBarState(0, SoundFlashSize)
             stim = 9
             ctim = 13
             OutBuffStr = "AL~SDSUM" & vbCr
@@ -482,7 +482,7 @@ comEndProc:
             If txdata >= ctim Then
                 temp = OKorNG(stim)
                 If temp = 0 Then
-                    ProgWriteBerState(SoundFlashSize, SoundFlashSize)
+                    ProgWriteBarState(SoundFlashSize, SoundFlashSize)
                     result = temp
                 Else
                     result = 8
@@ -520,7 +520,7 @@ comEndProc:
 
         OpenPort()
         If SoundSectionFlg Then
-            ProgWriteBerState(0, SoundFlashSize)
+            ProgWriteBarState(0, SoundFlashSize)
             wNumber = ""
             ' Each number is sent as two hex digits from its low 8 bits; 3 and 16 give "0310".
             wNumber = wNumber + Hex((UnitNumber >> 4) And &HF)
@@ -535,7 +535,7 @@ comEndProc:
             If txdata >= ctim Then
                 temp = OKorNG(stim)
                 If temp = 0 Then
-                    ProgWriteBerState(SoundFlashSize, SoundFlashSize)
+                    ProgWriteBarState(SoundFlashSize, SoundFlashSize)
                     result = temp
                 Else
                     result = 8
@@ -682,7 +682,7 @@ comEndProc:
         Dim txdata As Integer               '送信データンバッファの使用サイズ
         Dim wCnt As Integer
         Dim sCnt As Integer
-        Dim ddd As Integer
+        Dim fractionSize As Integer
         Dim n As Integer
 
         Dim number As Short
@@ -703,8 +703,8 @@ comEndProc:
 
         OpenPort()
         If SoundSectionFlg Then
-            ProgWriteBerState(0, SoundFlashSize)
-            ProgWriteBerState((SoundFlashSize \ 2), SoundFlashSize)
+            ProgWriteBarState(0, SoundFlashSize)
+            ProgWriteBarState((SoundFlashSize \ 2), SoundFlashSize)
             For i = 0 To (SoundSetNumber - 1)
                 For n = 0 To 23
                     SoundUnitState(i, n) = 0
@@ -772,9 +772,9 @@ comEndProc:
                 sCnt = sCnt + wCnt
             Next i
             wCnt = sCnt
-            ' Example: wCnt 4660 gives 4660 Mod 256 = 52 and ddd 204; a multiple of 256 gives 256,
+            ' Example: wCnt 4660 gives 4660 Mod 256 = 52 and fractionSize 204; a multiple of 256 gives 256,
             ' not 0.
-            ddd = 256 - (wCnt Mod 256)
+            fractionSize = 256 - (wCnt Mod 256)
             n = number
 
             ' From here on, failures return 10 instead of 1 or 8.
@@ -808,9 +808,9 @@ comEndProc:
                 GoTo SoundConectError
             End If
 
-            ProgWriteBerState(SoundFlashSize, SoundFlashSize)
+            ProgWriteBarState(SoundFlashSize, SoundFlashSize)
 
-            temp = SoundWrite(wCnt, ddd)
+            temp = SoundWrite(wCnt, fractionSize)
             If temp <> 0 Then
                 GoTo SoundConectError
             End If

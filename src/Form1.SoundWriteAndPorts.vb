@@ -83,7 +83,7 @@ Partial Public Class Form1
             FrctFlg = 0
         End If
 
-        Call ProgWriteBerState(StartAdd, EndAdd)
+        Call ProgWriteBarState(StartAdd, EndAdd)
         Do While (StartAdd < EndAdd)
             RetryCount = 0
             Do
@@ -158,7 +158,7 @@ Partial Public Class Form1
             ' StartAdd advances by the length actually sent, so the progress bar reaches EndAdd
             ' after the last chunk.
             StartAdd = StartAdd + TmpVal0
-            Call ProgWriteBerState(StartAdd, EndAdd)
+            Call ProgWriteBarState(StartAdd, EndAdd)
         Loop
 
         'Data Add ********************************************************
@@ -378,7 +378,7 @@ NG_Sound:
             MessageBox.Show("Erase OK", "OK", MessageBoxButtons.OK)
         End If
 
-        Call ProgWriteBerState(0, 0)
+        Call ProgWriteBarState(0, 0)
 
         TabControl1.Enabled = True
 
@@ -396,7 +396,7 @@ NG_Sound:
         Else
             MessageBox.Show("Matching OK", "OK", MessageBoxButtons.OK)
         End If
-        Call ProgWriteBerState(0, 0)
+        Call ProgWriteBarState(0, 0)
         TabControl1.Enabled = True
 
     End Sub
@@ -439,7 +439,7 @@ NG_Sound:
         End If
 NG_SoundWrite:
 
-        Call ProgWriteBerState(0, 0)
+        Call ProgWriteBarState(0, 0)
 
         TabControl1.Enabled = True
 
@@ -563,7 +563,7 @@ MsgOut:
 
 ' Reached on both success and failure, so the bar is reset and the tabs re-enabled every time.
 NG_SoundWrite:
-        Call ProgWriteBerState(0, 0)
+        Call ProgWriteBarState(0, 0)
 
         TabControl1.Enabled = True
 
@@ -579,7 +579,7 @@ NG_SoundWrite:
 
     End Sub
 
-    Private Sub ProgMemoryBerState(ByVal NowValue As Integer)
+    Private Sub ProgMemoryBarState(ByVal NowValue As Integer)
         ' Maximum is set before Value. A Value outside 0..Maximum throws in ProgressBar.
         ProgMemoryBar.Maximum = SoundFlashSize
         ProgMemoryBar.Value = NowValue
@@ -598,7 +598,7 @@ NG_SoundWrite:
         txtSoundCode.Text = Hex(SoundSetCode).PadLeft(8, "0"c)
     End Sub
 
-    Private Sub ProgWriteBerState(ByVal NowValue As Integer, ByVal MaxValue As Integer)
+    Private Sub ProgWriteBarState(ByVal NowValue As Integer, ByVal MaxValue As Integer)
         ' Maximum is set first, so (0, 0) is a valid reset.
         ProgWriteBar.Maximum = MaxValue
         ProgWriteBar.Value = NowValue

@@ -14,7 +14,7 @@ Partial Public Class Form1
         Dim buf As String
         Dim dblPowerLo(2), dblPowerHi(2) As Double
         Dim dblPowerLoO(2), dblPowerHiO(2) As Double
-        Dim dblPowerLoJudge(2) As Double
+        Dim dblHarmPassLevel(2) As Double
         Dim test_type As Integer
         Dim rfSupport As RF014Support
 
@@ -121,9 +121,9 @@ Partial Public Class Form1
             dblPowerLoO(2) = dblPowerLo(2)          '36.99
             dblPowerHiO(2) = dblPowerHi(2)          '37.32
             ' Per-power-step limit passed to TestHarmonics, indexed like the power limits.
-            dblPowerLoJudge(0) = -58
-            dblPowerLoJudge(1) = -61
-            dblPowerLoJudge(2) = -61
+            dblHarmPassLevel(0) = -58
+            dblHarmPassLevel(1) = -61
+            dblHarmPassLevel(2) = -61
             ' GSCRT falls through to the S70 BER base. The SMT levels use the S70 bases for every
             ' model in this group.
             If rdoModelSTJR.Checked = True OrElse rdoModelSTJRT.Checked = True Then
@@ -150,9 +150,9 @@ Partial Public Class Form1
             dblPowerHiO(1) = dblPowerHi(1)
             dblPowerLoO(2) = dblPowerLo(2)
             dblPowerHiO(2) = dblPowerHi(2)
-            dblPowerLoJudge(0) = -58
-            dblPowerLoJudge(1) = -61
-            dblPowerLoJudge(2) = -61
+            dblHarmPassLevel(0) = -58
+            dblHarmPassLevel(1) = -61
+            dblHarmPassLevel(2) = -61
             SG_TEST_BER = SG_TEST_BER_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT_ON = SG_TEST_SMT_ON_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT2_ON = SG_TEST_SMT2_ON_BASE_M60 + txtLossTest.Text
@@ -171,9 +171,9 @@ Partial Public Class Form1
             dblPowerHiO(1) = dblPowerHi(1)
             dblPowerLoO(2) = dblPowerLo(2)
             dblPowerHiO(2) = dblPowerHi(2)
-            dblPowerLoJudge(0) = -58
-            dblPowerLoJudge(1) = -61
-            dblPowerLoJudge(2) = -61
+            dblHarmPassLevel(0) = -58
+            dblHarmPassLevel(1) = -61
+            dblHarmPassLevel(2) = -61
             SG_TEST_BER = SG_TEST_BER_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT_ON = SG_TEST_SMT_ON_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT2_ON = SG_TEST_SMT2_ON_BASE_M60 + txtLossTest.Text
@@ -190,9 +190,9 @@ Partial Public Class Form1
             dblPowerHiO(1) = dblPowerHi(1)
             dblPowerLoO(2) = dblPowerLo(2)
             dblPowerHiO(2) = dblPowerHi(2)
-            dblPowerLoJudge(0) = -58
-            dblPowerLoJudge(1) = -61
-            dblPowerLoJudge(2) = -61
+            dblHarmPassLevel(0) = -58
+            dblHarmPassLevel(1) = -61
+            dblHarmPassLevel(2) = -61
             SG_TEST_BER = SG_TEST_BER_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT_ON = SG_TEST_SMT_ON_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT2_ON = SG_TEST_SMT2_ON_BASE_M60 + txtLossTest.Text
@@ -209,9 +209,9 @@ Partial Public Class Form1
             dblPowerHiO(1) = dblPowerHi(1)
             dblPowerLoO(2) = dblPowerLo(2)
             dblPowerHiO(2) = dblPowerHi(2)
-            dblPowerLoJudge(0) = -58
-            dblPowerLoJudge(1) = -61
-            dblPowerLoJudge(2) = -61
+            dblHarmPassLevel(0) = -58
+            dblHarmPassLevel(1) = -61
+            dblHarmPassLevel(2) = -61
             ' DC46 uses the M46 BER base with the M60 SMT bases; the BU60D/BU61D branch does the
             ' same.
             SG_TEST_BER = SG_TEST_BER_BASE_M46 + txtLossTest.Text
@@ -231,9 +231,9 @@ Partial Public Class Form1
             dblPowerHiO(1) = dblPowerHi(1)
             dblPowerLoO(2) = dblPowerLo(2)
             dblPowerHiO(2) = dblPowerHi(2)
-            dblPowerLoJudge(0) = -58
-            dblPowerLoJudge(1) = -61
-            dblPowerLoJudge(2) = -61
+            dblHarmPassLevel(0) = -58
+            dblHarmPassLevel(1) = -61
+            dblHarmPassLevel(2) = -61
             SG_TEST_BER = SG_TEST_BER_BASE_M46 + txtLossTest.Text
             SG_TEST_SMT_ON = SG_TEST_SMT_ON_BASE_M60 + txtLossTest.Text
             SG_TEST_SMT2_ON = SG_TEST_SMT2_ON_BASE_M60 + txtLossTest.Text
@@ -810,7 +810,7 @@ Partial Public Class Form1
         For k = 2 To 0 Step -1
             If chkTestHarm(k).Visible = True AndAlso chkTestHarm(k).Checked = True Then
                 WriteText(txtProgress, 0, "Start HARMONICS " & arIndex2Watt(k) & " test", "HARMONICS " & arIndex2Watt(k) & " 検査開始")
-                i = TestHarmonics(k, dblPowerLoJudge(k))
+                i = TestHarmonics(k, dblHarmPassLevel(k))
                 If i <> 0 Then
                     fail = 1
                     sio.SioSendData("AL~RXW", 200)

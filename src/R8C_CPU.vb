@@ -355,7 +355,7 @@ Public Class R8C_CPU
     Private Sub SetFlashModeEraseCommand(ByRef buff As Byte())
         Dim ix, ab As Long
         Dim chksum As Integer
-        Dim i, strLen As Integer
+        Dim i, intBtmAdr As Integer
         Dim ret As String
 
         buff(0) = &HFF
@@ -373,10 +373,10 @@ Public Class R8C_CPU
                     ret = arBtmAdr(i)
                 End If
                 If ret <> "" Then
-                    strLen = Val("&H" + ret + "&")
-                    buff(ix) = (strLen >> 16) And &HFF
-                    buff(ix + 1) = (strLen >> 8) And &HFF
-                    buff(ix + 2) = strLen And &HFE
+                    intBtmAdr = Val("&H" + ret + "&")
+                    buff(ix) = (intBtmAdr >> 16) And &HFF
+                    buff(ix + 1) = (intBtmAdr >> 8) And &HFF
+                    buff(ix + 2) = intBtmAdr And &HFE
                     ix = ix + 3
                 End If
             End If
@@ -471,14 +471,14 @@ Public Class R8C_CPU
         Dim i As Integer
         ' The file is decoded as Shift-JIS; S-record text is ASCII, so the lines come out the
         ' same.
-        Dim utf8Enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
+        Dim sjisEnc As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
         Dim strBuf() As String
 
         ' The image is reset first, so a failed load leaves MOT_LOADED False and nothing from
         ' the previous file at &H4000 and above.
         InitROM()
         Try
-            strBuf = System.IO.File.ReadAllLines(strFile, utf8Enc)
+            strBuf = System.IO.File.ReadAllLines(strFile, sjisEnc)
 
             For lineno = 0 To strBuf.Length - 1
                 ret = SetMotData(strBuf(lineno))
