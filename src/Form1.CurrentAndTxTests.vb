@@ -141,14 +141,14 @@ Partial Public Class Form1
 
         ' A NaN reading would make both comparisons below false and the unit would pass, so it is
         ' caught here first and returns 99.
-        If CStr(Mid(txMon.TxRfFrequency, 1, 3)) = "NaN" Then
+        If Mid(txMon.TxRfFrequency, 1, 3) = "NaN" Then
             WriteText(txtbox, 2, txMon.TxRfFrequency, txMon.TxRfFrequency)
             Return 99
         End If
 
         ' The display assumes the reading prints as a nine-digit whole number: 351200000 becomes
         ' "351.200000MHz".
-        Dim Frequency As String = CStr(Mid(txMon.TxRfFrequency, 1, 3)) & "." & Mid(txMon.TxRfFrequency, 4, 6) & "MHz"
+        Dim Frequency As String = Mid(txMon.TxRfFrequency, 1, 3) & "." & Mid(txMon.TxRfFrequency, 4, 6) & "MHz"
 
         ' The reading passes when it is within 200 of dblFreqTestTx in either direction, with 200
         ' itself included. Low readings return 7 and high ones return 8.
@@ -188,7 +188,7 @@ Partial Public Class Form1
             Return 2
         End If
 
-        If (sio.SioSendData("AL~TESTPOW" & Trim(CStr(power)), 1000) <> "OK") Then
+        If (sio.SioSendData("AL~TESTPOW" & CStr(power), 1000) <> "OK") Then
             WriteText(txtbox, 2, "Transceiver Error", "Transceiver Error")
             Return 3
         End If
@@ -624,7 +624,7 @@ Partial Public Class Form1
             Return 2
         End If
 
-        If (sio.SioSendData("AL~TESTACPR" & Trim(CStr(power)), 1000) <> "OK") Then
+        If (sio.SioSendData("AL~TESTACPR" & CStr(power), 1000) <> "OK") Then
             WriteText(txtbox, 2, "Transceiver Error", "Transceiver Error")
             Return 3
         End If

@@ -65,7 +65,7 @@ Partial Public Class Form1
                     ' The ROM reply is hex text, two characters per byte. Byte j starts at
                     ' character 1 + j*2, so j = 3 reads characters 7 and 8.
                     For j = 0 To 63
-                        If Val(cpu(&HF80000 + j)) <> Val("&H" & Mid(cpuver, 1 + j * 2, 2)) Then
+                        If cpu(&HF80000 + j) <> Val("&H" & Mid(cpuver, 1 + j * 2, 2)) Then
                             Exit For
                         End If
                     Next
@@ -83,7 +83,7 @@ Partial Public Class Form1
                     'フォントエリアの最後と一致するか
                     cpuver = sio.SioSendData("AL~ROMFFFEFFF0R", 200)
                     For j = 0 To 3
-                        If Val(cpu(&HFEFFF0 + j)) <> Val("&H" & Mid(cpuver, 1 + j * 2, 2)) Then
+                        If cpu(&HFEFFF0 + j) <> Val("&H" & Mid(cpuver, 1 + j * 2, 2)) Then
                             Exit For
                         End If
                     Next

@@ -234,7 +234,7 @@ Partial Public Class Form1
                     ' 64. Any difference clears skip-font so the fonts get written. skipFontCleared makes
                     ' PENDING tick the box again afterwards.
                     For k = 0 To 63
-                        If Val(cpu(&HF80000 + k)) <> Val("&H" & Mid(strBuf, 1 + k * 2, 2)) Then Exit For
+                        If cpu(&HF80000 + k) <> Val("&H" & Mid(strBuf, 1 + k * 2, 2)) Then Exit For
                     Next
                     If k <> 64 Then
                         chkSkipFont.Checked = False
@@ -247,7 +247,7 @@ Partial Public Class Form1
                     ' Same check for 4 bytes at FEFFF0. It runs only if the font block above still
                     ' allowed skipping.
                     For k = 0 To 3
-                        If Val(cpu(&HFEFFF0 + k)) <> Val("&H" & Mid(strBuf, 1 + k * 2, 2)) Then Exit For
+                        If cpu(&HFEFFF0 + k) <> Val("&H" & Mid(strBuf, 1 + k * 2, 2)) Then Exit For
                     Next
                     If k <> 4 Then
                         chkSkipFont.Checked = False

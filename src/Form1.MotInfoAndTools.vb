@@ -475,8 +475,7 @@ E_BreakLoop:
         ReDim bData(blen - 1)
 
         Dim bytesRead As Integer
-        Dim bytesToRead As Integer = blen
-        Dim numBytesToRead As Integer = bytesToRead
+        Dim numBytesToRead As Integer = blen
         Dim numBytesRead As Integer = 0
         While numBytesToRead > 0
             bytesRead = fsSource.Read(bData, numBytesRead, Math.Min(1024, numBytesToRead))
@@ -561,7 +560,7 @@ E_BreakLoop:
         ' removed. FCBitmap has 1026 slots and two more are added after the loop, so at most 1024
         ' data bytes fit. An odd final digit becomes a byte on its own.
         While targetString <> ""
-            FCBitmap(i) = CByte("&H" + CStr(Mid(targetString, 1, 2)))
+            FCBitmap(i) = CByte("&H" + Mid(targetString, 1, 2))
             targetString = Mid(targetString, 3)
             i = i + 1
         End While

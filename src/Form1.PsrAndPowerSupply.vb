@@ -846,10 +846,10 @@ EndOfFor:
         ' ExitWindowsEx with power-off needs the shutdown privilege enabled in this process token,
         ' so AdjustToken must be called before each ExitWindowsEx.
         Dim token_handle As IntPtr
-        OpenProcessToken(GetCurrentProcess(), CInt(TOKEN_ADJUST_PRIVILEGES) Or CInt(TOKEN_QUERY),
+        OpenProcessToken(GetCurrentProcess(), TOKEN_ADJUST_PRIVILEGES Or TOKEN_QUERY,
             token_handle)
         Dim tkp As New TOKEN_PRIVILEGES()
-        tkp.Attributes = CInt(SE_PRIVILEGE_ENABLED)
+        tkp.Attributes = SE_PRIVILEGE_ENABLED
         tkp.PrivilegeCount = 1
 
         LookupPrivilegeValue(CStr(Nothing), SE_SHUTDOWN_NAME, tkp.Luid)

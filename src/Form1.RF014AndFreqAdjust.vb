@@ -116,9 +116,9 @@ Partial Public Class Form1
                         ' fields never name a device that failed to open.
                         txtRF014ser.Text = serialNo
                         If aribNo = 61 Then
-                            txtRF014arib.Text = CStr(61)
+                            txtRF014arib.Text = "61"
                         Else
-                            txtRF014arib.Text = CStr(98)
+                            txtRF014arib.Text = "98"
                         End If
                         result = 0
                     End If

@@ -27,12 +27,9 @@ Partial Public Class Form1
                 Return
             End If
 
-            Dim TowriteFileName As String
-            TowriteFileName = SaveFileName
-
             ' Appends rather than overwrites, so choosing an existing file adds a new heading
             ' after its old rows.
-            System.IO.File.AppendAllText(TowriteFileName, strFactTestSaveItemHeadingDCR & vbCrLf, enc)
+            System.IO.File.AppendAllText(SaveFileName, strFactTestSaveItemHeadingDCR & vbCrLf, enc)
 
             Dim ch As Integer
 
@@ -44,8 +41,8 @@ Partial Public Class Form1
                 btnTest_Click_sub(sender, e)
 
                 ' One CSV row per channel: the result string, then CRLF.
-                System.IO.File.AppendAllText(TowriteFileName, GetAllTestResultStringDCR(), enc)
-                System.IO.File.AppendAllText(TowriteFileName, vbCrLf, enc)
+                System.IO.File.AppendAllText(SaveFileName, GetAllTestResultStringDCR(), enc)
+                System.IO.File.AppendAllText(SaveFileName, vbCrLf, enc)
 
             Next ch
         Else

@@ -200,7 +200,6 @@ Partial Public Class Form1
     Private Async Function RunX100testProc() As Task(Of Integer)
 
         Dim BpProg As Integer = REP.START
-        Dim Task2 As Task(Of Integer)
         Dim strVer As String
         Dim intRx As Integer
         Dim strCmd As String
@@ -283,8 +282,7 @@ Partial Public Class Form1
                            BpProg = Find035()
                            If BpProg = REP.OK Then
                                sio.SioSendData("AL~MONION", 200)
-                               Task2 = X100TestProcMain()
-                               BpProg = Await Task2
+                               BpProg = Await X100TestProcMain()
                                sio.SioSendData("AL~MONIOF", 200)
                            End If
                        End Function)
