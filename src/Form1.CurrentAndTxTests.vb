@@ -250,7 +250,7 @@ Partial Public Class Form1
         If ((rdoModelM60.Checked OrElse rdoModelM61.Checked OrElse rdoModelM62.Checked _
               OrElse rdoModelDC15.Checked OrElse rdoModelDC46.Checked _
               OrElse rdoModelBU60D.Checked OrElse rdoModelBU61D.Checked) AndAlso chkTexio.Checked AndAlso chkTexio.Visible) Then
-            If (MCurrent > 1.8) Then ' ###052X
+            If (MCurrent > 1.8) Then
                 WriteText(txtbox, 2, RoundPower & "(" & MCurrent.ToString("F2") & "A)", "") '-Judge 1 error
                 Return 15
             Else
@@ -292,7 +292,7 @@ Partial Public Class Form1
         If (RF014GetTxMonitor(txMon) <> 0) Then Return 5    ' 波形モニタ
         ' The range is adjusted once only. If the reading is still out of range after that, 0 is
         ' returned without judging power.
-        If (txMon.TxRangeOver <> 0) OrElse (txMon.TxRangeUnder <> 0) Then '##109
+        If (txMon.TxRangeOver <> 0) OrElse (txMon.TxRangeUnder <> 0) Then
             st = RF014Sdk.ExecuteAdjustRange(deviceHandle)
             If (st <> RF014Status.SUCCESS) Then
                 Return 6
@@ -301,14 +301,14 @@ Partial Public Class Form1
             If (RF014GetTxMonitor(txMon) <> 0) Then
                 Return 8
             End If
-            If (txMon.TxRangeOver <> 0) OrElse (txMon.TxRangeUnder <> 0) Then '##109
+            If (txMon.TxRangeOver <> 0) OrElse (txMon.TxRangeUnder <> 0) Then
                 Return 0
             End If
         End If
         Dim power_dBm As Double
-        power_dBm = txMon.TxRfPower + CDbl(txtLossTest.Text) '##113
+        power_dBm = txMon.TxRfPower + CDbl(txtLossTest.Text)
         ' 10 * Log10(10) is 10 dBm, which is 10 mW. Only a reading above it returns 1.
-        If power_dBm > (10 * Math.Log10(10)) Then '##101
+        If power_dBm > (10 * Math.Log10(10)) Then
             Return 1
         End If
         Return 0

@@ -43,7 +43,7 @@ Partial Public Class Form1
             Return 1
         End If
 
-        If RF014SetFreq(dblFreqTestTx) <> 0 Then '20061002 BugID:1=Rx->Tx
+        If RF014SetFreq(dblFreqTestTx) <> 0 Then
             WriteText(txtTarget, 2, "RF014 Error", "RF014 Error")
             Return 2
         End If
@@ -207,13 +207,11 @@ Partial Public Class Form1
             count -= 1
         Loop
 
-        ' ADD START 20170210 BugID:170210-1
         If RF014SetRfCombo(SG_Lv1, dblFreqTestRx, RF014BbType.T98Fsk4ContPn9, RF014RfOutMode.Cw) <> RF014Status.Success Then
             WriteText(txtbox, 2, "RF014 Error", "RF014 Error")
             Return 3
         End If
         Wait(500)
-        ' ADD END 20170210 BugID:170210-1
 
         count = 10
         Do While (count <> 0)
@@ -339,7 +337,6 @@ Partial Public Class Form1
         End If
 
         Dim f As Double
-        ' ADD START 20170210 BugID:
         If ch61 Then
             f = 351.575E+06
         Else
@@ -386,7 +383,7 @@ Partial Public Class Form1
             strRx = sio.SioSendData("AL~VER", 200)
             If Mid(strRx, 1, 4) = "ver " Then
                 ' ver_1_01_001-ASU
-                version = CInt(Val(Mid(strRx, 5, 1) & Mid(strRx, 7, 2) & Mid(strRx, 10, 3))) 'ADD GSCR BugID:360
+                version = CInt(Val(Mid(strRx, 5, 1) & Mid(strRx, 7, 2) & Mid(strRx, 10, 3)))
             Else
                 WriteText(txtbox, 2, "Version Error", "")
                 RF014SetMode(RF014Mode.TxTest)
@@ -406,7 +403,7 @@ Partial Public Class Form1
             Do While (count <> 0)
                 Wait(100)
                 strRx = sio.SioSendData("", 1000)
-                If version >= 4014 Then 'ADD GSCR BugID:360
+                If version >= 4014 Then
                     If Mid(strRx, 3, 1) <> "6" Then
                         WriteText(txtbox, 2, "NG Gain(" & strRx & ")", "")
                         RF014SetMode(RF014Mode.TxTest)

@@ -7,7 +7,7 @@ Imports System.Text.RegularExpressions
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Data and Function definitions related to Log/Failure Analysis for TX KEY LOW test item for #113"
+#Region "Data and Function definitions related to Log/Failure Analysis for TX KEY LOW test item"
 
 #End Region
 
