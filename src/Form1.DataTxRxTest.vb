@@ -177,13 +177,13 @@ Partial Public Class Form1
         ' Modes: 1 = DUT (sio2) sends and the jig (sio3) receives, 2 = jig sends and DUT receives,
         ' 3 = send half of send/receive. Mode 4 is started only from Timer4 after mode 3 passes.
         If (sender.name = btnRxTest.Name) OrElse (sender.name = btnRxTestSTJR.Name) OrElse (sender.name = btnRxTestSTJRT.Name) Then
-            StartDataTest(2, "受信検査")
+            StartDataTest(TxRxTest.Rx, "受信検査")
         ElseIf (sender.name = btnTxRxTest.Name) OrElse (sender.name = btnTxRxTestSTJRT.Name) Then
-            StartDataTest(3, "送受信検査の送信")
+            StartDataTest(TxRxTest.TR_Tx, "送受信検査の送信")
         ElseIf (sender.name = btnTxTestSTJRT.Name) OrElse (sender.name = btnTxTest.Name) Then
-            StartDataTest(1, "送信検査")
+            StartDataTest(TxRxTest.Tx, "送信検査")
         ElseIf (sender.name = btnTxTestALT26.Name) Then
-            StartDataTest(1, "送信検査")
+            StartDataTest(TxRxTest.Tx, "送信検査")
         End If
 
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class Form1
         End If
 
         ' In modes 1 and 3 the DUT port sends; in the other modes the jig port sends.
-        If (intTestMode = 1) OrElse (intTestMode = 3) Then
+        If (intTestMode = TxRxTest.Tx) OrElse (intTestMode = TxRxTest.TR_Tx) Then
             sio2.SioSendBinData(TxBuff, RxBuff, len, 0, 3000)
         Else
             sio3.SioSendBinData(TxBuff, RxBuff, len, 0, 3000)
@@ -473,13 +473,13 @@ Partial Public Class Form1
                     Else
                         txtTestStatus.ForeColor = Color.Red
 
-                        If intTestMode = 1 Then
+                        If intTestMode = TxRxTest.Tx Then
                             txtTestStatus.Text = "送信ＮＧ(遅延)"
-                        ElseIf intTestMode = 2 Then
+                        ElseIf intTestMode = TxRxTest.Rx Then
                             txtTestStatus.Text = "受信ＮＧ(遅延)"
-                        ElseIf intTestMode = 3 Then
+                        ElseIf intTestMode = TxRxTest.TR_Tx Then
                             txtTestStatus.Text = "送受信の送信ＮＧ(遅延)"
-                        ElseIf intTestMode = 4 Then
+                        ElseIf intTestMode = TxRxTest.TR_Rx Then
                             txtTestStatus.Text = "送受信の受信ＮＧ(遅延)"
                         End If
 
@@ -528,7 +528,7 @@ Partial Public Class Form1
 
 
         ' Receives on the port opposite the one Timer3 sends on.
-        If (intTestMode = 1) OrElse (intTestMode = 3) OrElse (intTestMode = 12) Then
+        If (intTestMode = TxRxTest.Tx) OrElse (intTestMode = TxRxTest.TR_Tx) OrElse (intTestMode = TxRxTest.RxOnly) Then
             port = sio3
         Else
             port = sio2
@@ -576,13 +576,13 @@ Partial Public Class Form1
                 ' Pass happens once; later frames leave the Blue status alone.
                 If (txtTestStatus.ForeColor = Color.Black) Then
                     txtTestStatus.ForeColor = Color.Blue
-                    If intTestMode = 1 Then
+                    If intTestMode = TxRxTest.Tx Then
                         txtTestStatus.Text = "送信ＯＫ"
-                    ElseIf intTestMode = 2 Then
+                    ElseIf intTestMode = TxRxTest.Rx Then
                         txtTestStatus.Text = "受信ＯＫ"
-                    ElseIf intTestMode = 3 Then
+                    ElseIf intTestMode = TxRxTest.TR_Tx Then
                         txtTestStatus.Text = "送受信の送信ＯＫ"
-                    ElseIf intTestMode = 4 Then
+                    ElseIf intTestMode = TxRxTest.TR_Rx Then
                         txtTestStatus.Text = "送受信ＯＫ"
                     Else
                         txtTestStatus.Text = "単独受信ＯＫ"
@@ -595,9 +595,9 @@ Partial Public Class Form1
 
                     ' A passed send half starts the receive half as mode 4 after a pause,
                     ' reopening the ports if StopDataTest closed them.
-                    If (intTestMode = 3) Then
+                    If (intTestMode = TxRxTest.TR_Tx) Then
                         Wait(2000)
-                        StartDataTest(4, "送受信検査の受信")
+                        StartDataTest(TxRxTest.TR_Rx, "送受信検査の受信")
                     Else
                         System.Media.SystemSounds.Asterisk.Play()
                         Wait(1200)
@@ -630,13 +630,13 @@ Partial Public Class Form1
                 Else
                     txtTestStatus.ForeColor = Color.Red
 
-                    If intTestMode = 1 Then
+                    If intTestMode = TxRxTest.Tx Then
                         txtTestStatus.Text = "送信ＮＧ(欠落)"
-                    ElseIf intTestMode = 2 Then
+                    ElseIf intTestMode = TxRxTest.Rx Then
                         txtTestStatus.Text = "受信ＮＧ(欠落)"
-                    ElseIf intTestMode = 3 Then
+                    ElseIf intTestMode = TxRxTest.TR_Tx Then
                         txtTestStatus.Text = "送受信の送信ＮＧ(欠落)"
-                    ElseIf intTestMode = 4 Then
+                    ElseIf intTestMode = TxRxTest.TR_Rx Then
                         txtTestStatus.Text = "送受信の受信ＮＧ(欠落)"
                     Else
                         txtTestStatus.Text = "単独受信NG[" + CStr(intRxCounter) + "]"
