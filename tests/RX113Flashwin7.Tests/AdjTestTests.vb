@@ -1,5 +1,5 @@
 ''' <summary>
-''' J30-J35 on the Adj &amp; Test tab: the RF014 tester, adjustments, tests, single tests, saving the
+''' The Adj &amp; Test tab: the RF014 tester, adjustments, tests, single tests, saving the
 ''' results and the power supply, against the radio, RF014 and power-supply stand-ins.
 ''' </summary>
 Public Class AdjTestTests
@@ -32,7 +32,7 @@ Public Class AdjTestTests
     End Function
 
     <Fact>
-    Public Sub J30_ConnectsTheTesterShowingItsSerialAndStandard_AndSaysWhenNoneIsThere()
+    Public Sub ConnectsTheTesterShowingItsSerialAndStandard_AndSaysWhenNoneIsThere()
         ' Nothing is connected when the window opens: connect on, disconnect off.
         Start()
         Assert.Equal({"True", "False"}, {AtStart("btnCon"), AtStart("btnDis")})
@@ -54,7 +54,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J31_AdjustsFrequencyPowerAndDeviationBySteppingTheRadiosRegisters()
+    Public Sub AdjustsFrequencyPowerAndDeviationBySteppingTheRadiosRegisters()
         Run(Sub()
                 Prepare()
                 Form.chkAdjFreq.Checked = True
@@ -74,7 +74,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J31_DeviationOutOfRegisterRangeAndLevelsOutOfWindowEndNG()
+    Public Sub DeviationOutOfRegisterRangeAndLevelsOutOfWindowEndNG()
         Run(Sub()
                 Prepare()
                 SetBench("deviation_pp_hz", "1300")
@@ -102,7 +102,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J31_J35_BatteryAndBtVoxReadTheSupplyAndTheRadio()
+    Public Sub BatteryAndBtVoxReadTheSupplyAndTheRadio()
         Run(Sub()
                 Prepare()
                 SetBench("radio.adjget", "2000")
@@ -128,7 +128,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J31_J32_AdjustsAndTestsAllChannelsIntoTheCsv()
+    Public Sub AdjustsAndTestsAllChannelsIntoTheCsv()
         Dim csv = IO.Path.Combine(Dir, "allch.csv")
         IO.File.Delete(csv)
         Run(Sub()
@@ -155,7 +155,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J32_J35_TestsNormalAndExtendedItems_AndTicksTheNGItems()
+    Public Sub TestsNormalAndExtendedItems_AndTicksTheNGItems()
         Run(Sub()
                 Prepare()
                 Click(Form.btnSelNmlTest)
@@ -192,7 +192,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J33_SingleTestsDriveTheRadioAndTheTester()
+    Public Sub SingleTestsDriveTheRadioAndTheTester()
         Run(Sub()
                 Prepare()
                 Messages.Clear()
@@ -223,7 +223,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J34_SavesResultsFromTheRadioAndTheFormToCsvAndCheckedItemsToTheRadio()
+    Public Sub SavesResultsFromTheRadioAndTheFormToCsvAndCheckedItemsToTheRadio()
         Dim csv = IO.Path.Combine(Dir, "saved.csv")
         Dim csv2 = IO.Path.Combine(Dir, "saved2.csv")
         IO.File.Delete(csv)
@@ -253,7 +253,7 @@ Public Class AdjTestTests
     End Sub
 
     <Fact>
-    Public Sub J35_OpensThePowerSupplyStepsItsVoltageAndClosesIt()
+    Public Sub OpensThePowerSupplyStepsItsVoltageAndClosesIt()
         Run(Sub()
                 Prepare()
                 Click(Form.btnOpenClosePWA)

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Threading
 
-''' <summary>J60-J64: the Bluetooth tabs against the radio (sio) and the Bluetooth module (sio4).</summary>
+''' <summary>The Bluetooth tabs against the radio (sio) and the Bluetooth module (sio4).</summary>
 Public Class BluetoothTests
     Implements IDisposable
 
@@ -36,7 +36,7 @@ Public Class BluetoothTests
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Sends a typed command from the command tab's first box (J20), leaving the box as it was.</summary>
+    ''' <summary>Sends a typed command from the command tab's first box, leaving the box as it was.</summary>
     Private Shared Sub Typed(cmd As String)
         Dim old = Form.txtCmd0.Text
         Form.txtCmd0.Text = cmd
@@ -45,7 +45,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J60_SetsCbVoxThresholdChannelVoiceThenPairsAndPolls()
+    Public Sub SetsCbVoxThresholdChannelVoiceThenPairsAndPolls()
         ' The form hides the CB, threshold and port reset controls and nothing shows them; shown here
         ' for the test only.
         Dim hidden As Control() = {Form.btnBTcb, Form.btnWriteVoxThresh, Form.btnReadVoxThresh, Form.txtVoxThresh, Form.btnBTportReset}
@@ -109,7 +109,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J61_HeadsetNameCommentRestartCvcRescueAndClear()
+    Public Sub HeadsetNameCommentRestartCvcRescueAndClear()
         Run(Sub()
                 Form.txtHFname.Text = "AL-EME80WMA-M012345"
                 Click(Form.btnWriteHFname)
@@ -160,7 +160,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J61_DSP48WriteRefusesANameWithoutItsSerial()
+    Public Sub DSP48WriteRefusesANameWithoutItsSerial()
         Run(Sub()
                 Form.txtHFname.Text = "AL-EME80WMA"
                 DoubleClick(Form.lblDSP48)
@@ -171,7 +171,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J61_SerialSaveLogsTheHeadsetOnceAndRefusesDuplicates()
+    Public Sub SerialSaveLogsTheHeadsetOnceAndRefusesDuplicates()
         Dim log = TmpFile("serial.txt")
         Run(Sub()
                 Form.txtHFname.Text = "AL-EMS87W"
@@ -203,7 +203,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J61_SerialSaveTakesDraralinNamesInTheHeadsetAndInTheLog()
+    Public Sub SerialSaveTakesDraralinNamesInTheHeadsetAndInTheLog()
         ' Names may start "DRARALIN-" as well as "AL-", both on the headset and in earlier rows.
         Dim log = TmpFile("serial2.txt")
         Run(Sub()
@@ -228,7 +228,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J61_PsKeyNewCommandsAgreeWithTheOldOnes()
+    Public Sub PsKeyNewCommandsAgreeWithTheOldOnes()
         Run(Sub()
                 For k = 0 To 99
                     Typed("AL~PSW" & k.ToString("X2") & "," & (k * 257).ToString("X4"))
@@ -239,7 +239,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J62_EveryModelButtonWritesItsKeysAndRestarts()
+    Public Sub EveryModelButtonWritesItsKeysAndRestarts()
         Dim buttons = {Form.btnEME80, Form.btnEME80BS, Form.btnEME80W, Form.btnEME80WS, Form.btnEMS87W, Form.btnEMS87WNC,
                        Form.btnEMS938W, Form.btnEMS87B, Form.btnEME83W, Form.btnDRDPM62W, Form.btnDJDPS72W, Form.btnEME90WNC}
         Run(Sub()
@@ -259,7 +259,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J63_PsrFileOpensWritesAndVerifies()
+    Public Sub PsrFileOpensWritesAndVerifies()
         Dim psr = TmpFile("keys.psr", "// keys", "&028A = 1234 5678", "&02B8 = 2019 0401", "&2259 = abcd", "&0300 = 0000")
         Dim other = TmpFile("other.psr", "&028A = 1234 5679")
         Run(Sub()
@@ -282,7 +282,7 @@ Public Class BluetoothTests
     End Sub
 
     <Fact>
-    Public Sub J64_PairingListReadConnectDeleteClear()
+    Public Sub PairingListReadConnectDeleteClear()
         Run(Sub()
                 Click(Form.btnDPX2pairingMode)
                 Click(Form.btReadPairing)

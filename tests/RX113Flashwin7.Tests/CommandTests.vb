@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J20-J25: the Command tab, its one-shot buttons and the text tools against the radio stand-in.</summary>
+''' <summary>The Command tab, its one-shot buttons and the text tools against the radio stand-in.</summary>
 Public Class CommandTests
 
     Private Shared ReadOnly Tmp As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "cmdtests")).FullName
@@ -29,7 +29,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J20_TypedCommandsGetTheirReplies()
+    Public Sub TypedCommandsGetTheirReplies()
         SetBench("radio.version", "ver 2_00_020")
         Run(Sub()
                 Dim keep = {Form.txtCmd0.Text, Form.txtCmd1.Text, Form.txtCmd5.Text}
@@ -67,7 +67,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J20_HeadsetColouredBoxGoesToTheBtPort()
+    Public Sub HeadsetColouredBoxGoesToTheBtPort()
         ' Nothing in the program colours a box so; a box in that colour is sent to sio4.
         SetBench("radio.btaddr", "2442BC0000FF")
         Dim hs = CType(GetType(Form1).GetField("HScolor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form), Drawing.Color)
@@ -86,7 +86,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J21_BanksSaveTheLeftBankAndLoadTheChosenOne()
+    Public Sub BanksSaveTheLeftBankAndLoadTheChosenOne()
         File.WriteAllLines(Path.Combine(Dir, "cmd_bank_7.ini"), {"cmd02:AL~VER", "cmd31:AL~WHO // last"})
         File.Delete(Path.Combine(Dir, "cmd_bank_8.ini"))
         Run(Sub()
@@ -115,7 +115,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J22_OneShotCommands()
+    Public Sub OneShotCommands()
         SetBench("radio.frontver", "ver 1_02_003")
         SetBench("radio.lcd", "CH 12 FM")
         Run(Sub()
@@ -143,7 +143,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J23_CsmSerialAndCertificationReadAndWrite()
+    Public Sub CsmSerialAndCertificationReadAndWrite()
         Run(Sub()
                 Form.txtCSM.Text = ""
                 Click(Form.btnCSM)
@@ -178,7 +178,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J24_EepromBlocksAllAreasAndPcFile()
+    Public Sub EepromBlocksAllAreasAndPcFile()
         Dim dump = Path.Combine(Tmp, "eeprom.txt")
         File.Delete(dump)
         Dim bad = Path.Combine(Tmp, "noteeprom.txt")
@@ -226,7 +226,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J25_TextTools()
+    Public Sub TextTools()
         Run(Sub()
                 ' These three buttons are hidden in the designer and nothing shows them.
                 Dim hidden = {Form.btnMakeSMS, Form.btnExpandSMS, Form.btnHex2Bin}
@@ -265,7 +265,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J25_CharacterCodeIsTheShiftJisCode()
+    Public Sub CharacterCodeIsTheShiftJisCode()
         ' Asc works in code page 932, as on the Japanese PCs the program is made for.
         Run(Sub()
                 Form.txtCharacter.Text = "A"
@@ -278,7 +278,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J25_WhiteningCrc()
+    Public Sub WhiteningCrc()
         ' CRC-16 (x^16+x^12+x^5+1, start 0) of "123456789" is 31C3.
         Run(Sub()
                 Form.txtSMS.Text = "31 32 33 34 35 36 37 38 39"
@@ -291,7 +291,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J25_FileCompareAndManualScript()
+    Public Sub FileCompareAndManualScript()
         Dim s70 = Directory.CreateDirectory(Path.Combine(Tmp, "s70")).FullName
         Dim m60 = Directory.CreateDirectory(Path.Combine(Tmp, "m60")).FullName
         File.WriteAllLines(s70 & "\ad.c", {"a", "b", "c"})
@@ -320,7 +320,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J25_BmpAndFontConverters()
+    Public Sub BmpAndFontConverters()
         ' An 8-bit BMP 4 x 2: bottom row 0,255,0,255, top row 255,255,0,0.
         Dim bmp As New List(Of Byte)
         Dim size = 14 + 40 + 1024 + 8
@@ -355,7 +355,7 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub J25_LmxLoadersAndTxtToMac()
+    Public Sub LmxLoadersAndTxtToMac()
         Dim txt2571 = Path.Combine(Tmp, "r2571.txt")
         IO.File.WriteAllLines(txt2571, Enumerable.Range(0, 44).Select(Function(i) "R" & (43 - i) & vbTab & "0x" & ((43 - i) * &H10000 + i).ToString("X6")))
         Dim mac2485 = Path.Combine(Tmp, "r2485.mac")

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' J36 model selection; J40 TX / RX / TX-RX data tests between the DUT and JIG stand-ins; J41 the
+''' Model selection; TX / RX / TX-RX data tests between the DUT and JIG stand-ins; the
 ''' RTS/CTS line test.
 ''' </summary>
 Public Class DataTestTests
@@ -69,7 +69,6 @@ Public Class DataTestTests
         Return GetType(Form1).GetField("useCustomeBaseband", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form)
     End Function
 
-    ' J36
     <Fact>
     Public Sub ModelButtonsSwitchBaudChannelListLayoutAndBaseband()
         Restoring(Sub()
@@ -91,7 +90,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J36: the program starts with no model chosen; DC46 (a licensed-band model) as the first choice.
+    ' The program starts with no model chosen; DC46 (a licensed-band model) as the first choice.
     <Fact>
     Public Sub Dc46ChosenFirstSwitchesToTheLicensedChannels()
         Restoring(Sub()
@@ -106,7 +105,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J40: the send half (DUT to JIG), then the receive half (JIG to DUT).
+    ' the send half (DUT to JIG), then the receive half (JIG to DUT).
     <Fact>
     Public Sub TxRxDataTestPassesBothWays()
         Restoring(Sub()
@@ -122,7 +121,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J40: a non-stop RX test keeps counting after it passes until Stop.
+    ' a non-stop RX test keeps counting after it passes until Stop.
     <Fact>
     Public Sub NonStopRxTestRunsUntilStopped()
         Restoring(Sub()
@@ -142,7 +141,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J40: 1100-byte frames are received with the length they are sent with.
+    ' 1100-byte frames are received with the length they are sent with.
     <Fact>
     Public Sub TxTestWith1100ByteFramesPasses()
         Restoring(Sub()
@@ -156,7 +155,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J40: no JIG port chosen: the test does not start.
+    ' no JIG port chosen: the test does not start.
     <Fact>
     Public Sub DataTestWithoutJigPortShowsErr()
         Restoring(Sub()
@@ -170,7 +169,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J41: the DUT and the JIG drive the program's CTS and read its RTS.
+    ' the DUT and the JIG drive the program's CTS and read its RTS.
     <Fact>
     Public Sub RtsCtsTestSucceedsOnDutAndJig()
         Restoring(Sub()
@@ -183,7 +182,7 @@ Public Class DataTestTests
                   End Sub)
     End Sub
 
-    ' J41: ISRI ticked for a radio that takes AL~ commands: the radio does not answer.
+    ' ISRI ticked for a radio that takes AL~ commands: the radio does not answer.
     <Fact>
     Public Sub RtsCtsTestWithIsriTickedCannotTalkToTheRadio()
         Restoring(Sub()

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J10-J16: the Firmware tab against the radio stand-in, with .mot images made here.</summary>
+''' <summary>The Firmware tab against the radio stand-in, with .mot images made here.</summary>
 Public Class FirmwareTests
 
     Private Shared ReadOnly Tmp As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "fwtests")).FullName
@@ -43,7 +43,7 @@ Public Class FirmwareTests
     End Function
 
     <Fact>
-    Public Sub J10_LoadsAnImageByDialogDropAndHistory()
+    Public Sub LoadsAnImageByDialogDropAndHistory()
         Dim a = ImageA()
         Dim b = Mot("b.mot", False, &HFF0000, "DJ-DPS71", &HFDC000, "ver 4_00_000", &HFDC010, "second")
         Dim bad = Path.Combine(Tmp, "bad.mot")
@@ -82,7 +82,7 @@ Public Class FirmwareTests
     End Function
 
     <Fact>
-    Public Sub J11_FlashesTheImageInManualAndAutoModesWithSkipFontAndOS()
+    Public Sub FlashesTheImageInManualAndAutoModesWithSkipFontAndOS()
         Run(Sub()
                 Open(ImageA())
                 ' Manual, 256 KB preset: blocks 1-5 only, the font block F80000 stays blank.
@@ -125,7 +125,7 @@ Public Class FirmwareTests
     End Function
 
     <Fact>
-    Public Sub J12_ChecksumOfTheImageAndVersionOfTheRadio()
+    Public Sub ChecksumOfTheImageAndVersionOfTheRadio()
         Run(Sub()
                 Open(ImageA())
                 Form.txtCS0.Text = "FE0000"
@@ -140,7 +140,7 @@ Public Class FirmwareTests
     End Sub
 
     <Fact>
-    Public Sub J13_R8CImageOpensChecksumsAndFlashesFromItsThreeButtons()
+    Public Sub R8CImageOpensChecksumsAndFlashesFromItsThreeButtons()
         Dim x1 = Mot("x1.mot", True, &H4000, New Byte() {9, 8, 7}, &HDEE0, "x1 ver 2", &HFFC0, "DJ-DPS70", &HFF80, "DJ-DPS70")
         Run(Sub()
                 Files.Enqueue(x1)
@@ -168,7 +168,7 @@ Public Class FirmwareTests
     End Sub
 
     <Fact>
-    Public Sub J14_ComparesConvertsAndArrangesImages()
+    Public Sub ComparesConvertsAndArrangesImages()
         Dim a = ImageA()
         Dim c = Mot("c.mot", False, &HFE0000, New Byte() {1, 2, 9})
         Dim x100 = Mot("x100.mot", False, &HFF0000, "DJ-X100", &HF80000, "ver 1.00", &HF80010, "dsp", &HF80020, "note")
@@ -221,7 +221,7 @@ Public Class FirmwareTests
     End Function
 
     <Fact>
-    Public Sub J15_WritesTheDspImageAndTheRadiosChecksumMatches()
+    Public Sub WritesTheDspImageAndTheRadiosChecksumMatches()
         Run(Sub()
                 ' The radio already holds this version.
                 Drop(Form.cmbDSP, DspFile("DSP00100.bin"))
@@ -237,7 +237,7 @@ Public Class FirmwareTests
     End Sub
 
     <Fact>
-    Public Sub J16_UpdatesCpuAndDspInOneGo()
+    Public Sub UpdatesCpuAndDspInOneGo()
         Dim x100 = Mot("x100u.mot", False, &HFF0000, "DJ-X100", &HFFFF00, "DJ-X100", &HF80000, "ver 2.00", &HF80020, "upd",
                        &HFE0000, New Byte() {&H11, &H22})
         Run(Sub()

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J50-J51 (Sound tab), J70 (I/O tab) and J71 (Beken tables) against the radio stand-in.</summary>
+''' <summary>The Sound tab, the I/O tab and the Beken tables against the radio stand-in.</summary>
 Public Class SoundIoTests
 
     Private Shared ReadOnly Tmp As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "soundtests")).FullName
@@ -53,7 +53,7 @@ Public Class SoundIoTests
     End Function
 
     <Fact>
-    Public Sub J50_OpensAVoiceFileWritesItPlaysAVoiceAndReadsTheDspVersion()
+    Public Sub OpensAVoiceFileWritesItPlaysAVoiceAndReadsTheDspVersion()
         Dim bad = Path.Combine(Tmp, "bad.txt")
         IO.File.WriteAllText(bad, "Voice list" & vbCrLf & "0x01," & vbCrLf)
         Dim voices = VoiceFile("two.txt", Nothing, "HELLO", Data(300, 1), "WORLD", Data(20, 5))
@@ -90,7 +90,7 @@ Public Class SoundIoTests
     ''' 256-byte block sends only what remains, and a second one finds every voice written.
     ''' </summary>
     <Fact>
-    Public Sub J50_SectionFileOnTheJigWritesTheCodeAndAddsAVoice()
+    Public Sub SectionFileOnTheJigWritesTheCodeAndAddsAVoice()
         Dim v1 = Data(20, 3)
         Dim one = VoiceFile("jig1.txt", "0100001000F000_MN_SND-JIG", "ONE", v1)
         Dim two = VoiceFile("jig2.txt", "0100001000F000_MN_SND-JIG", "ONE", v1, "TWO", Data(10, 9))
@@ -144,7 +144,7 @@ Public Class SoundIoTests
     End Function
 
     <Fact>
-    Public Sub J51_VoiceAndFirmwareInOneGo()
+    Public Sub VoiceAndFirmwareInOneGo()
         Dim x1 = Mot("x1.mot", &H4000, "voice fw", &HDEE0, "x1 ver 5", &HFF80, "DJ-DPS70")
         Dim one = VoiceFile("fw1.txt", Nothing, "HELLO", Data(40, 2))
         Dim two = VoiceFile("fw2.txt", Nothing, "HELLO", Data(40, 2), "AGAIN", Data(30, 4))
@@ -172,7 +172,7 @@ Public Class SoundIoTests
     End Sub
 
     <Fact>
-    Public Sub J70_WritesAndReadsTheIOAndPressesKeys()
+    Public Sub WritesAndReadsTheIOAndPressesKeys()
         Run(Sub()
                 Dim chkIO = Arr(Of CheckBox)("chkIO")
                 For Each c In chkIO
@@ -213,7 +213,7 @@ Public Class SoundIoTests
     End Sub
 
     <Fact>
-    Public Sub J71_BekenTablesWriteReadCopyClearAndShowBinary()
+    Public Sub BekenTablesWriteReadCopyClearAndShowBinary()
         Run(Sub()
                 Dim txtBeken1 = Arr(Of TextBox)("txtBeken1"), txtBeken2 = Arr(Of TextBox)("txtBeken2"), chkBeken2 = Arr(Of CheckBox)("chkBeken2")
                 Click(Form.btnBK2checkOff)

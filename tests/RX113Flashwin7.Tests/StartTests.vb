@@ -1,4 +1,4 @@
-''' <summary>J00: the program starts with its main window and reads the settings file.</summary>
+''' <summary>The program starts with its main window and reads the settings file.</summary>
 Public Class StartTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J72 Sense tab with the RF035, J73 X100 adjust, factory test and results.</summary>
+''' <summary>Sense tab with the RF035, X100 adjust, factory test and results.</summary>
 Public Class X100Tests
 
     Private Shared Function Field(Of T)(name As String) As T

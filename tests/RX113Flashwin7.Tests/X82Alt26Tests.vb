@@ -1,5 +1,5 @@
 ''' <summary>
-''' J74 (X82 tab, RF007 tester, 260 sweep over the RF014) and J75 (ALT26 tab) against the radio, RF007
+''' The X82 tab (RF007 tester, 260 sweep over the RF014) and the ALT26 tab against the radio, RF007
 ''' and RF014 stand-ins.
 ''' </summary>
 Public Class X82Alt26Tests
@@ -21,7 +21,7 @@ Public Class X82Alt26Tests
     End Sub
 
     <Fact>
-    Public Sub J74_ConnectsTheRf007_AdjustsAndTestsTheX82_ResultsToRadioAndCsv_SenseNgAndWrongModel()
+    Public Sub ConnectsTheRf007_AdjustsAndTestsTheX82_ResultsToRadioAndCsv_SenseNgAndWrongModel()
         Dim folder = Path.Combine(Path.GetTempPath(), "x82-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Run(Sub()
@@ -113,7 +113,7 @@ Public Class X82Alt26Tests
     End Sub
 
     <Fact>
-    Public Sub J74_Sweeps260OverTheRf014IntoItsFile_AndAsksForAFileFirst()
+    Public Sub Sweeps260OverTheRf014IntoItsFile_AndAsksForAFileFirst()
         Dim file = Path.Combine(Path.GetTempPath(), "sweep260-" & Guid.NewGuid().ToString("N") & ".txt")
         Run(Sub()
                 Form.txt260file.Text = ""
@@ -153,7 +153,7 @@ Public Class X82Alt26Tests
     End Function
 
     <Fact>
-    Public Sub J75_TestsTheAlt26_WritesCheckedItemsToTheRadio_ReadsThemBack_SavesAllToCsv()
+    Public Sub TestsTheAlt26_WritesCheckedItemsToTheRadio_ReadsThemBack_SavesAllToCsv()
         Dim file = Path.Combine(Path.GetTempPath(), "alt26-" & Guid.NewGuid().ToString("N") & ".csv")
         Run(Sub()
                 PrepareAlt26()
@@ -212,7 +212,7 @@ Public Class X82Alt26Tests
     End Sub
 
     <Fact>
-    Public Sub J75_AnNgReadBackFromTheRadioStaysRed_WrongModelStopsTheAdjustment()
+    Public Sub AnNgReadBackFromTheRadioStaysRed_WrongModelStopsTheAdjustment()
         Run(Sub()
                 PrepareAlt26()
                 Form.txtTest26Temp.Text = "[NG]55"
