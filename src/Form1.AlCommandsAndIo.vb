@@ -702,9 +702,7 @@ Exit_top:
 
         If strRx <> "" Then
 
-            Dim tmpstr As String
-            tmpstr = "AL"
-            If sio.SioSendData(tmpstr, 2000) <> "OK" Then
+            If sio.SioSendData("AL", 2000) <> "OK" Then
                 WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
             End If
         Else

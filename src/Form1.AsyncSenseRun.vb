@@ -112,7 +112,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Sub ac()
+    Private Sub CallDebugProc2()
         DebugProc2()
     End Sub
 
@@ -122,7 +122,7 @@ Partial Public Class Form1
         For i = 0 To 10000
             'インスタンスのSomethingメソッドが実行するメソッドをスレッドプールで同期実行する
             'メソッドの終了まで待つ
-            Await Task.Run(AddressOf ac)
+            Await Task.Run(AddressOf CallDebugProc2)
             txtSenseNowFreq.Text = i
 
         Next

@@ -418,12 +418,12 @@ RET_LABEL1:
 
     Private Sub OpenCsvAndComm(ByVal strFileName As String)
         Dim strCollection() As String
-        Dim Est As Encoding = Encoding.GetEncoding("shift_jis")
+        Dim sjisEnc As Encoding = Encoding.GetEncoding("shift_jis")
         Dim i As Integer
         Try
             Dim timeout As Integer
             Dim strDmy As String
-            Dim lines() As String = File.ReadAllLines(strFileName, Est)
+            Dim lines() As String = File.ReadAllLines(strFileName, sjisEnc)
             For i = 0 To lines.Length - 1
                 strCollection = Split(lines(i), ",")    ' ","で分割
                 ' Each line is command, expected regex, timeout in milliseconds. A missing or zero

@@ -407,21 +407,16 @@ Partial Public Class Form1
     Public Function noise(arg1 As Double, arg2 As Double) As Double
         Dim loss As Double = arg1
         Dim p As Double = arg2
-        Dim B As Double = 0.01
         Dim N As Double
         Dim S As Double
-        Dim Y As Double
         Dim tempd As Double
         Dim temp As Double
-        Dim tempd2 As Double
 
         N = 10 ^ ((loss - 113) * 0.1)
         tempd = 1 - 2 * p
         temp = invertf(tempd)
         S = N / (2 * (temp ^ 2))
-        tempd2 = 10 * Math.Log(S) / Math.Log(10)
-        Y = tempd2
-        Return Y
+        Return 10 * Math.Log(S) / Math.Log(10)
     End Function
 
     ''' <summary>
@@ -437,7 +432,6 @@ Partial Public Class Form1
         Dim N1 As Double
         Dim N2 As Double
         Dim S1 As Double
-        Dim sub1 As Double
         Dim sub2 As Double
         Dim tempd As Double
         Dim temp As Double
@@ -450,8 +444,6 @@ Partial Public Class Form1
         tempd = 1 - 2 * p
         temp = invertf(tempd)
         S1 = N1 / (2 * (temp ^ 2))
-        sub1 = 10 * Math.Log(S1) / Math.Log(10)
-        Y = sub1
         tempd2 = 1 - 2 * B
         temp2 = invertf(tempd2)
         ' Uses the fixed B = 0.01 as the second rate. This is why an input of 1 percent returns

@@ -248,14 +248,14 @@ fin:
     Private Sub btnMakeSMS_Click(sender As Object, e As EventArgs) Handles btnMakeSMS.Click
         Dim tmp As String
         Dim sms As String
-        Dim mas As String
+        Dim strRest As String
         Dim charCode As Integer
 
         tmp = ""
-        mas = txtSMS.Text
+        strRest = txtSMS.Text
 
-        While Len(mas) > 0
-            sms = Mid(mas, 1, 1)
+        While Len(strRest) > 0
+            sms = Mid(strRest, 1, 1)
             charCode = Asc(sms)
             sms = Hex(charCode)
 
@@ -266,7 +266,7 @@ fin:
             ' The hex code is padded to at least four digits, and only the last four are kept when
             ' it has more, so every character becomes exactly four hex digits.
             tmp = tmp & Mid(sms, Len(sms) - 4 + 1, 4)
-            mas = Mid(mas, 2)
+            strRest = Mid(strRest, 2)
         End While
 
         ' The result is fixed at 128 hex digits. Short text is zero-padded and text over 32

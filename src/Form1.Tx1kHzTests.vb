@@ -108,9 +108,7 @@ Partial Public Class Form1
         ' An empty result string is reported as a save failure and nothing is sent.
         strRx = UpdateResultStringDCR(2)
         If strRx <> "" Then
-            Dim txData82 As String
-            txData82 = "AL" & "~TESTSAVE" & strRx
-            If (sio.SioSendData(txData82, 2000) <> "OK") Then     ' Save result for DJ-X82
+            If (sio.SioSendData("AL" & "~TESTSAVE" & strRx, 2000) <> "OK") Then     ' Save result for DJ-X82
 
                 WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
                 GoTo NextStep
@@ -145,9 +143,7 @@ NextStep:
         If TabControl1.SelectedTab.ToString() = "TabPage: {Adj & Test}" Then
             strRx = UpdateResultStringDCR(4)
             If strRx <> "" Then
-                Dim txdata As String
-                txdata = "AL" & "~TESTSAVE" & strRx
-                If (sio.SioSendData(txdata, 2000) <> "OK") Then     ' Save result for DJ-X82
+                If (sio.SioSendData("AL" & "~TESTSAVE" & strRx, 2000) <> "OK") Then     ' Save result for DJ-X82
 
                     WriteText(txtProgress, 2, "Data save failed.", "データの保存に失敗しました")
                     GoTo NextStep
