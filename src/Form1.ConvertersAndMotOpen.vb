@@ -350,8 +350,6 @@ Partial Public Class Form1
         Catch
             MsgBox(Err.Description)
         End Try
-        'すべて閉じる
-        fs.Close()
         Return False
     End Function
 
@@ -518,8 +516,6 @@ Partial Public Class Form1
         Catch
             MsgBox(Err.Description)
         End Try
-        'すべて閉じる
-        fs.Close()
         Return False
     End Function
 
