@@ -456,7 +456,7 @@ fin:
         End If
         ' The text is converted to a number and one is added, so the next press sends the next
         ' code.
-        txtBtVoiceNumber.Text = txtBtVoiceNumber.Text + 1
+        txtBtVoiceNumber.Text = Val(txtBtVoiceNumber.Text) + 1
         txtBtVoiceNumber.SelectAll()
         txtBtVoiceNumber.Focus()
     End Sub
@@ -473,7 +473,7 @@ fin:
                     sio.SioSendData("AL~BTCR2" & Hex(Val(txtBtVoiceNumber.Text)), 200)
                 End If
             End If
-            txtBtVoiceNumber.Text = txtBtVoiceNumber.Text + 1
+            txtBtVoiceNumber.Text = Val(txtBtVoiceNumber.Text) + 1
             txtBtVoiceNumber.SelectAll()
             txtBtVoiceNumber.Focus()
         End If
@@ -754,6 +754,12 @@ fin:
         chkCrLf.Enabled = truefalse
         chkTailOnly.Enabled = truefalse
         btnBtVoice.Enabled = truefalse
+        btnReadChan.Enabled = truefalse
+        btnWriteChan.Enabled = truefalse
+        btnHSbtClear.Enabled = truefalse
+        btnRestart.Enabled = truefalse
+        btnRescueEME80.Enabled = truefalse
+        btn0822cvc.Enabled = truefalse
 
     End Sub
 

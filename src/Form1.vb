@@ -29,11 +29,15 @@ Partial Public Class Form1
                 Dim tempPath = Path.Combine(Path.GetTempPath(), asmName)
 
                 ' 一時ファイルへ書き出し
-                Using outStream = New FileStream(tempPath, FileMode.Create, FileAccess.Write)
-                    ' FileMode.Create overwrites any file with this name already in the temp
-                    ' directory.
-                    resStream.CopyTo(outStream)
-                End Using
+                Try
+                    Using outStream = New FileStream(tempPath, FileMode.Create, FileAccess.Write)
+                        ' FileMode.Create overwrites any file with this name already in the temp
+                        ' directory, unless another running instance has it loaded: then the
+                        ' copy that instance wrote from the same resource is loaded.
+                        resStream.CopyTo(outStream)
+                    End Using
+                Catch ex As IOException
+                End Try
 
                 ' 一時ファイルからアセンブリを読み込む
                 Return Reflection.Assembly.LoadFile(tempPath)

@@ -85,6 +85,9 @@ Public Class BluetoothTests
                 Form.txtBtVoiceNumber.Text = "5"
                 Click(Form.btnBtVoice)
                 Assert.Equal("6", Form.txtBtVoiceNumber.Text)
+                Form.txtBtVoiceNumber.Text = ""
+                Click(Form.btnBtVoice)
+                Assert.Equal("1", Form.txtBtVoiceNumber.Text)      ' an empty box counts as 0
                 Form.chkVoice.Visible = False
                 Form.txtBtVoiceNumber.Visible = False
                 Form.btnBtVoice.Visible = False
@@ -92,7 +95,14 @@ Public Class BluetoothTests
                     c.Visible = False
                 Next
 
+                ' while the pairing runs, the buttons of the other port sequences are off
+                Dim during As New List(Of Boolean)
+                Dim look As New Windows.Forms.Timer With {.Interval = 50}
+                AddHandler look.Tick, Sub() If during.Count = 0 Then during.AddRange({Form.btnReadChan.Enabled, Form.btnHSbtClear.Enabled})
+                look.Start()
                 Click(Form.btnBTpairing)
+                look.Dispose()
+                Assert.Equal({False, False}, during)
                 Assert.Equal("配対(ペアリング)成功", Form.btnBTpairing.Text)
                 Assert.True(Form.Timer2.Enabled)
             End Sub)
